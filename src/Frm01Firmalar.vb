@@ -262,9 +262,9 @@ L0:
         pdfDoc = New Document(PageSize.A4.Rotate, 20, 20, 20, 20)
         pdfyazar = PdfWriter.GetInstance(pdfDoc, New System.IO.FileStream(dysKlasörAdı, IO.FileMode.OpenOrCreate))
 
-        ' Arial is loaded from the Windows fonts folder with Identity-H encoding and embedding,
+        ' Arial is loaded from the system fonts folder with Identity-H encoding and embedding,
         ' which lets Turkish letters such as İ, Ş and Ğ appear in the output.
-        arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, True)
+        arial = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\arial.ttf", BaseFont.IDENTITY_H, True)
 
         font0 = New iTextSharp.text.Font(arial, 18, iTextSharp.text.Font.BOLD)
         font1 = New iTextSharp.text.Font(arial, 8, iTextSharp.text.Font.BOLD)
@@ -382,7 +382,7 @@ L0:
     ''' YazdırPDF so the header lines up with the imported rows.
     ''' </summary>
     Private Sub PDF_üst_baslik(xSayfaSayısı As Integer, xDurumu As String)
-        Dim xBaseFont As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, True)
+        Dim xBaseFont As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
         Dim font0 As New iTextSharp.text.Font(xBaseFont, 14, iTextSharp.text.Font.BOLD)
         Dim font1 As New iTextSharp.text.Font(xBaseFont, 9, iTextSharp.text.Font.BOLD)
         Dim font2 As New iTextSharp.text.Font(xBaseFont, 7, iTextSharp.text.Font.BOLD)
@@ -582,7 +582,7 @@ L0:
         ' the title and column header into that band.
         pdfDosya = New Document(PageSize.A4.Rotate, 20, 20, 105, 20)
         Dim pdfYazici As PdfWriter = PdfWriter.GetInstance(pdfDosya, New System.IO.FileStream(KayıtDosyaAdi.ToString, System.IO.FileMode.Create))
-        Dim xBaseFont As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, True)
+        Dim xBaseFont As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
         Dim font0 As New iTextSharp.text.Font(xBaseFont, 12, iTextSharp.text.Font.BOLD)
         Dim font1 As New iTextSharp.text.Font(xBaseFont, 9, iTextSharp.text.Font.BOLD)
         Dim font2 As New iTextSharp.text.Font(xBaseFont, 8, iTextSharp.text.Font.BOLD)

@@ -609,7 +609,7 @@ Public Class Frm02CariKart0
 
         ' Arial is loaded from the fixed Windows font path with Identity-H encoding and embedding,
         ' so Turkish letters render in the PDF.
-        arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        arial = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         font0 = New iTextSharp.text.Font(arial, 18, iTextSharp.text.Font.BOLD)
         font1 = New iTextSharp.text.Font(arial, 8, iTextSharp.text.Font.BOLD)
         font2 = New iTextSharp.text.Font(arial, 7, iTextSharp.text.Font.BOLD)
@@ -723,7 +723,7 @@ Public Class Frm02CariKart0
     ''' come from LBL1 to LBL3.
     ''' </summary>
     Private Sub PDF_üst_baslik(ByVal xSayfaSayısı As Integer)
-        Dim bfArial As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Dim bfArial As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim Font0 As New iTextSharp.text.Font(bfArial, 14, iTextSharp.text.Font.BOLD)
         Dim Font1 As New iTextSharp.text.Font(bfArial, 8, iTextSharp.text.Font.BOLD)
         Dim font2 As New iTextSharp.text.Font(bfArial, 7, iTextSharp.text.Font.BOLD)
@@ -964,7 +964,7 @@ Public Class Frm02CariKart0
         Dim pdfDoc = New Document(PageSize.A4.Rotate, 20, 20, 115, 20) '(soldan,sağdan, üstten, alttan)
         Dim writer = PdfWriter.GetInstance(pdfDoc, New FileStream(Kayıtİsim.ToString, FileMode.Create))
 
-        Dim bfArial As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Dim bfArial As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim Font0 As New iTextSharp.text.Font(bfArial, 12, iTextSharp.text.Font.BOLD)
         Dim Font1 As New iTextSharp.text.Font(bfArial, 9, iTextSharp.text.Font.BOLD)
         Dim font2 As New iTextSharp.text.Font(bfArial, 8, iTextSharp.text.Font.BOLD)

@@ -58,7 +58,7 @@ Partial Public Class Frm02CariKartlar
         ' IDENTITY_H encoding with the font embedded lets Turkish letters such as İ, Ş and Ğ
         ' render from the Tahoma file. The path is fixed, so CreateFont raises and the export ends
         ' at hata if that file is absent.
-        Dim bf As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Dim bf As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim font8 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 12, iTextSharp.text.Font.BOLD)
         Dim font6 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 9, iTextSharp.text.Font.BOLD)
         Dim font5 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 8, iTextSharp.text.Font.BOLD)
@@ -622,7 +622,7 @@ hata:
         xAdet = 6
         Dim doc As iTextSharp.text.Document = New iTextSharp.text.Document(PageSize.A4, 20, 20, 98, 20)
         Dim writer As iTextSharp.text.pdf.PdfWriter = PdfWriter.GetInstance(doc, New FileStream(dosyaAdı.ToString(), FileMode.Create))
-        Dim bf As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Dim bf As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim font8 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 12, iTextSharp.text.Font.BOLD)
         Dim font6 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 9, iTextSharp.text.Font.BOLD)
         Dim font5 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 8, iTextSharp.text.Font.BOLD)

@@ -53,7 +53,7 @@ Partial Public Class Frm02CariKartlar
         pdfyazar = PdfWriter.GetInstance(pdfDoc, New FileStream(PdfDosyaİsmi, FileMode.OpenOrCreate))
         ' These font fields are set on each export from the Arial file at a fixed Windows path.
         ' IDENTITY_H with embedding lets Turkish characters render.
-        arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, True)
+        arial = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\arial.ttf", BaseFont.IDENTITY_H, True)
         font0 = New iTextSharp.text.Font(arial, 18, iTextSharp.text.Font.BOLD)
         font1 = New iTextSharp.text.Font(arial, 8, iTextSharp.text.Font.BOLD)
         font2 = New iTextSharp.text.Font(arial, 7, iTextSharp.text.Font.BOLD)
@@ -190,7 +190,7 @@ Partial Public Class Frm02CariKartlar
         Dim font3 As iTextSharp.text.Font
 
         ' The Tahoma base font is loaded again on each call, i.e. once per page.
-        Font = iTextSharp.text.pdf.BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", iTextSharp.text.pdf.BaseFont.IDENTITY_H, True)
+        Font = iTextSharp.text.pdf.BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", iTextSharp.text.pdf.BaseFont.IDENTITY_H, True)
         font1 = New iTextSharp.text.Font(Font, 14, iTextSharp.text.Font.BOLD)
         font2 = New iTextSharp.text.Font(Font, 9, iTextSharp.text.Font.BOLD)
         font3 = New iTextSharp.text.Font(Font, 7, iTextSharp.text.Font.BOLD)

@@ -481,7 +481,7 @@ Tekraraldi:
         pdfDoc = New Document(PageSize.A4.Rotate, 20, 20, 20, 20)
         pdfyazar = PdfWriter.GetInstance(pdfDoc, New System.IO.FileStream(pdfDosyaYeri, IO.FileMode.OpenOrCreate))
         ' FontFactory için Font nesneleri
-        arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        arial = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         font0 = New Font(arial, 18, Font.BOLD)
         font1 = New Font(arial, 8, Font.BOLD)
         font2 = New Font(arial, 7, Font.BOLD)
@@ -599,7 +599,7 @@ Tekraraldi:
     ''' then a "Sayfa n / total" line in the bottom-right corner.
     ''' </summary>
     Private Sub PDF_üst_baslik(ByVal xSayfaSayısı As Integer)
-        Dim arialp As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Dim arialp As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim font0 As Font = New Font(arialp, 14, Font.BOLD)
         Dim font1 As Font = New Font(arialp, 9, Font.BOLD)
         Dim font2 As Font = New Font(arialp, 7, Font.BOLD)
@@ -779,7 +779,7 @@ Tekrar:
         pdfDoc = New Document(PageSize.A4.Rotate, 20, 20, 95, 20)
 
         pdfyazar = PdfWriter.GetInstance(pdfDoc, New System.IO.FileStream(pdfDosyaYeri.ToString, IO.FileMode.Create))
-        Dim arialp As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Dim arialp As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim font0 As Font = New Font(arialp, 12, Font.BOLD)
         Dim font1 As Font = New Font(arialp, 9, Font.BOLD)
         Dim font2 As Font = New Font(arialp, 8, Font.BOLD)

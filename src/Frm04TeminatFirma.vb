@@ -628,7 +628,7 @@ Public Class Frm04TeminatFirma
         ' room for the title block and header row that are drawn above them on the final pages.
         Dim pdfDoc As New Document(PageSize.A4.Rotate, 20, 20, 115, 20)
         Dim PdfYaz As pdf.PdfWriter = PdfWriter.GetInstance(pdfDoc, New FileStream(pdfKayıt.ToString, FileMode.Create))
-        Dim bfTimes As pdf.BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Dim bfTimes As pdf.BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         ' ArialFont5, built on Tahoma at 7 points, is the only font used for body cells.
         Dim ArialFont0 As New Font(bfTimes, 12, Font.BOLD)
         Dim ArialFont1 As New Font(bfTimes, 9, Font.BOLD)
@@ -749,7 +749,7 @@ Hata:
         ' The name search above always picks a name that does not yet exist, so OpenOrCreate
         ' creates a new file here.
         pdfyazar = pdf.PdfWriter.GetInstance(pdfDoc, New FileStream(pdfKayıt, FileMode.OpenOrCreate))
-        arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        arial = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         font0 = New Font(arial, 18, Font.BOLD)
         font1 = New Font(arial, 8, Font.BOLD)
         font2 = New Font(arial, 7, Font.BOLD)
@@ -859,7 +859,7 @@ Hata:
     ''' text, so the PDF shows what the form shows at export time.
     ''' </summary>
     Private Sub PDF_üst_baslik(xSayfaSayısı As Integer)
-        Dim arialBase As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+        Dim arialBase As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim FontT As Font = New Font(arialBase, 14, Font.BOLD)
         Dim FontK As Font = New Font(arialBase, 8, Font.BOLD)
         Dim FontS As Font = New Font(arialBase, 7, Font.BOLD)

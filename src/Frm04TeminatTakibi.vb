@@ -657,7 +657,7 @@ H0:
         Dim pdfDoc As Document = New Document(iTextSharp.text.PageSize.A4, 20.0F, 20.0F, 98.0F, 20.0F)
         Dim pdfyazar As PdfWriter = PdfWriter.GetInstance(pdfDoc, New FileStream(KayıtTamAdı.ToString, FileMode.Create))
 
-        Dim arial As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, True)
+        Dim arial As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
 
         Dim pFont0 As Font = New iTextSharp.text.Font(arial, 12, iTextSharp.text.Font.BOLD)
         Dim Font01 As Font = New iTextSharp.text.Font(arial, 9, iTextSharp.text.Font.BOLD)
@@ -930,7 +930,7 @@ H0:
         Dim pdfDoc As Document = New Document(iTextSharp.text.PageSize.A4, 20.0F, 20.0F, 98.0F, 20.0F)
         Dim pdfyazar As PdfWriter = PdfWriter.GetInstance(pdfDoc, New FileStream(KayıtTamAdı.ToString, FileMode.Create))
 
-        Dim arial As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, True)
+        Dim arial As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
         Dim pFont0 As Font = New iTextSharp.text.Font(arial, 12, iTextSharp.text.Font.BOLD)
         Dim Font01 As Font = New iTextSharp.text.Font(arial, 9, iTextSharp.text.Font.BOLD)
         Dim pFont1 As Font = New iTextSharp.text.Font(arial, 8, iTextSharp.text.Font.BOLD)
@@ -1021,7 +1021,7 @@ H0:
         ' pdfDoc and pdfyazar.
         pdfDoc = New Document(iTextSharp.text.PageSize.A4, 20.0F, 20.0F, 20.0F, 20.0F)
         pdfyazar = PdfWriter.GetInstance(pdfDoc, New FileStream(KayıtTamAdı0, FileMode.OpenOrCreate))
-        arial = iTextSharp.text.pdf.BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, True)
+        arial = iTextSharp.text.pdf.BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\arial.ttf", BaseFont.IDENTITY_H, True)
         font0 = New iTextSharp.text.Font(arial, 18, iTextSharp.text.Font.BOLD)
         font1 = New iTextSharp.text.Font(arial, 8, iTextSharp.text.Font.BOLD)
         font2 = New iTextSharp.text.Font(arial, 7, iTextSharp.text.Font.BOLD)
@@ -1137,7 +1137,7 @@ H0:
     ''' writes "Sayfa n / total" near the bottom-right corner.
     ''' </summary>
     Private Sub PDF_üst_baslik(xSayfaSayısı As Integer, xRaporSecimi As String)
-        Dim arial As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, True)
+        Dim arial As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
         Dim pFont0 As Font = New iTextSharp.text.Font(arial, 14, iTextSharp.text.Font.BOLD)
         Dim Font01 As Font = New iTextSharp.text.Font(arial, 9, iTextSharp.text.Font.BOLD)
         Dim pFont2 As Font = New iTextSharp.text.Font(arial, 7, iTextSharp.text.Font.BOLD)
