@@ -1,0 +1,48 @@
+''' <summary>The start window, backup and restore.</summary>
+Public Class BaşlangıçTestleri
+
+    <Fact>
+    Sub AnaFrm_veritabanını_açar_tabloları_kurar_ve_menüden_modülleri_açar()
+        If conn IsNot Nothing Then BaglantıKapat()
+        IO.File.WriteAllBytes(Yol("datacari.mdb"), New Byte() {})
+        Dim ana As New AnaFrm
+        ana.Show()
+        Assert.Equal({"CariKartlar", "Teminatlar", "firma", "kurum", "ödemeler"},
+                     Satırlar("select name from sqlite_master where type='table' order by name").Select(Function(s) s(0)))
+        Assert.Equal(14, Satırlar("pragma table_info(ödemeler)").Count)
+        Assert.Contains("DVorani", Satırlar("pragma table_info(kurum)").Select(Function(s) s(1)))
+        For Each menü In {ana.MenuFirmalar, ana.MenuYedekle, ana.MenuGeriYükle}
+            menü.PerformClick()
+        Next
+        Dim açık = Application.OpenForms.Cast(Of Form).ToList()
+        Assert.Contains(açık, Function(f) TypeOf f Is Frm01Firmalar)
+        Assert.Contains(açık, Function(f) TypeOf f Is Frm11Yedekleme)
+        Assert.Contains(açık, Function(f) TypeOf f Is Frm11GeriYükleme)
+        For Each f In açık
+            f.Close()
+        Next
+        Assert.Null(conn)
+    End Sub
+
+    <Fact>
+    Sub Yedek_veritabanını_kopyalar_geri_yükleme_yerine_koyar()
+        TazeVeritabanı()
+        FirmaEkle("F1", "Yedekli", "ALICI")
+        Dim yedek = Yol("yedek.ctk")
+        IO.File.Delete(yedek)
+        Dim frm As New Frm11Yedekleme
+        frm.Show()
+        Cevapla(Sub() frm.BtnYedekle.PerformClick(), dosya:=yedek)
+        Assert.Equal("Yedekli", Satırlar("select adi from firma", "yedek.ctk").Single()(0))
+        frm.Close()
+        Sql("delete from firma")
+        Dim geri As New Frm11GeriYükleme
+        geri.Show()
+        Cevapla(Sub() geri.BtnYedekle.PerformClick(), dosya:=yedek)
+        Assert.Equal("Veritabanı geri yükleme işlemi tamamlandı.", Mesajlar.Last())
+        Dim rs As New ADODB.Recordset
+        rs.Open("select * from firma", conn)
+        Assert.Equal("Yedekli", rs.Fields("adi").Value)
+        geri.Close()
+    End Sub
+End Class

@@ -1,0 +1,99 @@
+Imports System.Reflection
+Imports Mono.Data.Sqlite
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Test helpers: a fresh copy of the shipped database for each test, direct SQL for setting data up
+''' and reading it back, and answers to the program's modal message boxes and file dialogs.
+''' </summary>
+Public Module Yardımcı
+    ''' <summary>The texts of the message boxes answered by Cevapla, in order.</summary>
+    Public ReadOnly Mesajlar As New List(Of String)
+
+    Public Function Yol(ByVal ad As String) As String
+        Return IO.Path.Combine(Application.StartupPath, ad)
+    End Function
+
+    ''' <summary>Puts a fresh copy of the shipped database in place and opens the program's connection on it.</summary>
+    Public Sub TazeVeritabanı()
+        If conn IsNot Nothing Then BaglantıKapat()
+        IO.File.Copy(Yol("bos.mdb"), Yol("datacari.mdb"), True)
+        BaglantıAc()
+    End Sub
+
+    Public Sub Sql(ByVal komut As String, ParamArray değerler() As Object)
+        Using b As New SqliteConnection("Data Source=" & Yol("datacari.mdb")), k As New SqliteCommand(komut, b)
+            b.Open()
+            For Each d In değerler
+                k.Parameters.Add(New SqliteParameter With {.Value = d})
+            Next
+            k.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>The rows of a query as lists of text, NULL as Nothing.</summary>
+    Public Function Satırlar(ByVal sorgu As String, Optional ByVal dosya As String = "datacari.mdb") As List(Of String())
+        Dim liste As New List(Of String())
+        Using b As New SqliteConnection("Data Source=" & Yol(dosya)), k As New SqliteCommand(sorgu, b)
+            b.Open()
+            Using r = k.ExecuteReader()
+                While r.Read()
+                    Dim s(r.FieldCount - 1) As String
+                    For i = 0 To r.FieldCount - 1
+                        s(i) = If(r.IsDBNull(i), Nothing, r.GetValue(i).ToString())
+                    Next
+                    liste.Add(s)
+                End While
+            End Using
+        End Using
+        Return liste
+    End Function
+
+    Public Sub FirmaEkle(ByVal kodu As String, ByVal adi As String, ByVal durumu As String)
+        Sql("insert into firma (kodu, adi, durumu) values (?, ?, ?)", kodu, adi, durumu)
+    End Sub
+
+    ''' <summary>
+    ''' Runs iş while a timer answers each modal dialog it opens: a message box with the button
+    ''' whose text is yanıt (its first button when yanıt is Nothing), a file dialog with the path dosya.
+    ''' </summary>
+    Public Sub Cevapla(ByVal iş As Action, Optional ByVal yanıt As String = Nothing, Optional ByVal dosya As String = Nothing)
+        Dim zamanlayıcı As New Timer With {.Interval = 50}
+        AddHandler zamanlayıcı.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    Dim düğmeler = f.Controls.OfType(Of Button)().ToList()
+                    If f.GetType().Name = "MessageBoxForm" Then
+                        Dim metin = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                        Mesajlar.Add(CStr(metin))
+                        Dim düğme = If(düğmeler.FirstOrDefault(Function(d) d.Text = yanıt), düğmeler.First())
+                        düğme.PerformClick()
+                    ElseIf f.GetType().Name = "DialogForm" AndAlso f.Visible Then
+                        If dosya Is Nothing Then
+                            düğmeler.First(Function(d) d.Text = "Cancel").PerformClick()
+                        Else
+                            f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = dosya
+                            düğmeler.First(Function(d) d.Text = "Save" OrElse d.Text = "Open").PerformClick()
+                        End If
+                    End If
+                Next
+            End Sub
+        Mesajlar.Clear()
+        zamanlayıcı.Start()
+        Try
+            iş()
+        Finally
+            zamanlayıcı.Stop()
+            zamanlayıcı.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>The text of a PDF file, read by pdftotext.</summary>
+    Public Function PdfMetni(ByVal dosya As String) As String
+        Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & dosya & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim metin = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return metin
+    End Function
+End Module
