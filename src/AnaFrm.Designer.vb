@@ -21,6 +21,7 @@ Partial Class AnaFrm
     Private Sub InitializeComponent()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.MenuFirmalar = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuCariKartlar = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuYedekle = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuGeriYükle = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuStrip1.SuspendLayout()
@@ -28,7 +29,7 @@ Partial Class AnaFrm
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuFirmalar, Me.MenuYedekle, Me.MenuGeriYükle})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuFirmalar, Me.MenuCariKartlar, Me.MenuYedekle, Me.MenuGeriYükle})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(800, 24)
@@ -38,6 +39,11 @@ Partial Class AnaFrm
         '
         Me.MenuFirmalar.Name = "MenuFirmalar"
         Me.MenuFirmalar.Text = "FİRMALAR"
+        '
+        'MenuCariKartlar
+        '
+        Me.MenuCariKartlar.Name = "MenuCariKartlar"
+        Me.MenuCariKartlar.Text = "CARİ KARTLAR"
         '
         'MenuYedekle
         '
@@ -68,6 +74,7 @@ Partial Class AnaFrm
 
     Friend WithEvents MenuStrip1 As MenuStrip
     Friend WithEvents MenuFirmalar As ToolStripMenuItem
+    Friend WithEvents MenuCariKartlar As ToolStripMenuItem
     Friend WithEvents MenuYedekle As ToolStripMenuItem
     Friend WithEvents MenuGeriYükle As ToolStripMenuItem
 End Class

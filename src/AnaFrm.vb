@@ -17,6 +17,10 @@ Public Class AnaFrm
         Frm01Firmalar.Show()
     End Sub
 
+    Private Sub MenuCariKartlar_Click(sender As Object, e As EventArgs) Handles MenuCariKartlar.Click
+        Frm02CariKartlar.Show()
+    End Sub
+
     Private Sub MenuYedekle_Click(sender As Object, e As EventArgs) Handles MenuYedekle.Click
         Frm11Yedekleme.Show()
     End Sub

@@ -151,8 +151,8 @@ Partial Public Class Frm02CariKartlar
                 Case "2"
                     For i As Integer = 0 To .Rows.Count - 1
                         For col As Integer = 0 To .ColumnCount - 1
-                            ' Selection "2" passes as soon as any row has column 5 ticked.
-                            If .Rows(i).Cells(5).Value & "" = True Then
+                            ' Selection "2" passes as soon as any row has column 6 ticked.
+                            If .Rows(i).Cells(6).Value & "" = True Then
                                 Durum = True
                             End If
                         Next
@@ -160,17 +160,17 @@ Partial Public Class Frm02CariKartlar
                 Case "3"
 
                     For i As Integer = 0 To .Rows.Count - 1
-                        ' Selection "3" passes as soon as any row has column 6 ticked.
-                        If .Rows(i).Cells(6).Value & "" = True Then
+                        ' Selection "3" passes as soon as any row has column 7 ticked.
+                        If .Rows(i).Cells(7).Value & "" = True Then
                             Durum = True
                         End If
                     Next
                 Case "4"
                     For i As Integer = 0 To .Rows.Count - 1
                         ' Selection "4" needs both boxes ticked on the same row. For example, one
-                        ' row with only column 5 ticked and another with only column 6 ticked
+                        ' row with only column 6 ticked and another with only column 7 ticked
                         ' still returns False.
-                        If .Rows(i).Cells(5).Value & "" = True And .Rows(i).Cells(6).Value & "" = True Then
+                        If .Rows(i).Cells(6).Value & "" = True And .Rows(i).Cells(7).Value & "" = True Then
                             Durum = True
                         End If
                     Next

@@ -56,10 +56,12 @@ Public Module Yardımcı
 
     ''' <summary>
     ''' Runs iş while a timer answers each modal dialog it opens: a message box with the button
-    ''' whose text is yanıt (its first button when yanıt is Nothing), a file dialog with the path dosya.
+    ''' whose text is yanıt (its first button when yanıt is Nothing), a file dialog with the path dosya,
+    ''' and any other modal form once with diyalog.
     ''' </summary>
-    Public Sub Cevapla(ByVal iş As Action, Optional ByVal yanıt As String = Nothing, Optional ByVal dosya As String = Nothing)
+    Public Sub Cevapla(ByVal iş As Action, Optional ByVal yanıt As String = Nothing, Optional ByVal dosya As String = Nothing, Optional ByVal diyalog As Action(Of Form) = Nothing)
         Dim zamanlayıcı As New Timer With {.Interval = 50}
+        Dim görülen As New HashSet(Of Form)
         AddHandler zamanlayıcı.Tick,
             Sub()
                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
@@ -76,6 +78,8 @@ Public Module Yardımcı
                             f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = dosya
                             düğmeler.First(Function(d) d.Text = "Save" OrElse d.Text = "Open").PerformClick()
                         End If
+                    ElseIf f.Modal AndAlso f.Visible AndAlso diyalog IsNot Nothing AndAlso görülen.Add(f) Then
+                        f.BeginInvoke(Sub() diyalog(f))
                     End If
                 Next
             End Sub
@@ -87,6 +91,17 @@ Public Module Yardımcı
             zamanlayıcı.Stop()
             zamanlayıcı.Dispose()
         End Try
+    End Sub
+
+    ''' <summary>Raises a grid's CellClick for a cell, as a mouse click on it does.</summary>
+    Public Sub HücreTıkla(ByVal grid As DataGridView, ByVal sütun As Integer, ByVal satır As Integer)
+        grid.CurrentCell = grid.Rows(satır).Cells(sütun)
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(sütun, satır)})
+    End Sub
+
+    Public Sub CariEkle(ByVal carikod As String, ByVal firmakod As String, ByVal firmaadı As String, ByVal borç As String, ByVal alacak As String, Optional ByVal faturatarihi As String = "01.01.2026")
+        Sql("insert into CariKartlar (carikod, firmakod, firmaadı, islemtürü, islemtarihi, faturatarihi, borçtutarı, alacaktutarı, ödenmedurumu, ödemekodu) values (?, ?, ?, ?, ?, ?, ?, ?, '', '')",
+            carikod, firmakod, firmaadı, If(borç <> "", "BORÇ", "ALACAK"), faturatarihi, faturatarihi, borç, alacak)
     End Sub
 
     ''' <summary>The text of a PDF file, read by pdftotext.</summary>
