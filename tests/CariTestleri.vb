@@ -33,6 +33,13 @@ Public Class CariTestleri
             Assert.False(.Rows(0).Visible)
             Assert.True(.Rows(1).Visible)
         End With
+        Dim kart As String = Nothing
+        frm.GridSatıcılar.CurrentCell = frm.GridSatıcılar.Rows(1).Cells(1)
+        Cevapla(Sub() frm.BtnDüzenle.PerformClick(), diyalog:=Sub(f)
+                                                                    kart = CType(f, Frm02CariKart0).CBoxFirma.Text
+                                                                    f.Close()
+                                                                End Sub)
+        Assert.Equal("S2-Beta", kart)
         frm.TabControlDurum.SelectedIndex = 1
         Assert.Equal("Gama", frm.GridAlıcılar.Rows.Cast(Of DataGridViewRow).Single().Cells(2).Value)
         Assert.Equal("BORÇ: 70,00", frm.Chart4.Legends(0).Title)

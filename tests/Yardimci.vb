@@ -93,6 +93,14 @@ Public Module Yardımcı
         End Try
     End Sub
 
+    ''' <summary>Runs a report that writes its PDF and then opens it; Mono refuses the opening with "Access denied".</summary>
+    Public Sub PdfYaz(ByVal iş As Action)
+        Try
+            iş()
+        Catch ex As ComponentModel.Win32Exception
+        End Try
+    End Sub
+
     ''' <summary>Raises a grid's CellClick for a cell, as a mouse click on it does.</summary>
     Public Sub HücreTıkla(ByVal grid As DataGridView, ByVal sütun As Integer, ByVal satır As Integer)
         grid.CurrentCell = grid.Rows(satır).Cells(sütun)
