@@ -22,6 +22,8 @@ Partial Class AnaFrm
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.MenuFirmalar = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuCariKartlar = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuÖdemeKartı = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuTeminatTakibi = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuYedekle = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuGeriYükle = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuStrip1.SuspendLayout()
@@ -29,7 +31,7 @@ Partial Class AnaFrm
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuFirmalar, Me.MenuCariKartlar, Me.MenuYedekle, Me.MenuGeriYükle})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuFirmalar, Me.MenuCariKartlar, Me.MenuÖdemeKartı, Me.MenuTeminatTakibi, Me.MenuYedekle, Me.MenuGeriYükle})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(800, 24)
@@ -44,6 +46,16 @@ Partial Class AnaFrm
         '
         Me.MenuCariKartlar.Name = "MenuCariKartlar"
         Me.MenuCariKartlar.Text = "CARİ KARTLAR"
+        '
+        'MenuÖdemeKartı
+        '
+        Me.MenuÖdemeKartı.Name = "MenuÖdemeKartı"
+        Me.MenuÖdemeKartı.Text = "ÖDEME KARTI"
+        '
+        'MenuTeminatTakibi
+        '
+        Me.MenuTeminatTakibi.Name = "MenuTeminatTakibi"
+        Me.MenuTeminatTakibi.Text = "TEMİNAT TAKİBİ"
         '
         'MenuYedekle
         '
@@ -75,6 +87,8 @@ Partial Class AnaFrm
     Friend WithEvents MenuStrip1 As MenuStrip
     Friend WithEvents MenuFirmalar As ToolStripMenuItem
     Friend WithEvents MenuCariKartlar As ToolStripMenuItem
+    Friend WithEvents MenuÖdemeKartı As ToolStripMenuItem
+    Friend WithEvents MenuTeminatTakibi As ToolStripMenuItem
     Friend WithEvents MenuYedekle As ToolStripMenuItem
     Friend WithEvents MenuGeriYükle As ToolStripMenuItem
 End Class

@@ -21,6 +21,14 @@ Public Class AnaFrm
         Frm02CariKartlar.Show()
     End Sub
 
+    Private Sub MenuÖdemeKartı_Click(sender As Object, e As EventArgs) Handles MenuÖdemeKartı.Click
+        Frm03ÖdemeKarti.Show()
+    End Sub
+
+    Private Sub MenuTeminatTakibi_Click(sender As Object, e As EventArgs) Handles MenuTeminatTakibi.Click
+        Frm04TeminatTakibi.Show()
+    End Sub
+
     Private Sub MenuYedekle_Click(sender As Object, e As EventArgs) Handles MenuYedekle.Click
         Frm11Yedekleme.Show()
     End Sub

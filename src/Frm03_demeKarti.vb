@@ -454,7 +454,7 @@ Tekraraldi:
         Dim üst As PdfContentByte = Nothing
         Dim sayfa As PdfImportedPage = Nothing
         Dim rotate As Integer = 0
-        Dim yazıfont2 As Font = FontFactory.GetFont("Helvetica", 12, Font.BOLD, BaseColor.BLUE)
+        Dim yazıfont2 As Font = FontFactory.GetFont("Helvetica", 12, iTextSharp.text.Font.BOLD, BaseColor.BLUE)
 
         Dim dosyaismi = "ödeme_kartı-"
 
@@ -482,11 +482,11 @@ Tekraraldi:
         pdfyazar = PdfWriter.GetInstance(pdfDoc, New System.IO.FileStream(pdfDosyaYeri, IO.FileMode.OpenOrCreate))
         ' FontFactory için Font nesneleri
         arial = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
-        font0 = New Font(arial, 18, Font.BOLD)
-        font1 = New Font(arial, 8, Font.BOLD)
-        font2 = New Font(arial, 7, Font.BOLD)
-        font3 = New Font(arial, 7, Font.NORMAL)
-        font4 = New Font(arial, 6, Font.NORMAL)
+        font0 = New Font(arial, 18, iTextSharp.text.Font.BOLD)
+        font1 = New Font(arial, 8, iTextSharp.text.Font.BOLD)
+        font2 = New Font(arial, 7, iTextSharp.text.Font.BOLD)
+        font3 = New Font(arial, 7, iTextSharp.text.Font.NORMAL)
+        font4 = New Font(arial, 6, iTextSharp.text.Font.NORMAL)
         With pdfDoc
             .AddCreationDate()
             .AddProducer()
@@ -600,9 +600,9 @@ Tekraraldi:
     ''' </summary>
     Private Sub PDF_üst_baslik(ByVal xSayfaSayısı As Integer)
         Dim arialp As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
-        Dim font0 As Font = New Font(arialp, 14, Font.BOLD)
-        Dim font1 As Font = New Font(arialp, 9, Font.BOLD)
-        Dim font2 As Font = New Font(arialp, 7, Font.BOLD)
+        Dim font0 As Font = New Font(arialp, 14, iTextSharp.text.Font.BOLD)
+        Dim font1 As Font = New Font(arialp, 9, iTextSharp.text.Font.BOLD)
+        Dim font2 As Font = New Font(arialp, 7, iTextSharp.text.Font.BOLD)
         Dim sabityükseklik As Integer = 21
 
         Dim Arkaplan As BaseColor = New BaseColor(Color.Yellow)
@@ -780,14 +780,14 @@ Tekrar:
 
         pdfyazar = PdfWriter.GetInstance(pdfDoc, New System.IO.FileStream(pdfDosyaYeri.ToString, IO.FileMode.Create))
         Dim arialp As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
-        Dim font0 As Font = New Font(arialp, 12, Font.BOLD)
-        Dim font1 As Font = New Font(arialp, 9, Font.BOLD)
-        Dim font2 As Font = New Font(arialp, 8, Font.BOLD)
-        Dim font3 As Font = New Font(arialp, 7, Font.BOLD)
-        Dim font5 As Font = New Font(arialp, 8, Font.NORMAL)
-        Dim font5D As Font = New Font(arialp, 7, Font.NORMAL)
-        Dim font5Y As Font = New Font(arialp, 7, Font.ITALIC)
-        Dim font6 As Font = New Font(arialp, 6, Font.NORMAL)
+        Dim font0 As Font = New Font(arialp, 12, iTextSharp.text.Font.BOLD)
+        Dim font1 As Font = New Font(arialp, 9, iTextSharp.text.Font.BOLD)
+        Dim font2 As Font = New Font(arialp, 8, iTextSharp.text.Font.BOLD)
+        Dim font3 As Font = New Font(arialp, 7, iTextSharp.text.Font.BOLD)
+        Dim font5 As Font = New Font(arialp, 8, iTextSharp.text.Font.NORMAL)
+        Dim font5D As Font = New Font(arialp, 7, iTextSharp.text.Font.NORMAL)
+        Dim font5Y As Font = New Font(arialp, 7, iTextSharp.text.Font.ITALIC)
+        Dim font6 As Font = New Font(arialp, 6, iTextSharp.text.Font.NORMAL)
 
         If Not pdfDoc.IsOpen Then
             pdfDoc.Open()

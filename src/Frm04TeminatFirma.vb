@@ -630,14 +630,14 @@ Public Class Frm04TeminatFirma
         Dim PdfYaz As pdf.PdfWriter = PdfWriter.GetInstance(pdfDoc, New FileStream(pdfKayıt.ToString, FileMode.Create))
         Dim bfTimes As pdf.BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         ' ArialFont5, built on Tahoma at 7 points, is the only font used for body cells.
-        Dim ArialFont0 As New Font(bfTimes, 12, Font.BOLD)
-        Dim ArialFont1 As New Font(bfTimes, 9, Font.BOLD)
-        Dim ArialFont2 As New Font(bfTimes, 8, Font.BOLD)
-        Dim ArialFont3 As New Font(bfTimes, 7, Font.BOLD)
-        Dim ArialFont4 As New Font(bfTimes, 8, Font.NORMAL)
-        Dim ArialFont5 As New Font(bfTimes, 7, Font.NORMAL)
-        Dim ArialFont6 As New Font(bfTimes, 7, Font.ITALIC)
-        Dim ArialFont7 As New Font(bfTimes, 6, Font.NORMAL)
+        Dim ArialFont0 As New Font(bfTimes, 12, iTextSharp.text.Font.BOLD)
+        Dim ArialFont1 As New Font(bfTimes, 9, iTextSharp.text.Font.BOLD)
+        Dim ArialFont2 As New Font(bfTimes, 8, iTextSharp.text.Font.BOLD)
+        Dim ArialFont3 As New Font(bfTimes, 7, iTextSharp.text.Font.BOLD)
+        Dim ArialFont4 As New Font(bfTimes, 8, iTextSharp.text.Font.NORMAL)
+        Dim ArialFont5 As New Font(bfTimes, 7, iTextSharp.text.Font.NORMAL)
+        Dim ArialFont6 As New Font(bfTimes, 7, iTextSharp.text.Font.ITALIC)
+        Dim ArialFont7 As New Font(bfTimes, 6, iTextSharp.text.Font.NORMAL)
         If pdfDoc.IsOpen() = False Then
             pdfDoc.Open()
         End If
@@ -860,9 +860,9 @@ Hata:
     ''' </summary>
     Private Sub PDF_üst_baslik(xSayfaSayısı As Integer)
         Dim arialBase As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
-        Dim FontT As Font = New Font(arialBase, 14, Font.BOLD)
-        Dim FontK As Font = New Font(arialBase, 8, Font.BOLD)
-        Dim FontS As Font = New Font(arialBase, 7, Font.BOLD)
+        Dim FontT As Font = New Font(arialBase, 14, iTextSharp.text.Font.BOLD)
+        Dim FontK As Font = New Font(arialBase, 8, iTextSharp.text.Font.BOLD)
+        Dim FontS As Font = New Font(arialBase, 7, iTextSharp.text.Font.BOLD)
         Dim ilkh As Integer = 20
         Dim renk As BaseColor = New BaseColor(Drawing.Color.LightGreen)
         Dim oMStream As New MemoryStream()

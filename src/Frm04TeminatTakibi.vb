@@ -1236,7 +1236,7 @@ H0:
     ''' calling the matching export. Cancel leaves the fields unchanged and does nothing.
     ''' </summary>
     Private Sub BtnYazdır_Click(sender As Object, e As EventArgs) Handles BtnYazdır.Click
-        Dim Frm As New Frm04TeminatTabloYazdır
+        Dim Frm As New Frm02CariAlisListeYazdır
         Dim Sonuç As DialogResult = Frm.ShowDialog()
         If Sonuç = Windows.Forms.DialogResult.OK Then
 

@@ -43,6 +43,55 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         DecreaseFont = 4
     End Enum
 
+    Public Enum LegendStyle
+        Column
+        Row
+        Table
+    End Enum
+
+    Public Enum LegendSeparatorStyle
+        None
+        Line
+        ThickLine
+    End Enum
+
+    Public Enum LightStyle
+        None
+        Simplistic
+        Realistic
+    End Enum
+
+    Public Enum MarkerStyle
+        None
+        Square
+        Circle
+        Diamond
+    End Enum
+
+    Public Enum BreakLineStyle
+        None
+        Straight
+        Wave
+        Ragged
+    End Enum
+
+    Public Class Grid
+        Public Enabled As Boolean = True
+    End Class
+
+    Public Class AxisScaleBreakStyle
+        Public BreakLineStyle As BreakLineStyle
+    End Class
+
+    Public Class AxisScaleView
+        Public Zoomable As Boolean = True
+    End Class
+
+    Public Class DataPointCustomProperties
+        Public CustomProperties As String
+        Public MarkerSize As Integer
+    End Class
+
     Public Class LabelStyle
         Public Format As String
         Public IsStaggered As Boolean
@@ -53,10 +102,16 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Interval As Double
         Public IntervalAutoMode As IntervalAutoMode
         Public LabelAutoFitStyle As LabelAutoFitStyles
+        Public IsLabelAutoFit, IsMarksNextToAxis, IsReversed, IsStartedFromZero As Boolean
+        Public LabelAutoFitMaxFontSize, LabelAutoFitMinFontSize As Integer
+        Public ReadOnly MajorGrid As New Grid
+        Public ReadOnly ScaleBreakStyle As New AxisScaleBreakStyle
+        Public ReadOnly ScaleView As New AxisScaleView
     End Class
 
     Public Class ChartArea3DStyle
         Public Enable3D As Boolean
+        Public LightStyle As LightStyle
     End Class
 
     Public Class ChartArea
@@ -65,6 +120,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public ReadOnly Area3DStyle As New ChartArea3DStyle
         Public ReadOnly AxisX As New Axis
         Public ReadOnly AxisY As New Axis
+        Public ReadOnly AxisX2 As New Axis
+        Public IsSameFontSizeForAllAxes As Boolean
     End Class
 
     Public Class Legend
@@ -74,6 +131,9 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public BackColor As Color
         Public Docking As Docking
         Public Enabled As Boolean = True
+        Public Alignment As StringAlignment
+        Public LegendStyle As LegendStyle
+        Public TitleSeparator As LegendSeparatorStyle
     End Class
 
     Public Class DataPoint
@@ -104,6 +164,10 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Font As Font
         Public ChartArea As String
         Public Legend As String
+        Public ReadOnly EmptyPointStyle As New DataPointCustomProperties
+        Public IsXValueIndexed As Boolean
+        Public MarkerStyle As MarkerStyle
+        Public ShadowOffset As Integer
     End Class
 
     ''' <summary>A collection whose items are reached by index or by name.</summary>

@@ -32,6 +32,10 @@ Namespace Microsoft.Office.Interop.Excel
         xlMaximized = -4137
     End Enum
 
+    Public Enum XlHAlign
+        xlHAlignCenter = -4108
+    End Enum
+
     Public Class Application
         Public ReadOnly Workbooks As Workbooks
         Public ReadOnly ActiveWindow As New Window
@@ -41,6 +45,10 @@ Namespace Microsoft.Office.Interop.Excel
         Public Sub New()
             Workbooks = New Workbooks(Me)
         End Sub
+
+        Public Function InchesToPoints(ByVal Inches As Double) As Double
+            Return Inches * 72
+        End Function
     End Class
 
     Public Class Window
@@ -187,6 +195,9 @@ Namespace Microsoft.Office.Interop.Excel
 
     Public Class Borders
         Public LineStyle As XlLineStyle
+    End Class
+
+    Public Class Border
     End Class
 
 End Namespace
