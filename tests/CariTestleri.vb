@@ -50,7 +50,7 @@ Public Class CariTestleri
     Sub Onay_kutuları_firma_başına_ve_toplu_kaydedilir()
         İkiSatıcıBirAlıcı()
         Dim frm = Açık()
-        HücreTıkla(frm.GridSatıcılar, 7, 1)
+        HücreOlayı(frm.GridSatıcılar, "OnCellClick", 7, 1)
         Assert.Equal({"S1|", "S2|EVET"}, Satırlar("select kodu, tkysonay from firma where durumu='SATICI' order by kodu").Select(Function(s) String.Join("|", s)))
         frm.CBoxBorcuYokturAlış.Checked = True
         Assert.Equal({"S1|EVET", "S2|EVET"}, Satırlar("select kodu, borcuyoktur from firma where durumu='SATICI' order by kodu").Select(Function(s) String.Join("|", s)))

@@ -101,10 +101,10 @@ Public Module Yardımcı
         End Try
     End Sub
 
-    ''' <summary>Raises a grid's CellClick for a cell, as a mouse click on it does.</summary>
-    Public Sub HücreTıkla(ByVal grid As DataGridView, ByVal sütun As Integer, ByVal satır As Integer)
+    ''' <summary>Makes a cell current and raises a grid's cell event for it (OnCellClick, OnCellEndEdit, ...), as the user's action does.</summary>
+    Public Sub HücreOlayı(ByVal grid As DataGridView, ByVal olay As String, ByVal sütun As Integer, ByVal satır As Integer)
         grid.CurrentCell = grid.Rows(satır).Cells(sütun)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(sütun, satır)})
+        GetType(DataGridView).GetMethod(olay, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(DataGridViewCellEventArgs)}, Nothing).Invoke(grid, {New DataGridViewCellEventArgs(sütun, satır)})
     End Sub
 
     Public Sub CariEkle(ByVal carikod As String, ByVal firmakod As String, ByVal firmaadı As String, ByVal borç As String, ByVal alacak As String, Optional ByVal faturatarihi As String = "01.01.2026")
