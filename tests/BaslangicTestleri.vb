@@ -11,12 +11,14 @@ Public Class BaşlangıçTestleri
                      Satırlar("select name from sqlite_master where type='table' order by name").Select(Function(s) s(0)))
         Assert.Equal(14, Satırlar("pragma table_info(ödemeler)").Count)
         Assert.Contains("DVorani", Satırlar("pragma table_info(kurum)").Select(Function(s) s(1)))
-        For Each menü In {ana.MenuFirmalar, ana.MenuCariKartlar, ana.MenuYedekle, ana.MenuGeriYükle}
+        For Each menü In {ana.MenuFirmalar, ana.MenuCariKartlar, ana.MenuÖdemeKartı, ana.MenuTeminatTakibi, ana.MenuYedekle, ana.MenuGeriYükle}
             menü.PerformClick()
         Next
         Dim açık = Application.OpenForms.Cast(Of Form).ToList()
         Assert.Contains(açık, Function(f) TypeOf f Is Frm01Firmalar)
         Assert.Contains(açık, Function(f) TypeOf f Is Frm02CariKartlar)
+        Assert.Contains(açık, Function(f) TypeOf f Is Frm03ÖdemeKarti)
+        Assert.Contains(açık, Function(f) TypeOf f Is Frm04TeminatTakibi)
         Assert.Contains(açık, Function(f) TypeOf f Is Frm11Yedekleme)
         Assert.Contains(açık, Function(f) TypeOf f Is Frm11GeriYükleme)
         For Each f In açık
