@@ -57,16 +57,13 @@ Namespace Microsoft.Office.Interop.Excel
 
     Public Class Workbooks
         Private ReadOnly uygulama As Application
-        Public ReadOnly Liste As New List(Of Workbook)
 
         Friend Sub New(ByVal uygulama As Application)
             Me.uygulama = uygulama
         End Sub
 
         Public Function Add(Optional ByVal Template As Object = Nothing) As Workbook
-            Dim kitap As New Workbook(uygulama)
-            Liste.Add(kitap)
-            Return kitap
+            Return New Workbook(uygulama)
         End Function
     End Class
 
