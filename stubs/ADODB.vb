@@ -165,7 +165,7 @@ Namespace ADODB
             Get
                 If TypeOf Index Is String Then
                     Dim ad As String = CStr(Index)
-                    Dim i As Integer = rs.Kolonlar.FindIndex(Function(k) String.Equals(k, ad, StringComparison.OrdinalIgnoreCase) OrElse k.ToUpperInvariant() = ad.ToUpperInvariant())
+                    Dim i As Integer = rs.Kolonlar.FindIndex(Function(k) k.ToUpperInvariant() = ad.ToUpperInvariant())
                     If i < 0 Then Throw New IndexOutOfRangeException("Item cannot be found in the collection corresponding to the requested name or ordinal: " & ad)
                     Return New Field(rs, i)
                 End If
@@ -203,8 +203,7 @@ Namespace ADODB
                 sql = Source
                 bağlantı = ActiveConnection
             End If
-            Kolonlar.Clear() : satırlar.Clear() : kimlikler.Clear() : Değişen.Clear()
-            konum = 0
+            Close()
             tablo = Nothing
             sql = bağlantı.Uyarla(sql)
             Dim m As Match = Regex.Match(sql, "^\s*select\s+\*\s+from\s+([\p{L}\p{N}_]+)", RegexOptions.IgnoreCase)
@@ -216,7 +215,7 @@ Namespace ADODB
                 For Each d As Object In değerler
                     k.Parameters.Add(New SqliteParameter With {.Value = If(d, DBNull.Value)})
                 Next
-                If Not Regex.IsMatch(sql, "^\s*(select|pragma)\b", RegexOptions.IgnoreCase) Then
+                If Not Regex.IsMatch(sql, "^\s*select\b", RegexOptions.IgnoreCase) Then
                     k.ExecuteNonQuery()
                     Return
                 End If
