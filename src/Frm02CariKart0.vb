@@ -607,7 +607,7 @@ Public Class Frm02CariKart0
         ' starts below it.
         pdfyazar = PdfWriter.GetInstance(pdfDoc, (New System.IO.FileStream(YeniDosyaAdi, System.IO.FileMode.OpenOrCreate)))
 
-        ' Arial is loaded from the fixed Windows font path with Identity-H encoding and embedding,
+        ' Arial is loaded from the system fonts folder with Identity-H encoding and embedding,
         ' so Turkish letters render in the PDF.
         arial = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         font0 = New iTextSharp.text.Font(arial, 18, iTextSharp.text.Font.BOLD)

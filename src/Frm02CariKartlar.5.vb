@@ -56,8 +56,8 @@ Partial Public Class Frm02CariKartlar
         ' into this file stream.
         Dim writer As iTextSharp.text.pdf.PdfWriter = PdfWriter.GetInstance(doc, New FileStream(dosyaAdı.ToString(), FileMode.Create))
         ' IDENTITY_H encoding with the font embedded lets Turkish letters such as İ, Ş and Ğ
-        ' render from the Tahoma file. The path is fixed, so CreateFont raises and the export ends
-        ' at hata if that file is absent.
+        ' render from the Tahoma file in the system fonts folder. CreateFont raises and the export
+        ' ends at hata if that file is absent.
         Dim bf As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim font8 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 12, iTextSharp.text.Font.BOLD)
         Dim font6 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 9, iTextSharp.text.Font.BOLD)

@@ -51,7 +51,7 @@ Partial Public Class Frm02CariKartlar
         ' locked width of 595 - 40 = 555 points.
         pdfDoc = New iTextSharp.text.Document(iTextSharp.text.PageSize.A4, 20, 20, 20, 20) '--- Yazıcı için 20,20,20,20
         pdfyazar = PdfWriter.GetInstance(pdfDoc, New FileStream(PdfDosyaİsmi, FileMode.OpenOrCreate))
-        ' These font fields are set on each export from the Arial file at a fixed Windows path.
+        ' These font fields are set on each export from the Arial file in the system fonts folder.
         ' IDENTITY_H with embedding lets Turkish characters render.
         arial = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\arial.ttf", BaseFont.IDENTITY_H, True)
         font0 = New iTextSharp.text.Font(arial, 18, iTextSharp.text.Font.BOLD)

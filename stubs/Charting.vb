@@ -1,7 +1,8 @@
 ' Stand-in for System.Windows.Forms.DataVisualization.Charting: Mono's chart control throws as soon as
 ' a ChartArea is added. A plain stand-in for the renderer with the members the program calls: it
 ' paints the first series' points as pie slices (Pie) or bars (other types) in their colours with their
-' labels, and SaveImage writes that picture as PNG or JPEG.
+' labels, and SaveImage writes that picture as PNG or JPEG. Like the control it stands in for, it
+' redraws when points are added or cleared, a series is added or a legend's title is set.
 Imports System.ComponentModel
 Imports System.Collections.ObjectModel
 Imports System.Drawing.Imaging
@@ -124,9 +125,28 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public IsSameFontSizeForAllAxes As Boolean
     End Class
 
+    ''' <summary>A part of a chart that redraws the chart holding it when it changes.</summary>
+    Public Class GrafikÖğesi
+        Friend Grafik As Chart
+
+        Friend Sub Yenile()
+            Grafik?.Invalidate()
+        End Sub
+    End Class
+
     Public Class Legend
+        Inherits GrafikÖğesi
+        Private başlık As String
         Public Name As String
-        Public Title As String
+        Public Property Title As String
+            Get
+                Return başlık
+            End Get
+            Set(ByVal value As String)
+                başlık = value
+                Yenile()
+            End Set
+        End Property
         Public TitleFont As Font
         Public BackColor As Color
         Public Docking As Docking
@@ -144,6 +164,17 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Class DataPointCollection
         Inherits Collection(Of DataPoint)
+        Friend Seri As Series
+
+        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As DataPoint)
+            MyBase.InsertItem(index, item)
+            Seri.Yenile()
+        End Sub
+
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            Seri.Yenile()
+        End Sub
 
         ''' <summary>Adds a point; a text Y value is read as a number of the current culture ("1.234,56" under tr-TR).</summary>
         Public Function AddXY(ByVal xValue As Object, ByVal yValue As Object) As Integer
@@ -153,6 +184,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Class
 
     Public Class Series
+        Inherits GrafikÖğesi
         Public Name As String
         Public ChartType As SeriesChartType = SeriesChartType.Column
         Public Color As Color = Color.Empty
@@ -168,11 +200,23 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public IsXValueIndexed As Boolean
         Public MarkerStyle As MarkerStyle
         Public ShadowOffset As Integer
+
+        Public Sub New()
+            Points.Seri = Me
+        End Sub
     End Class
 
-    ''' <summary>A collection whose items are reached by index or by name.</summary>
+    ''' <summary>A collection whose items are reached by index or by name; an item added to it redraws the chart that holds it.</summary>
     Public Class AdlıKoleksiyon(Of T)
         Inherits Collection(Of T)
+        Friend Grafik As Chart
+
+        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As T)
+            MyBase.InsertItem(index, item)
+            Dim öğe = TryCast(item, GrafikÖğesi)
+            If öğe IsNot Nothing Then öğe.Grafik = Grafik
+            Grafik?.Invalidate()
+        End Sub
 
         Default Public Overloads ReadOnly Property Item(ByVal name As String) As T
             Get
@@ -206,6 +250,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Sub New()
             DoubleBuffered = True
             BackColor = Color.White
+            Series.Grafik = Me
+            Legends.Grafik = Me
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

@@ -34,6 +34,8 @@ Public Class CariKartTestleri
     <Fact>
     Sub Yeni_kayıt_sıradaki_kodu_alır_ve_tutarı_sayı_olarak_saklar_düzenleme_yerine_yazar()
         Dim kart = KartAç()
+        Dim ekrandaki As Double() = Nothing
+        AddHandler kart.ChartCari.Invalidated, Sub() ekrandaki = kart.ChartCari.Series(0).Points.Select(Function(p) p.YValues(0)).ToArray()
         Cevapla(Sub() kart.BtnYeni.PerformClick(), diyalog:=Sub(f)
                                                                  Dim d As Frm02CariKartAlisDüzenle = f
                                                                  d.TxtBorçTutarı.Text = "1.234,56 TL"
@@ -41,6 +43,7 @@ Public Class CariKartTestleri
                                                              End Sub)
         Assert.Equal({"BORÇ", "1234,56"}, Satırlar("select islemtürü, borçtutarı from CariKartlar where carikod='CK00003'").Single())
         Assert.Equal(3, kart.GridCariKartlar.Rows.Count)
+        Assert.Equal({1334.56, 250.5}, ekrandaki)
         Seç(kart, "CK00001")
         Dim okunan As String = Nothing
         Cevapla(Sub() kart.BtnSec.PerformClick(), diyalog:=Sub(f)

@@ -132,9 +132,12 @@ Public Class TeminatTestleri
         Assert.Equal("400,00", okunan)
         Assert.Equal({"ALACAK", "450"}, Satırlar("select islemtürü, alacaktutarı from Teminatlar where teminatkod='TM00002'").Single())
         Seç(frm, "TM00001")
+        Dim ekrandaki As Double() = Nothing
+        AddHandler frm.ChartTeminat.Invalidated, Sub() ekrandaki = frm.ChartTeminat.Series(0).Points.Select(Function(p) p.YValues(0)).ToArray()
         Cevapla(Sub() frm.BtnSil.PerformClick(), "Yes")
         Assert.Empty(Satırlar("select * from Teminatlar where teminatkod='TM00001'"))
         Assert.Equal(2, frm.GridTeminatlar.Rows.Count)
+        Assert.Equal({2500.75, 450.0}, ekrandaki)
         frm.Close()
     End Sub
 
