@@ -38,6 +38,8 @@ Namespace ADODB
 
     Public Class Connection
         Friend Db As SqliteConnection
+        ''' <summary>Table and column names by their upper-case form; read again after a statement that may change the schema.</summary>
+        Friend Adlar As Dictionary(Of String, String)
 
         ''' <summary>Opens the file named after Data Source=; like Jet it fails when the file is missing. The password is not used.</summary>
         Public Sub Open(ByVal ConnectionString As String, Optional ByVal UserID As String = "", Optional ByVal Password As String = "", Optional ByVal Options As Integer = -1)
@@ -55,6 +57,7 @@ Namespace ADODB
             Db.Close()
             Db.Dispose()
             Db = Nothing
+            Adlar = Nothing
         End Sub
 
         Public Function Execute(ByVal CommandText As String) As Recordset
@@ -71,17 +74,19 @@ Namespace ADODB
 
         ''' <summary>Writes each table and column name in the SQL as the database spells it, as Jet matches them without regard to case.</summary>
         Friend Function Uyarla(ByVal sql As String) As String
-            Dim adlar As New Dictionary(Of String, String)
-            For Each tablo As String In Oku("select name from sqlite_master where type='table'", 0)
-                adlar(tablo.ToUpperInvariant()) = tablo
-                For Each kolon As String In Oku("pragma table_info(""" & tablo.Replace("""", """""") & """)", 1)
-                    adlar(kolon.ToUpperInvariant()) = kolon
+            If Adlar Is Nothing Then
+                Adlar = New Dictionary(Of String, String)
+                For Each tablo As String In Oku("select name from sqlite_master where type='table'", 0)
+                    Adlar(tablo.ToUpperInvariant()) = tablo
+                    For Each kolon As String In Oku("pragma table_info(""" & tablo.Replace("""", """""") & """)", 1)
+                        Adlar(kolon.ToUpperInvariant()) = kolon
+                    Next
                 Next
-            Next
+            End If
             Return Regex.Replace(sql, "'(?:[^']|'')*'|[\p{L}_][\p{L}\p{N}_]*",
                 Function(t As Match)
                     Dim ad As String = Nothing
-                    If t.Value.StartsWith("'") OrElse Not adlar.TryGetValue(t.Value.ToUpperInvariant(), ad) Then Return t.Value
+                    If t.Value.StartsWith("'") OrElse Not Adlar.TryGetValue(t.Value.ToUpperInvariant(), ad) Then Return t.Value
                     Return ad
                 End Function)
         End Function
@@ -217,6 +222,7 @@ Namespace ADODB
                 Next
                 If Not Regex.IsMatch(sql, "^\s*select\b", RegexOptions.IgnoreCase) Then
                     k.ExecuteNonQuery()
+                    bağlantı.Adlar = Nothing
                     Return
                 End If
                 Using r As SqliteDataReader = k.ExecuteReader()
