@@ -12,12 +12,6 @@ Public Class CariKartTestleri
         Return kart
     End Function
 
-    Private Sub Seç(ByVal kart As Frm02CariKart0, ByVal carikod As String)
-        With kart.GridCariKartlar
-            .CurrentCell = .Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(1).Value = carikod).Cells(1)
-        End With
-    End Sub
-
     <Fact>
     Sub Kart_kayıtları_yürüyen_bakiye_toplamlar_ve_grafik()
         Dim kart = KartAç()
@@ -34,8 +28,7 @@ Public Class CariKartTestleri
     <Fact>
     Sub Yeni_kayıt_sıradaki_kodu_alır_ve_tutarı_sayı_olarak_saklar_düzenleme_yerine_yazar()
         Dim kart = KartAç()
-        Dim ekrandaki As Double() = Nothing
-        AddHandler kart.ChartCari.Invalidated, Sub() ekrandaki = kart.ChartCari.Series(0).Points.Select(Function(p) p.YValues(0)).ToArray()
+        Dim ekrandaki = Grafikİzle(kart.ChartCari)
         Cevapla(Sub() kart.BtnYeni.PerformClick(), diyalog:=Sub(f)
                                                                  Dim d As Frm02CariKartAlisDüzenle = f
                                                                  d.TxtBorçTutarı.Text = "1.234,56 TL"
@@ -43,8 +36,8 @@ Public Class CariKartTestleri
                                                              End Sub)
         Assert.Equal({"BORÇ", "1234,56"}, Satırlar("select islemtürü, borçtutarı from CariKartlar where carikod='CK00003'").Single())
         Assert.Equal(3, kart.GridCariKartlar.Rows.Count)
-        Assert.Equal({1334.56, 250.5}, ekrandaki)
-        Seç(kart, "CK00001")
+        Assert.Equal({1334.56, 250.5}, ekrandaki())
+        Seç(kart.GridCariKartlar, "CK00001")
         Dim okunan As String = Nothing
         Cevapla(Sub() kart.BtnSec.PerformClick(), diyalog:=Sub(f)
                                                                  Dim d As Frm02CariKartAlisDüzenle = f
@@ -61,7 +54,7 @@ Public Class CariKartTestleri
     <Fact>
     Sub Kayıt_onaylanınca_silinir()
         Dim kart = KartAç()
-        Seç(kart, "CK00002")
+        Seç(kart.GridCariKartlar, "CK00002")
         Cevapla(Sub() kart.BtnSil.PerformClick(), "Yes")
         Assert.Equal("CK00001", Satırlar("select carikod from CariKartlar").Single()(0))
         Assert.Equal(1, kart.GridCariKartlar.Rows.Count)
@@ -92,20 +85,15 @@ Public Class CariKartTestleri
     <Fact>
     Sub Ödeme_kartına_gönderilen_kayıt_işaretlenir_ve_ikinci_kez_reddedilir()
         Dim kart = KartAç()
-        Dim tarih = Sub(f As Form)
-                        Dim d As Frm02ÖdemeKartınaGönder = f
-                        d.DTödemeTarihi.Value = New Date(2026, 3, 15)
-                        d.Button1.PerformClick()
-                    End Sub
-        Seç(kart, "CK00001")
-        Cevapla(Sub() kart.BORÇToolStripMenuItem.PerformClick(), diyalog:=tarih)
-        Seç(kart, "CK00002")
-        Cevapla(Sub() kart.ALACAKToolStripMenuItem.PerformClick(), diyalog:=tarih)
+        Seç(kart.GridCariKartlar, "CK00001")
+        Cevapla(Sub() kart.BORÇToolStripMenuItem.PerformClick(), diyalog:=AddressOf ÖdemeTarihiGir)
+        Seç(kart.GridCariKartlar, "CK00002")
+        Cevapla(Sub() kart.ALACAKToolStripMenuItem.PerformClick(), diyalog:=AddressOf ÖdemeTarihiGir)
         Assert.Equal({"ÖDM00001|15.03.2026|S1|Alfa|TR01|123|100,00", "ÖDM00002|15.03.2026|S1|Alfa|TR01|123|250,50"},
                      Satırlar("select ödemekodu, ödemetarihi, firmakod, firmaadı, firmaiban, firmavergino, kdvdahiltutar from ödemeler order by ödemekodu").Select(Function(s) String.Join("|", s)))
         Assert.Equal({"ÖDENDİ-15.03.2026", "ÖDM00001"}, Satırlar("select ödenmedurumu, ödemekodu from CariKartlar where carikod='CK00001'").Single())
-        Seç(kart, "CK00001")
-        Cevapla(Sub() kart.BAKİYEToolStripMenuItem.PerformClick(), diyalog:=tarih)
+        Seç(kart.GridCariKartlar, "CK00001")
+        Cevapla(Sub() kart.BAKİYEToolStripMenuItem.PerformClick(), diyalog:=AddressOf ÖdemeTarihiGir)
         Assert.Equal({"Seçili kart daha önce ÖDEME KARTINA aktarılmış."}, Mesajlar)
         Assert.Equal(2, Satırlar("select * from ödemeler").Count)
         kart.Close()

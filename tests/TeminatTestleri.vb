@@ -92,12 +92,6 @@ Public Class TeminatTestleri
         Return frm
     End Function
 
-    Private Sub Seç(ByVal frm As Frm04TeminatFirma, ByVal kod As String)
-        With frm.GridTeminatlar
-            .CurrentCell = .Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(1).Value = kod).Cells(1)
-        End With
-    End Sub
-
     <Fact>
     Sub Firma_teminatları_yürüyen_bakiye_toplamlar_ve_grafik()
         Dim frm = FirmaAç()
@@ -121,7 +115,7 @@ Public Class TeminatTestleri
                                                             End Sub)
         Assert.Equal({"TM00005", "S1", "Alfa", "BORÇ", "2500,75"}, Satırlar("select teminatkod, firmakod, firmaadı, islemtürü, borçtutarı from Teminatlar where ihaleno='İ-9'").Single())
         Assert.Equal(3, frm.GridTeminatlar.Rows.Count)
-        Seç(frm, "TM00002")
+        Seç(frm.GridTeminatlar, "TM00002")
         Dim okunan As String = Nothing
         Cevapla(Sub() frm.BtnSec.PerformClick(), diyalog:=Sub(f)
                                                                Dim d As Frm04TeminatDüzenle = f
@@ -131,13 +125,12 @@ Public Class TeminatTestleri
                                                            End Sub)
         Assert.Equal("400,00", okunan)
         Assert.Equal({"ALACAK", "450"}, Satırlar("select islemtürü, alacaktutarı from Teminatlar where teminatkod='TM00002'").Single())
-        Seç(frm, "TM00001")
-        Dim ekrandaki As Double() = Nothing
-        AddHandler frm.ChartTeminat.Invalidated, Sub() ekrandaki = frm.ChartTeminat.Series(0).Points.Select(Function(p) p.YValues(0)).ToArray()
+        Seç(frm.GridTeminatlar, "TM00001")
+        Dim ekrandaki = Grafikİzle(frm.ChartTeminat)
         Cevapla(Sub() frm.BtnSil.PerformClick(), "Yes")
         Assert.Empty(Satırlar("select * from Teminatlar where teminatkod='TM00001'"))
         Assert.Equal(2, frm.GridTeminatlar.Rows.Count)
-        Assert.Equal({2500.75, 450.0}, ekrandaki)
+        Assert.Equal({2500.75, 450.0}, ekrandaki())
         frm.Close()
     End Sub
 
@@ -159,17 +152,12 @@ Public Class TeminatTestleri
     Sub Ödeme_kartına_gönderilen_teminat_işaretlenir_ve_ikinci_kez_reddedilir()
         Dim frm = FirmaAç()
         Sql("insert into ödemeler (ödemekodu) values ('ÖDM00001')")
-        Dim tarih = Sub(f As Form)
-                        Dim d As Frm02ÖdemeKartınaGönder = f
-                        d.DTödemeTarihi.Value = New Date(2026, 3, 15)
-                        d.Button1.PerformClick()
-                    End Sub
-        Seç(frm, "TM00002")
-        Cevapla(Sub() frm.ALACAKToolStripMenuItem.PerformClick(), diyalog:=tarih)
+        Seç(frm.GridTeminatlar, "TM00002")
+        Cevapla(Sub() frm.ALACAKToolStripMenuItem.PerformClick(), diyalog:=AddressOf ÖdemeTarihiGir)
         Assert.Equal({"15.03.2026", "S1", "Alfa", "TR01", "123", "400,00"}, Satırlar("select ödemetarihi, firmakod, firmaadı, firmaiban, firmavergino, kdvdahiltutar from ödemeler where ödemekodu='ÖDM00002'").Single())
         Assert.Equal({"ÖDENDİ-15.03.2026", "ÖDM00002"}, Satırlar("select ödenmedurumu, ödemekodu from Teminatlar where teminatkod='TM00002'").Single())
-        Seç(frm, "TM00002")
-        Cevapla(Sub() frm.BORÇToolStripMenuItem.PerformClick(), diyalog:=tarih)
+        Seç(frm.GridTeminatlar, "TM00002")
+        Cevapla(Sub() frm.BORÇToolStripMenuItem.PerformClick(), diyalog:=AddressOf ÖdemeTarihiGir)
         Assert.Contains("aktarılmış", Mesajlar.Single())
         Assert.Equal(2, Satırlar("select * from ödemeler").Count)
         frm.Close()

@@ -101,6 +101,25 @@ Public Module Yardımcı
         End Try
     End Sub
 
+    ''' <summary>Makes current the row of a grid whose code, in column 1, is kod.</summary>
+    Public Sub Seç(ByVal grid As DataGridView, ByVal kod As String)
+        grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(1).Value = kod).Cells(1)
+    End Sub
+
+    ''' <summary>Answers the send-to-payment-card dialog with the payment date 15.03.2026.</summary>
+    Public Sub ÖdemeTarihiGir(ByVal f As Form)
+        Dim d As Frm02ÖdemeKartınaGönder = f
+        d.DTödemeTarihi.Value = New Date(2026, 3, 15)
+        d.Button1.PerformClick()
+    End Sub
+
+    ''' <summary>Watches a chart on screen: the function returned gives its first series' values as they were when it last asked to be redrawn.</summary>
+    Public Function Grafikİzle(ByVal grafik As DataVisualization.Charting.Chart) As Func(Of Double())
+        Dim son As Double() = Nothing
+        AddHandler grafik.Invalidated, Sub() son = grafik.Series(0).Points.Select(Function(p) p.YValues(0)).ToArray()
+        Return Function() son
+    End Function
+
     ''' <summary>Makes a cell current and raises a grid's cell event for it (OnCellClick, OnCellEndEdit, ...), as the user's action does.</summary>
     Public Sub HücreOlayı(ByVal grid As DataGridView, ByVal olay As String, ByVal sütun As Integer, ByVal satır As Integer)
         grid.CurrentCell = grid.Rows(satır).Cells(sütun)
