@@ -53,29 +53,34 @@ Public Class Frm01FirmaAl
     End Sub
 
     Private Sub BtnAc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAc.Click
+        On Error GoTo Hata
         Dim xDosyaYolu As String
         Dim fDosyaAc As New OpenFileDialog
         With fDosyaAc
             .Title = "VERİ TABANI AÇ"
             .Filter = "İHALE-TAKİP veri tabanı dosyası(*.itk)|*.itk|Tüm Dosyalar(*.*)|*.*"
             ' The loop shows the dialog again only when it returns an empty file name; Cancel
-            ' leaves without touching the grid or the path box.
+            ' leaves without touching the grid or the path box. A file that cannot be read as a
+            ' database is reported, and the path box keeps the last good path.
             Do
                 If fDosyaAc.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Do
                 xDosyaYolu = fDosyaAc.FileName
                 If xDosyaYolu = "" Then Continue Do
 
-                TxtDosyaYolu.Text = xDosyaYolu
                 Baglanİhale(xDosyaYolu)
 
                 ' The backup is only held open while the grid is filled; the transfer later
                 ' reopens it from TxtDosyaYolu.
                 İhalePrgFirmaYükle()
+                TxtDosyaYolu.Text = xDosyaYolu
                 BaglantiKapatİhale()
                 Exit Do
             Loop
         End With
-
+        Exit Sub
+Hata:
+        If Not conni Is Nothing AndAlso conni.State = ADODB.ObjectStateEnum.adStateOpen Then BaglantiKapatİhale()
+        RealHata(Err.Number, Err.Description)
     End Sub
 
     Public Sub Baglanİhale(ByVal xDosyaYolu As String)
@@ -86,8 +91,8 @@ Public Class Frm01FirmaAl
         conni = New ADODB.Connection
         vtSifre = "<DB_PASSWORD>"
         xcon = "Provider=Microsoft.Jet.OLEDB.4.0;Jet OLEDB:Database Password= " & vtSifre & " ;Data Source=" & xDosyaYolu
-        ' Open throws if the file is not a Jet database or the password does not match; nothing
-        ' here catches it.
+        ' Open throws if the file is not a Jet database or the password does not match; the
+        ' callers report it.
         conni.Open(xcon)
     End Sub
     Public Sub BaglantiKapatİhale()
@@ -207,18 +212,21 @@ Public Class Frm01FirmaAl
 
         Baglanİhale(TxtDosyaYolu.Text)
 
-        With GridFirmalar
-            For ix = 0 To .Rows.Count - 1
-                ' Each checked row is read from the backup and then written out before the next
-                ' row is handled, because both steps share the ix fields.
-                If .Rows(ix).Cells(1).Value = True Then
-                    ixFirmaKodu = .Rows(ix).Cells(2).Value
-                    İhaledenFirmaBilgiAl(ixFirmaKodu)
-                    VeriTabanınaAktar(ixFirmaKodu)
-                End If
-            Next
-        End With
-        BaglantiKapatİhale()
+        Try
+            With GridFirmalar
+                For ix = 0 To .Rows.Count - 1
+                    ' Each checked row is read from the backup and then written out before the next
+                    ' row is handled, because both steps share the ix fields.
+                    If .Rows(ix).Cells(1).Value = True Then
+                        ixFirmaKodu = .Rows(ix).Cells(2).Value
+                        İhaledenFirmaBilgiAl(ixFirmaKodu)
+                        VeriTabanınaAktar(ixFirmaKodu)
+                    End If
+                Next
+            End With
+        Finally
+            BaglantiKapatİhale()
+        End Try
         ' Sets OK so a caller that showed the form modally can tell that the transfer ran.
         Me.DialogResult = Windows.Forms.DialogResult.OK
         MsgBox("FİRMA BİLGİ AKTARIMI TAMAMLANDI.", MsgBoxStyle.Information, "BİLGİ")

@@ -111,8 +111,10 @@ Public Class Frm01FirmaKartı
         rs.Close()
         rs = Nothing
         Exit Sub
-' On failure the error is shown and the method returns without closing the recordset.
+' On failure the recordset is closed if it was opened, and the error is shown.
 L0:
+        If Not rs Is Nothing AndAlso rs.State = ObjectStateEnum.adStateOpen Then rs.Close()
+        rs = Nothing
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA UYARISI ...")
     End Sub
 
@@ -189,9 +191,10 @@ L0:
         MsgBox("KAYIT TAMAMLANDI.", MsgBoxStyle.Information, "BİLGİ")
         Me.Close()
         Exit Sub
-' Any failure, including in Degiştir, lands here, closes the recordset and leaves the form open.
+' Any failure, including in Degiştir, lands here, closes the recordset if it is still open and
+' leaves the form open.
 L1:
-        rs.Close()
+        If Not rs Is Nothing AndAlso rs.State = ObjectStateEnum.adStateOpen Then rs.Close()
         rs = Nothing
         MsgBox(Err.Description.ToString, MsgBoxStyle.MsgBoxHelp, "Hata Uyarısı")
     End Sub
@@ -258,11 +261,11 @@ L1:
     ''' </summary>
     Public Sub GBoxRenk()
         If RBtnSatici.Checked = True Then
+            Me.BackColor = Color.LightGoldenrodYellow
             Me.GroupBox1.BackColor = Color.LightGoldenrodYellow
             Me.GroupBox2.BackColor = Color.LightGoldenrodYellow
             Me.GroupBox3.BackColor = Color.LightGoldenrodYellow
         End If
-        ' Only this branch also recolours the form itself.
         If RBtnAlici.Checked = True Then
             Me.BackColor = Color.AliceBlue
             Me.GroupBox1.BackColor = Color.AliceBlue

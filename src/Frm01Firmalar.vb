@@ -328,15 +328,15 @@ L0:
             Dim numberOfPages As Integer = 0
             Dim Logo As String = Application.StartupPath & "\ctk.jpg"
             Dim PdfEkle As String = Application.StartupPath & "\caridemorapor.pdf"
-            pdfReader = New iTextSharp.text.pdf.PdfReader(dysKlasörAdı)
-            oRectangle = pdfReader.GetPageSizeWithRotation(1)
-            pdfStamper = New iTextSharp.text.pdf.PdfStamper(pdfReader, New System.IO.FileStream(PdfEkle, System.IO.FileMode.Create))
             ' Without the logo file, a message is shown and the file from the previous pass is
-            ' deleted.
+            ' deleted; it is opened for stamping only when the logo is there.
             If Not System.IO.File.Exists(Logo) Then
                 MsgBox("Programı DEMO olarak çalıştırdığınız için raporlar bölümünü kullanamazsınız.", vbCritical, "UYARI")
                 If System.IO.File.Exists(dysKlasörAdı) Then System.IO.File.Delete(dysKlasörAdı)
             Else
+                pdfReader = New iTextSharp.text.pdf.PdfReader(dysKlasörAdı)
+                oRectangle = pdfReader.GetPageSizeWithRotation(1)
+                pdfStamper = New iTextSharp.text.pdf.PdfStamper(pdfReader, New System.IO.FileStream(PdfEkle, System.IO.FileMode.Create))
                 oimage = iTextSharp.text.Image.GetInstance(Logo)
 
                 ' An image larger than the page in either direction is first shrunk to fit, and
@@ -364,7 +364,7 @@ L0:
                 Next
 
                 pdfStamper.Close()
-                reader.Close()
+                pdfReader.Close()
                 ' Only the stamped copy is kept and opened in the program the system associates
                 ' with PDF files.
                 If System.IO.File.Exists(dysKlasörAdı) Then System.IO.File.Delete(dysKlasörAdı)
@@ -581,7 +581,8 @@ L0:
         ' The 105-point top margin leaves an empty band on every page; AddHeaderToPDF later draws
         ' the title and column header into that band.
         pdfDosya = New Document(PageSize.A4.Rotate, 20, 20, 105, 20)
-        Dim pdfYazici As PdfWriter = PdfWriter.GetInstance(pdfDosya, New System.IO.FileStream(KayıtDosyaAdi.ToString, System.IO.FileMode.Create))
+        Dim pdfAkış As New System.IO.FileStream(KayıtDosyaAdi.ToString, System.IO.FileMode.Create)
+        Dim pdfYazici As PdfWriter = PdfWriter.GetInstance(pdfDosya, pdfAkış)
         Dim xBaseFont As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
         Dim font0 As New iTextSharp.text.Font(xBaseFont, 12, iTextSharp.text.Font.BOLD)
         Dim font1 As New iTextSharp.text.Font(xBaseFont, 9, iTextSharp.text.Font.BOLD)
@@ -612,8 +613,11 @@ L0:
                 FirmaKodu = .Rows(i).Cells(1).Value & ""
                 FirmaAdı = .Rows(i).Cells(2).Value & ""
                 FirmaDurumu = .Rows(i).Cells(3).Value & ""
-                .CurrentCell = .Rows(i).Cells(1)
-                .Rows(i).Cells(1).Selected = True
+                ' A row hidden by the search box cannot be made current, but is still exported.
+                If .Rows(i).Visible Then
+                    .CurrentCell = .Rows(i).Cells(1)
+                    .Rows(i).Cells(1).Selected = True
+                End If
                 ' TÜMÜ keeps every row; any other value keeps only rows whose status text is
                 ' exactly equal to it.
                 If xDurumu = "TÜMÜ" Then
@@ -703,8 +707,10 @@ L0:
         End With
 
         ' The table is added once, after the loop; iTextSharp splits it across as many pages as
-        ' needed, and AddHeaderToPDF uses that page count for its counter.
+        ' needed, and AddHeaderToPDF uses that page count for its counter. A status with no rows
+        ' still gets one page, for the header.
         pdfDosya.Add(tablo)
+        pdfYazici.PageEmpty = False
         pdfDosya.Close()
 
         AddHeaderToPDF(KayıtDosyaAdi, xDurumu)
@@ -713,6 +719,7 @@ L0:
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
+        If Not pdfAkış Is Nothing Then pdfAkış.Close()
         RealHata(Err.Number, Err.Description)
         Me.Cursor = Cursors.Default
     End Sub
@@ -859,8 +866,10 @@ L0:
                 FirmaKodu = .Rows(i).Cells(1).Value & ""
                 FirmaAdı = .Rows(i).Cells(2).Value & ""
                 FirmaDurumu = .Rows(i).Cells(3).Value & ""
-                .CurrentCell = .Rows(i).Cells(1)
-                .Rows(i).Cells(1).Selected = True
+                If .Rows(i).Visible Then
+                    .CurrentCell = .Rows(i).Cells(1)
+                    .Rows(i).Cells(1).Selected = True
+                End If
                 ' Rows are kept by the same rule as in the PDF: TÜMÜ keeps everything, otherwise
                 ' the status must match exactly.
                 If xDurumu = "TÜMÜ" Then
@@ -943,6 +952,7 @@ L0:
         Me.Cursor = Cursors.Default
         Exit Sub
 L0:
+        If Not xlApp Is Nothing Then xlApp.Quit()
         RealHata(Err.Number, Err.Description)
         Me.Cursor = Cursors.Default
     End Sub
@@ -962,12 +972,12 @@ L0:
 
     ''' <summary>
     ''' Opens the firm card for the current row as a modal dialog. On OK the grid is reloaded and
-    ''' the firm is reselected by the code the dialog returns, so a changed code is followed. It
-    ''' relies on a current cell, which FirmaYükle guarantees whenever the Düzenle button is
-    ''' enabled.
+    ''' the firm is reselected by the code the dialog returns, so a changed code is followed. Without
+    ''' a current cell, as when the search box hides every row, it does nothing.
     ''' </summary>
     Sub Düzenle()
         With GridFirmalar
+            If .CurrentCell Is Nothing Then Exit Sub
             FirmaKodu = .Rows(.CurrentCell.RowIndex).Cells(1).Value
             FirmaAdı = .Rows(.CurrentCell.RowIndex).Cells(2).Value
             FirmaDurumu = .Rows(.CurrentCell.RowIndex).Cells(3).Value
@@ -1007,9 +1017,8 @@ L0:
     Private Sub BtnSil_Click(sender As Object, e As EventArgs) Handles BtnSil.Click
         Dim sql As String
         With GridFirmalar
-            ' The delete button is enabled only when FirmaYükle loaded rows, so CurrentCell is set
-            ' here.
-            If .CurrentCell.RowIndex < 0 Then
+            ' CurrentCell is Nothing when the search box hides every row.
+            If .CurrentCell Is Nothing OrElse .CurrentCell.RowIndex < 0 Then
                 Exit Sub
             End If
             FirmaKodu = .Rows(.CurrentCell.RowIndex).Cells(1).Value

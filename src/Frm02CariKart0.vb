@@ -186,9 +186,9 @@ Public Class Frm02CariKart0
         CariKartGöster("", FirmaKodu, FirmaAdı)
     End Sub
     ''' <summary>
-    ''' Splits "code-name" text into FirmaKodu and FirmaAdı. Each hyphen found overwrites both
-    ''' fields, so the split falls on the last hyphen: "K1-ABC-XYZ" gives code "K1-ABC" and name
-    ''' "XYZ". Text with no hyphen leaves both fields as the previous call set them.
+    ''' Splits "code-name" text into FirmaKodu and FirmaAdı at the first hyphen, so a name may hold
+    ''' hyphens: "K1-ABC-XYZ" gives code "K1" and name "ABC-XYZ". Text with no hyphen leaves both
+    ''' fields as the previous call set them.
     ''' </summary>
     Sub FirmaKoduAyır(ByVal xFirma As String)
         Dim xDeger As String = ""
@@ -198,6 +198,7 @@ Public Class Frm02CariKart0
             If Mid(xFirma, i, 1) = "-" Then
                 FirmaKodu = Mid(xFirma, 1, i - 1)
                 FirmaAdı = Mid(xFirma, i + 1, xFirma.Length - i)
+                Exit For
             End If
         Next i
     End Sub
@@ -305,7 +306,7 @@ Public Class Frm02CariKart0
                 ' one of them shows the slash at the edge.
                 dt.Rows.Add(xSR, rs.Fields("carikod").Value & "", rs.Fields("faturatürü").Value & "" & "/" & rs.Fields("ödemetürü").Value & "",
                             rs.Fields("islemtarihi").Value & "",
-                            rs.Fields("faturano").Value & "", rs.Fields("faturatarihi").Value & "", Borç, Alacak, "",
+                            rs.Fields("faturano").Value & "", If(rs.Fields("faturatarihi").Value & "" = "", DBNull.Value, rs.Fields("faturatarihi").Value), Borç, Alacak, "",
                             rs.Fields("açıklama").Value & "", rs.Fields("bankafisno").Value & "",
                             rs.Fields("ödenmedurumu").Value & "",
                             rs.Fields("ödemekodu").Value & "")
@@ -319,6 +320,8 @@ Public Class Frm02CariKart0
         End If
 100:    rs.Close()
         rs = Nothing
+        ' Resume Next has let the loading go on past a failing row; the user is told of it.
+        If Err.Number <> 0 Then RealHata(Err.Number, Err.Description)
 
         ' A grid bound to a DataTable shows its DefaultView. This text sort of card codes
         ' therefore decides the display order, the running-balance order and the "last row" used
@@ -464,10 +467,13 @@ Public Class Frm02CariKart0
                 Carialacak = Carialacak + Convert.ToDouble(.Rows(i).Cells(7).Value)
                 Carısatır = Cariborç - Carialacak
                 .Rows(i).Cells(8).Value = Carısatır.ToString("N")
-                If Convert.ToDouble(.Rows(i).Cells(8).Value) >= 0 Then
-                    .Rows(i).Cells(9).Value = "BORÇ"
-                Else
-                    .Rows(i).Cells(9).Value = "ALACAK"
+                ' A card without a description shows the side of its running balance there.
+                If .Rows(i).Cells(9).Value & "" = "" Then
+                    If Convert.ToDouble(.Rows(i).Cells(8).Value) >= 0 Then
+                        .Rows(i).Cells(9).Value = "BORÇ"
+                    Else
+                        .Rows(i).Cells(9).Value = "ALACAK"
+                    End If
                 End If
                 Cartborç = Cartborç + CDbl(.Rows(i).Cells(6).Value)
                 Cartalacak = Cartalacak + CDbl(.Rows(i).Cells(7).Value)
@@ -672,17 +678,17 @@ Public Class Frm02CariKart0
             '-------------------------------------------
             Dim DamgaVurFilePath As String = Application.StartupPath & "\" & "ctk.jpg"
             Dim DamgayaVurulancaPDF As String = Application.StartupPath & "\" & "caridemorapor.pdf"
-            reader = New iTextSharp.text.pdf.PdfReader(YeniDosyaAdi)
-            pageRect = reader.GetPageSizeWithRotation(1)
-            stamper = New iTextSharp.text.pdf.PdfStamper(reader,
-                                        New FileStream(DamgayaVurulancaPDF, FileMode.Create))
             ' Without ctk.jpg, the export is refused with a message and the numbered file is
-            ' deleted.
+            ' deleted before it is opened for stamping.
             If File.Exists(DamgaVurFilePath) = False Then
                 MsgBox("Programı DEMO olarak çalıştırdığınız için raporlar bölümünü kullanamazsınız.", vbCritical, "UYARI")
                 If File.Exists(YeniDosyaAdi) = True Then File.Delete(YeniDosyaAdi)
                 Exit Sub
             End If
+            reader = New iTextSharp.text.pdf.PdfReader(YeniDosyaAdi)
+            pageRect = reader.GetPageSizeWithRotation(1)
+            stamper = New iTextSharp.text.pdf.PdfStamper(reader,
+                                        New FileStream(DamgayaVurulancaPDF, FileMode.Create))
             stampImage = iTextSharp.text.Image.GetInstance(DamgaVurFilePath)
             ' Oversized images are scaled to fit the page, keeping their aspect ratio, and both
             ' branches centre the image. For an 842x595 page and a 1000x500 image, scale 0.842
@@ -705,7 +711,7 @@ Public Class Frm02CariKart0
                 sc.AddImage(stampImage)
             Next
             stamper.Close()
-            SourceReader.Close()
+            reader.Close()
 
             If File.Exists(YeniDosyaAdi) = True Then File.Delete(YeniDosyaAdi)
             ' Process.Start on a file path opens it with the viewer associated with .pdf files.

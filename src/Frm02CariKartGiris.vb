@@ -187,8 +187,9 @@ Public Class Frm02CariKartAlisDüzenle
 
     ''' <summary>
     ''' Saves by replacing the entry. All rows with this code are deleted, then one new row is
-    ''' added. Only the selected side's fields are written, so the other side's amount is left to
-    ''' whatever the table supplies.
+    ''' added, in one transaction: on an error the delete is rolled back and the error shown. Only
+    ''' the selected side's fields are written, so the other side's amount is left to whatever the
+    ''' table supplies.
     ''' </summary>
     Private Sub BtnKaydet_Click(sender As Object, e As EventArgs) Handles BtnKaydet.Click
         Dim Sorgu As String
@@ -199,6 +200,8 @@ Public Class Frm02CariKartAlisDüzenle
         End If
 
         CariKod = TxtCariKod.Text
+        On Error GoTo Hata
+        conn.BeginTrans()
         VeriSil(CariKod)
         ' The code was just deleted, so this query returns no rows. It only serves as a target
         ' with the table's columns for AddNew.
@@ -235,8 +238,14 @@ Public Class Frm02CariKartAlisDüzenle
         rs.Update()
         rs.Close()
         rs = Nothing
+        conn.CommitTrans()
         ' Setting DialogResult tells the caller that the save succeeded.
         Me.DialogResult = DialogResult.OK
+        Exit Sub
+Hata:
+        conn.RollbackTrans()
+        rs = Nothing
+        RealHata(Err.Number, Err.Description)
     End Sub
     ''' <summary>
     ''' A delete returns no rows, so the recordset is only released afterwards.

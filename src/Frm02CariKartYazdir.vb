@@ -19,10 +19,10 @@ Public Class Frm02CariKartYazdir
 
     Private Sub Frm02CariKartYazdir_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        ' DateValue parses with the current culture, so both strings must be valid dates or Load
-        ' throws.
-        DTPtarih1.Value = DateValue(İlkTarih)
-        DTPtarih2.Value = DateValue(SonTarih)
+        ' DateValue parses with the current culture. An empty date, from a card with no invoice
+        ' date, leaves the picker on today.
+        If IsDate(İlkTarih) Then DTPtarih1.Value = DateValue(İlkTarih)
+        If IsDate(SonTarih) Then DTPtarih2.Value = DateValue(SonTarih)
 
     End Sub
 

@@ -161,7 +161,7 @@ Partial Public Class Frm02CariKartlar
     ''' current and highlighted.
     ''' </summary>
     Sub FirmaYükleSatıcılar()
-        TxtAramaSatış.Text = ""
+        TxtAramaAlış.Text = ""
         With GridSatıcılar
             ' Without columns the cell indexes below cannot be addressed, so the whole load is
             ' skipped.
@@ -436,7 +436,9 @@ Partial Public Class Frm02CariKartlar
     ''' </summary>
     Sub Düzenle(ByVal GridAdi As DataGridView)
         With GridAdi
-            ' Requires a current cell; the cell objects are implicitly converted to String.
+            ' Without a current cell, as when the search box hides every row, nothing is edited;
+            ' the cell objects are implicitly converted to String.
+            If .CurrentCell Is Nothing Then Exit Sub
             FirmaKodu = .Rows(.CurrentCell.RowIndex).Cells(1).Value
             FirmaAdı = .Rows(.CurrentCell.RowIndex).Cells(2).Value
         End With

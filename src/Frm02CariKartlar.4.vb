@@ -545,7 +545,9 @@ Partial Public Class Frm02CariKartlar
         Exit Sub
 
 Hata:
-        ' Passes the VB error number and description on to RealHata for reporting.
+        ' Quits the hidden Excel, then passes the VB error number and description on to RealHata
+        ' for reporting.
+        If Not ObjExcel Is Nothing Then ObjExcel.Quit()
         RealHata(Err.Number, Err.Description)
         ' Restores the cursor that was set to wait before the error occurred.
         Cursor = Cursors.Default

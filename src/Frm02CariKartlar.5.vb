@@ -54,7 +54,8 @@ Partial Public Class Frm02CariKartlar
         Dim doc As iTextSharp.text.Document = New iTextSharp.text.Document(PageSize.A4, 20, 20, 98, 20)
         ' The writer is bound to the document before doc.Open, which is what routes the content
         ' into this file stream.
-        Dim writer As iTextSharp.text.pdf.PdfWriter = PdfWriter.GetInstance(doc, New FileStream(dosyaAdı.ToString(), FileMode.Create))
+        Dim pdfAkış As New FileStream(dosyaAdı.ToString(), FileMode.Create)
+        Dim writer As iTextSharp.text.pdf.PdfWriter = PdfWriter.GetInstance(doc, pdfAkış)
         ' IDENTITY_H encoding with the font embedded lets Turkish letters such as İ, Ş and Ğ
         ' render from the Tahoma file in the system fonts folder. CreateFont raises and the export
         ' ends at hata if that file is absent.
@@ -569,7 +570,9 @@ baz4:
         Cursor = Cursors.Default
         Exit Sub
 hata:
+        If Not pdfAkış Is Nothing Then pdfAkış.Close()
         RealHata(Err.Number, Err.Description)
+        Cursor = Cursors.Default
     End Sub
 
     ''' <summary>

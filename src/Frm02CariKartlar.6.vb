@@ -116,12 +116,8 @@ Partial Public Class Frm02CariKartlar
             Dim ctkResimYolu As String = Application.StartupPath + "\" + "ctk.jpg"
             Dim demoKayıt As String = Application.StartupPath + "\" + "caridemorapor.pdf"
 
-            CtkOkuyucu = New iTextSharp.text.pdf.PdfReader(PdfDosyaİsmi)
-            mediabox = CtkOkuyucu.GetPageSizeWithRotation(1)
-            stamper = New iTextSharp.text.pdf.PdfStamper(CtkOkuyucu, New FileStream(demoKayıt, FileMode.Create))
-
             ' Without ctk.jpg the user is warned, the generated report is deleted and nothing is
-            ' opened. The stamper created just above is left as it is.
+            ' opened. The check comes before the report is opened for stamping.
             If Not IO.File.Exists(ctkResimYolu) Then
                 MsgBox("Programı DEMO olarak çalıştırdığınız için raporlar bölümünü kullanamazsınız.", MsgBoxStyle.Critical, "UYARI")
                 If IO.File.Exists(PdfDosyaİsmi) Then
@@ -129,6 +125,10 @@ Partial Public Class Frm02CariKartlar
                 End If
                 Exit Sub
             End If
+
+            CtkOkuyucu = New iTextSharp.text.pdf.PdfReader(PdfDosyaİsmi)
+            mediabox = CtkOkuyucu.GetPageSizeWithRotation(1)
+            stamper = New iTextSharp.text.pdf.PdfStamper(CtkOkuyucu, New FileStream(demoKayıt, FileMode.Create))
 
             watermark = iTextSharp.text.Image.GetInstance(ctkResimYolu)
 
@@ -158,7 +158,7 @@ Partial Public Class Frm02CariKartlar
             Next
 
             stamper.Close()
-            reader.Close()
+            CtkOkuyucu.Close()
 
             ' The unstamped intermediate is removed, leaving only the stamped copy, which is then
             ' opened with the shell's associated viewer.
@@ -305,11 +305,12 @@ Partial Public Class Frm02CariKartlar
 
     ''' <summary>
     ''' Clicking a header re-sorts the grid, so the charts are reloaded and recoloured for the
-    ''' current row. This needs a current cell to exist.
+    ''' current row, when there is one.
     ''' </summary>
     Private Sub GridFirmalar_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles GridSatıcılar.ColumnHeaderMouseClick
 
         GrafikYükleSatıcılar()
+        If GridSatıcılar.CurrentCell Is Nothing Then Exit Sub
         GrafikRenklendir(GridSatıcılar.CurrentCell.RowIndex, Chart1, Color.Yellow, Color.LightPink)
         GrafikRenklendir(GridSatıcılar.CurrentCell.RowIndex, Chart2, Color.YellowGreen, Color.LightPink)
         GrafikRenklendir(GridSatıcılar.CurrentCell.RowIndex, Chart3, Color.GreenYellow, Color.LightPink)
@@ -433,6 +434,7 @@ Partial Public Class Frm02CariKartlar
     Private Sub GridAlıcılar_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles GridAlıcılar.ColumnHeaderMouseClick
 
         GrafikYükleAlıcılar()
+        If GridAlıcılar.CurrentCell Is Nothing Then Exit Sub
         GrafikRenklendir(GridAlıcılar.CurrentCell.RowIndex, Chart4, Color.DeepPink, Color.LightBlue)
         GrafikRenklendir(GridAlıcılar.CurrentCell.RowIndex, Chart5, Color.HotPink, Color.LightBlue)
         GrafikRenklendir(GridAlıcılar.CurrentCell.RowIndex, Chart6, Color.Pink, Color.LightBlue)

@@ -270,7 +270,7 @@ Partial Class Frm03ÖdemeKarti
         'Column5
         '
         DataGridViewCellStyle6.Format = "d"
-        DataGridViewCellStyle6.NullValue = "01.012025"
+        DataGridViewCellStyle6.NullValue = ""
         Me.Column5.DefaultCellStyle = DataGridViewCellStyle6
         Me.Column5.FillWeight = 44.0!
         Me.Column5.HeaderText = "VERGİ NO"

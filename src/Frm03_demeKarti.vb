@@ -276,14 +276,14 @@ Tekraraldi:
     End Sub
     ''' <summary>
     ''' Derives stamp duty and the net payable amount for one row, then refreshes the grand total.
-    ''' Cells from column 9 to the end that are blank are set to 0 first, so every conversion below
-    ''' has a number to work with.
+    ''' Cells from column 9 to the end that are blank or not a number are set to 0 first, so every
+    ''' conversion below has a number to work with.
     ''' </summary>
     Sub TabloHesapla(xRowİnd As Integer)
         With GridÖdemeler
             Dim i As Integer
             For i = 9 To .ColumnCount - 1
-                If .Rows(xRowİnd).Cells(i).Value & "" = "" Then
+                If Not IsNumeric(.Rows(xRowİnd).Cells(i).Value) Then
                     .Rows(xRowİnd).Cells(i).Value = 0
                 End If
             Next
@@ -539,13 +539,8 @@ Tekraraldi:
             Dim logoile As String = Application.StartupPath & "\ctk.jpg"
             Dim sonpdfson As String = Application.StartupPath & "\caridemorapor.pdf"
 
-            pdfOkuyucu = New PdfReader(pdfDosyaYeri)
-            ' The size of page 1 is used for every page. This suits the output because all its
-            ' pages share the same A4 landscape size.
-            OnSayfaBoyutları = pdfOkuyucu.GetPageSizeWithRotation(1) 'sayfa 1de exact bounds için objeleri
-            pagestamp = New PdfStamper(pdfOkuyucu, New System.IO.FileStream(sonpdfson, System.IO.FileMode.Create))
             ' If the image is missing, the user is warned and the numbered file is deleted,
-            ' leaving no report.
+            ' leaving no report; it is opened for stamping only after this check.
             If Not System.IO.File.Exists(logoile) Then
 
                 MsgBox("Programı DEMO olarak çalıştırdığınız için raporlar bölümünü kullanamazsınız.", MsgBoxStyle.Critical, "UYARI")
@@ -555,6 +550,11 @@ Tekraraldi:
 
                 Exit Sub
             End If
+            pdfOkuyucu = New PdfReader(pdfDosyaYeri)
+            ' The size of page 1 is used for every page. This suits the output because all its
+            ' pages share the same A4 landscape size.
+            OnSayfaBoyutları = pdfOkuyucu.GetPageSizeWithRotation(1) 'sayfa 1de exact bounds için objeleri
+            pagestamp = New PdfStamper(pdfOkuyucu, New System.IO.FileStream(sonpdfson, System.IO.FileMode.Create))
 
 
             imageTürel = Image.GetInstance(logoile)
@@ -1021,7 +1021,7 @@ Hata:
                     With oSheet.Range(oSheet.Cells(XlRowNumber, J + 1), oSheet.Cells(XlRowNumber, J + 1))
                         ' Cell values pass through a String variable, so Excel receives text. The
                         ' amounts keep the formatting shown in the grid.
-                        XlVeriler = GridÖdemeler.Rows(i).Cells(J).Value
+                        XlVeriler = GridÖdemeler.Rows(i).Cells(J).Value & ""
                         .Value = XlVeriler
                         .Borders.LineStyle = Microsoft.Office.Interop.Excel.XlLineStyle.xlContinuous
                     End With
@@ -1049,9 +1049,10 @@ Hata:
         Me.Cursor = Cursors.Default
         Exit Sub
 
-' COM or data errors are reported through RealHata, and the cursor is reset. Excel may already
-' have been started at that point.
+' COM or data errors quit Excel if it was started, are reported through RealHata, and the cursor
+' is reset.
 Hata:
+        If Not exApp Is Nothing Then exApp.Quit()
         ModülCari.RealHata(Err.Number, Err.Description)
         Me.Cursor = Cursors.Default
 

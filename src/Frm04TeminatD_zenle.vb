@@ -148,9 +148,10 @@ Public Class Frm04TeminatDüzenle
     End Sub
 
     ''' <summary>
-    ''' Saving an edit first deletes every row with this code and then adds one new row. Any column
-    ''' not written below is left empty on that new row, including the amount of the side that is
-    ''' not selected.
+    ''' Saving an edit first deletes every row with this code and then adds one new row, in one
+    ''' transaction: on an error the delete is rolled back and the error shown. Any column not
+    ''' written below is left empty on that new row, including the amount of the side that is not
+    ''' selected.
     ''' </summary>
     Private Sub BtnKaydet_Click(sender As Object, e As EventArgs) Handles BtnKaydet.Click
         If TxtTeminatKod.Text = "" Then
@@ -158,6 +159,8 @@ Public Class Frm04TeminatDüzenle
             Exit Sub
         End If
         TeminatKod = TxtTeminatKod.Text
+        On Error GoTo Hata
+        conn.BeginTrans()
         VeriSil(TeminatKod)
         Dim xSql As String
         xSql = "select * from teminatlar where teminatkod='" _
@@ -191,9 +194,15 @@ Public Class Frm04TeminatDüzenle
         rs.Update()
         rs.Close()
         rs = Nothing
+        conn.CommitTrans()
         ' Setting DialogResult closes the form when it was shown with ShowDialog, and tells the
         ' caller that a record was saved.
         Me.DialogResult = DialogResult.OK
+        Exit Sub
+Hata:
+        conn.RollbackTrans()
+        rs = Nothing
+        RealHata(Err.Number, Err.Description)
     End Sub
 
     ''' <summary>
@@ -214,14 +223,14 @@ Public Class Frm04TeminatDüzenle
     End Sub
 
     Private Sub TxtBorçTutarı_LostFocus(sender As Object, e As EventArgs) Handles TxtBorçTutarı.LostFocus, TxtBankaFisNo.LostFocus
-        If TxtBorçTutarı.Text = "" Then TxtBorçTutarı.Text = "0"
+        If Not IsNumeric(TxtBorçTutarı.Text) Then TxtBorçTutarı.Text = "0"
         TxtBorçTutarı.Text = Format(Convert.ToDouble(TxtBorçTutarı.Text), "N")
     End Sub
     Private Sub TxtAlacakTutarı_TextChanged(sender As Object, e As EventArgs) Handles TxtAlacakTutarı.TextChanged
 
     End Sub
     Private Sub TxtAlacakTutarı_LostFocus(sender As Object, e As EventArgs) Handles TxtAlacakTutarı.LostFocus
-        If TxtAlacakTutarı.Text = "" Then TxtAlacakTutarı.Text = "0"
+        If Not IsNumeric(TxtAlacakTutarı.Text) Then TxtAlacakTutarı.Text = "0"
         TxtAlacakTutarı.Text = Format(Convert.ToDouble(TxtAlacakTutarı.Text), "N")
     End Sub
 

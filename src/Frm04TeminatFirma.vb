@@ -155,8 +155,8 @@ Public Class Frm04TeminatFirma
     ''' totals and chart. It runs on a combo change, after the edit dialog's OK and after a delete.
     ''' </summary>
     Sub TeminatYükle(xFirma As String)
-        ' With Resume Next, a failing statement is skipped and the next one runs. A record that
-        ' the table rejects in Rows.Add is simply left out and the loop carries on.
+        ' With Resume Next, a failing statement is skipped and the next one runs, and the user is
+        ' told after the records are read. A record without a date is kept with an empty date.
         On Error Resume Next
         ' All action buttons start disabled and come back on only when rows are found, so an empty
         ' or failed load leaves nothing to act on.
@@ -215,7 +215,7 @@ Public Class Frm04TeminatFirma
                 ' are in display order.
                 Tabl.Rows.Add(vSr, rs.Fields("teminatkod").Value & "",
                               rs.Fields("teminattürü").Value & "",
-                              rs.Fields("islemtarihi").Value & "",
+                              If(rs.Fields("islemtarihi").Value & "" = "", DBNull.Value, rs.Fields("islemtarihi").Value),
                               rs.Fields("ihaleno").Value & "",
                               vBorçTut,
                               vAlacakTut,
@@ -232,6 +232,7 @@ Public Class Frm04TeminatFirma
 100:
         rs.Close()
         rs = Nothing
+        If Err.Number <> 0 Then RealHata(Err.Number, Err.Description)
         ' Sorting the default view makes the grid bind in date-then-code order, so the row indexes
         ' below are display positions, not read order.
         Tabl.DefaultView.Sort = "İŞLEM TARİHİ Asc, TEMİNAT KODU Asc"
@@ -627,7 +628,8 @@ Public Class Frm04TeminatFirma
         ' Landscape A4 with a 115-point top margin. The body rows start that far down, leaving
         ' room for the title block and header row that are drawn above them on the final pages.
         Dim pdfDoc As New Document(PageSize.A4.Rotate, 20, 20, 115, 20)
-        Dim PdfYaz As pdf.PdfWriter = PdfWriter.GetInstance(pdfDoc, New FileStream(pdfKayıt.ToString, FileMode.Create))
+        Dim pdfAkış As New FileStream(pdfKayıt.ToString, FileMode.Create)
+        Dim PdfYaz As pdf.PdfWriter = PdfWriter.GetInstance(pdfDoc, pdfAkış)
         Dim bfTimes As pdf.BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         ' ArialFont5, built on Tahoma at 7 points, is the only font used for body cells.
         Dim ArialFont0 As New Font(bfTimes, 12, iTextSharp.text.Font.BOLD)
@@ -702,9 +704,12 @@ Public Class Frm04TeminatFirma
         End If
         Me.Cursor = Cursors.Default
         Exit Sub
-' Errors anywhere above jump here and are passed to RealHata.
+' Errors anywhere above jump here: the file is closed, the error passed to RealHata and the
+' cursor reset.
 Hata:
+        If Not pdfAkış Is Nothing Then pdfAkış.Close()
         RealHata(Err.Number, Err.Description)
+        Me.Cursor = Cursors.Default
 
     End Sub
     ''' <summary>
@@ -795,14 +800,8 @@ Hata:
             Dim DosyaAdı As String
             Dim VeriDosyaAdı As String = Application.StartupPath & "\ctk.jpg"
             DosyaAdı = Application.StartupPath & "\caridemorapor.pdf"
-            ' Dosyaları belirtilen yollara göre açıyoruz 
-            Dim fileMain As pdf.PdfReader = New iTextSharp.text.pdf.PdfReader(pdfKayıt)
-            ' Sayfa boyutuna sahibiz 
-            Dim mediaBox As iTextSharp.text.Rectangle = CType(fileMain.GetPageSizeWithRotation(1), iTextSharp.text.Rectangle)
-            Dim writer As pdf.PdfStamper = New iTextSharp.text.pdf.PdfStamper(fileMain, New System.IO.FileStream(DosyaAdı, System.IO.FileMode.Create))
-
             ' Without ctk.jpg, a message is shown, the teminat-N.pdf file is deleted and the
-            ' export stops.
+            ' export stops before the file is opened for stamping.
             If System.IO.File.Exists(VeriDosyaAdı) = False Then
                 MsgBox("Programı DEMO olarak çalıştırdığınız için raporlar bölümünü kullanamazsınız.", MsgBoxStyle.Critical, "UYARI")
                 If System.IO.File.Exists(pdfKayıt) Then
@@ -810,6 +809,11 @@ Hata:
                 End If
                 Exit Sub
             End If
+            ' Dosyaları belirtilen yollara göre açıyoruz 
+            Dim fileMain As pdf.PdfReader = New iTextSharp.text.pdf.PdfReader(pdfKayıt)
+            ' Sayfa boyutuna sahibiz 
+            Dim mediaBox As iTextSharp.text.Rectangle = CType(fileMain.GetPageSizeWithRotation(1), iTextSharp.text.Rectangle)
+            Dim writer As pdf.PdfStamper = New iTextSharp.text.pdf.PdfStamper(fileMain, New System.IO.FileStream(DosyaAdı, System.IO.FileMode.Create))
 
             Dim img As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(VeriDosyaAdı)
             ' An image larger than the page is scaled to fit and centred, with "scale" and "left"

@@ -282,8 +282,9 @@ Public Class Frm04TeminatTakibi
     ''' </summary>
     Sub Düzenle()
         With GridFirmalar
-            ' These reads assume a current cell exists; with the button disabled on an empty grid,
-            ' that holds for the button path.
+            ' A header double-click on an empty grid, or a search that hides every row, leaves no
+            ' current cell, and then nothing is edited.
+            If .CurrentCell Is Nothing Then Exit Sub
             FirmaKodu = .Rows(.CurrentCell.RowIndex).Cells(1).Value
             FirmaAdı = .Rows(.CurrentCell.RowIndex).Cells(2).Value
             Dim Frm As New Frm04TeminatFirma(FirmaKodu, FirmaAdı)
@@ -619,8 +620,10 @@ Public Class Frm04TeminatTakibi
 100:    Cursor = Cursors.Default
 
         Exit Sub
-' Any error above ends up here: it is reported through RealHata and the cursor is reset.
+' Any error above ends up here: Excel is quit, the error is reported through RealHata and the
+' cursor is reset.
 H0:
+        If Not excel Is Nothing Then excel.Quit()
         RealHata(Err.Number, Err.Description)
         Cursor = Cursors.Default
     End Sub
@@ -655,7 +658,8 @@ H0:
         ' draws the title and column headers. That method draws each imported page at the origin
         ' of a same-size A4 page.
         Dim pdfDoc As Document = New Document(iTextSharp.text.PageSize.A4, 20.0F, 20.0F, 98.0F, 20.0F)
-        Dim pdfyazar As PdfWriter = PdfWriter.GetInstance(pdfDoc, New FileStream(KayıtTamAdı.ToString, FileMode.Create))
+        Dim pdfAkış As New FileStream(KayıtTamAdı.ToString, FileMode.Create)
+        Dim pdfyazar As PdfWriter = PdfWriter.GetInstance(pdfDoc, pdfAkış)
 
         Dim arial As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
 
@@ -891,9 +895,11 @@ H0:
         End If
         Cursor = Cursors.Default
         Exit Sub
-' Errors are reported through RealHata; the wait cursor set above is not reset on this path.
+' Errors close the file, are reported through RealHata and reset the wait cursor set above.
 H0:
+        If Not pdfAkış Is Nothing Then pdfAkış.Close()
         RealHata(Err.Number, Err.Description)
+        Cursor = Cursors.Default
     End Sub
 
     ''' <summary>
@@ -1081,18 +1087,17 @@ H0:
 
             Dim dosya As String = Application.StartupPath + "\ctk.jpg"
             Dim kayityeri22 As String = Application.StartupPath + "\caridemorapor.pdf"
-            oreader1 = New PdfReader(KayıtTamAdı0)
-            oPageSize = oreader1.GetPageSizeWithRotation(1)
-            opdfstamp = New PdfStamper(oreader1, New FileStream(kayityeri22, FileMode.Create))
-
             ' Without ctk.jpg, the report is refused: the unstamped final file is deleted and
-            ' nothing is opened.
+            ' nothing is opened, before the file is opened for stamping.
             If File.Exists(dosya) Then
             Else
                 MsgBox("Programı DEMO olarak çalıştırdığınız için raporlar bölümünü kullanamazsınız.", MsgBoxStyle.Critical, "UYARI")
                 If File.Exists(KayıtTamAdı0) Then File.Delete(KayıtTamAdı0)
                 Exit Sub
             End If
+            oreader1 = New PdfReader(KayıtTamAdı0)
+            oPageSize = oreader1.GetPageSizeWithRotation(1)
+            opdfstamp = New PdfStamper(oreader1, New FileStream(kayityeri22, FileMode.Create))
 
             oimages = iTextSharp.text.Image.GetInstance(dosya)
 
@@ -1118,7 +1123,7 @@ H0:
             Next
 
             opdfstamp.Close()
-            oreader.Close()
+            oreader1.Close()
             If File.Exists(KayıtTamAdı0) Then
                 File.Delete(KayıtTamAdı0)
             End If
@@ -1291,6 +1296,7 @@ H0:
     ''' </summary>
     Private Sub GridFirmalar_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles GridFirmalar.ColumnHeaderMouseClick
         GrafikYükle()
+        If GridFirmalar.CurrentCell Is Nothing Then Exit Sub
         GrafikRenklendir(GridFirmalar.CurrentCell.RowIndex)
     End Sub
 

@@ -1,8 +1,9 @@
 ''' <summary>
 ''' Restores the live database from a backup the user picks in an open-file dialog. The connection
-''' is released, the file at mdbYolu is deleted and replaced by a copy of the backup, and then the
-''' connection is reopened and TablolarınKontrolü runs against the restored data. An error from any
-''' step jumps to Hata and is passed to RealHata with its number and description.
+''' is released, the backup is copied beside the file at mdbYolu and then put in its place, and then
+''' the connection is reopened and TablolarınKontrolü runs against the restored data. An error from
+''' any step jumps to Hata, which reopens the connection and passes the error to RealHata with its
+''' number and description.
 ''' </summary>
 Public Class Frm11GeriYükleme
     Dim Bugün As Date
@@ -31,12 +32,16 @@ TekrarAl:
                 YedekYolu = Filtre
             End If
         Else
+            Dosya.Dispose()
             Exit Sub
         End If
+        Dosya.Dispose()
 
         Call BaglantıKapat()
+        ' A copy that fails stops before the live file is touched; the backup may be that file.
+        IO.File.Copy(YedekYolu, mdbYolu & ".gy", True)
         IO.File.Delete(mdbYolu)
-        IO.File.Copy(YedekYolu, mdbYolu)
+        IO.File.Move(mdbYolu & ".gy", mdbYolu)
         Call BaglantıAc()
 
         Call TablolarınKontrolü()
@@ -44,6 +49,7 @@ TekrarAl:
         MsgBox("Veritabanı geri yükleme işlemi tamamlandı.", vbInformation, "BİLGİ")
         Exit Sub
 Hata:
+        If conn Is Nothing Then Call BaglantıAc()
         Call RealHata(Err.Number, Err.Description)
     End Sub
 

@@ -1,8 +1,8 @@
 ''' <summary>
 ''' Copies the live database file at mdbYolu to a path the user picks in a save dialog, and
 ''' VeriTabanıYedekle does all of the work. It removes any file already at that path and closes the
-''' connection before the copy. It then reopens the connection. An error from any step goes to
-''' RealHata.
+''' connection before the copy. It then reopens the connection, also after an error from any step,
+''' which goes to RealHata.
 ''' </summary>
 Public Class Frm11Yedekleme
     Dim Bugün As Date
@@ -56,6 +56,7 @@ TKR:    IO.File.Copy(mdbYolu, YedekYolu)
 
         Exit Sub
 Hata:
+        If conn Is Nothing Then Call BaglantıAc()
         Call RealHata(Err.Number, Err.Description)
     End Sub
 

@@ -93,9 +93,9 @@ Module ModülCari
     ''' Copies any Image into a Bitmap so the Bitmap overload below does the scaling.
     ''' </summary>
     Public Function ResizeImage(ByVal SourceImage As Image, ByVal TargetWidth As Integer, ByVal TargetHeight As Integer) As Bitmap
-        Dim bmSource As New Bitmap(SourceImage)
-
-        Return ResizeImage(bmSource, TargetWidth, TargetHeight)
+        Using bmSource As New Bitmap(SourceImage)
+            Return ResizeImage(bmSource, TargetWidth, TargetHeight)
+        End Using
     End Function
 
     ''' <summary>
@@ -224,9 +224,9 @@ Hata:
         rs = Nothing
 
         Exit Sub
-' The error path closes rs and then reports only the error text in a message box.
+' The error path closes rs if it was opened and then reports only the error text in a message box.
 Hata:
-        rs.Close()
+        If Not rs Is Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
         rs = Nothing
         MsgBox(Err.Description.ToString, MsgBoxStyle.MsgBoxHelp, "Hata Uyarısı")
     End Sub
@@ -529,10 +529,11 @@ Hata:
                 ParaCevir = cevir(para) + "  TL "
                 Exit Function
             Else
-                para1 = cevir(Int(para))
-                ' Only two decimal places survive, because cevir rounds the scaled fraction to a
-                ' whole number.
-                para2 = cevir((para - Int(para)) * 100)
+                ' Fix cuts toward zero, so -2.5 gives the whole part -2 and the fraction 50. Only
+                ' two decimal places survive, because cevir rounds the scaled fraction to a whole
+                ' number.
+                para1 = cevir(Fix(para))
+                para2 = cevir(Math.Abs(para - Fix(para)) * 100)
                 para2 = Mid(para2, 1, 1) + Mid(para2, 2, (Len(para2) - 1))
                 ParaCevir = para1 + "  TL " + para2 + "  KR"
                 Exit Function
@@ -556,8 +557,8 @@ Hata:
                 YaziyaCevir = cevir(para)
                 Exit Function
             Else
-                para1 = cevir(Int(para))
-                para2 = cevir((para - Int(para)) * 100)
+                para1 = cevir(Fix(para))
+                para2 = cevir(Math.Abs(para - Fix(para)) * 100)
                 para2 = Mid(para2, 1, 1) + Mid(para2, 2, (Len(para2) - 1))
                 YaziyaCevir = para1 + "Virgül" + para2
                 Exit Function

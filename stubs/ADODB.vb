@@ -36,6 +36,11 @@ Namespace ADODB
         adSchemaTables = 20
     End Enum
 
+    Public Enum ObjectStateEnum
+        adStateClosed = 0
+        adStateOpen = 1
+    End Enum
+
     Public Class Connection
         Friend Db As SqliteConnection
         ''' <summary>Table and column names by their upper-case form; read again after a statement that may change the schema.</summary>
@@ -58,6 +63,26 @@ Namespace ADODB
             Db.Dispose()
             Db = Nothing
             Adlar = Nothing
+        End Sub
+
+        Public ReadOnly Property State As ObjectStateEnum
+            Get
+                Return If(Db Is Nothing, ObjectStateEnum.adStateClosed, ObjectStateEnum.adStateOpen)
+            End Get
+        End Property
+
+        ''' <summary>A transaction is SQLite's own BEGIN, COMMIT or ROLLBACK on the file.</summary>
+        Public Function BeginTrans() As Integer
+            Execute("begin")
+            Return 1
+        End Function
+
+        Public Sub CommitTrans()
+            Execute("commit")
+        End Sub
+
+        Public Sub RollbackTrans()
+            Execute("rollback")
         End Sub
 
         Public Function Execute(ByVal CommandText As String) As Recordset
@@ -188,6 +213,8 @@ Namespace ADODB
         Private bağlantı As Connection
         Friend Değişen As New HashSet(Of Integer)
         Public ReadOnly Fields As Fields
+        ''' <summary>Open after a query that returns rows, as in ADO; closed before, after Close, and after a statement that returns none.</summary>
+        Public State As ObjectStateEnum
 
         Public Sub New()
             Fields = New Fields(Me)
@@ -239,6 +266,7 @@ Namespace ADODB
                         kimlikler.Add(If(tablo Is Nothing, -1, r.GetInt64(0)))
                     End While
                 End Using
+                State = ObjectStateEnum.adStateOpen
             End Using
         End Sub
 
@@ -309,6 +337,7 @@ Namespace ADODB
         Public Sub Close()
             Kolonlar.Clear() : satırlar.Clear() : kimlikler.Clear() : Değişen.Clear()
             konum = 0
+            State = ObjectStateEnum.adStateClosed
         End Sub
     End Class
 

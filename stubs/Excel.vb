@@ -49,6 +49,10 @@ Namespace Microsoft.Office.Interop.Excel
         Public Function InchesToPoints(ByVal Inches As Double) As Double
             Return Inches * 72
         End Function
+
+        ''' <summary>Ends the host program; the stand-in has nothing running to end.</summary>
+        Public Sub Quit()
+        End Sub
     End Class
 
     Public Class Window
