@@ -48,4 +48,24 @@ Public Class BaşlangıçTestleri
         Assert.Equal("Yedekli", rs.Fields("adi").Value)
         geri.Close()
     End Sub
+
+    <Fact>
+    Sub Yedek_ve_geri_yükleme_hatası_veritabanını_açık_ve_yerinde_bırakır()
+        TazeVeritabanı()
+        FirmaEkle("F1", "Canlı", "ALICI")
+        Dim frm As New Frm11Yedekleme
+        frm.Show()
+        Cevapla(Sub() frm.BtnYedekle.PerformClick(), dosya:=Yol("yok") & "/yedek.ctk")
+        Assert.StartsWith("HATA OLUŞTU", Mesajlar.Last())
+        Assert.Equal(ADODB.ObjectStateEnum.adStateOpen, conn.State)
+        frm.Close()
+        Dim geri As New Frm11GeriYükleme
+        geri.Show()
+        Cevapla(Sub() geri.BtnYedekle.PerformClick(), dosya:=Yol("datacari.mdb"))
+        Assert.Equal("Veritabanı geri yükleme işlemi tamamlandı.", Mesajlar.Last())
+        Dim rs As New ADODB.Recordset
+        rs.Open("select * from firma", conn)
+        Assert.Equal("Canlı", rs.Fields("adi").Value)
+        geri.Close()
+    End Sub
 End Class

@@ -26,6 +26,30 @@ Public Class CariKartTestleri
     End Sub
 
     <Fact>
+    Sub Kart_tireli_firma_adını_tarihsiz_kaydı_ve_açıklamayı_gösterir()
+        TazeVeritabanı()
+        FirmaEkle("S1", "Alfa-Beta", "SATICI")
+        CariEkle("CK00001", "S1", "Alfa-Beta", "100", "", "05.01.2026")
+        CariEkle("CK00002", "S1", "Alfa-Beta", "", "40", "")
+        Sql("update CariKartlar set açıklama='Fatura' where carikod='CK00002'")
+        Dim kart As New Frm02CariKart0("S1", "Alfa-Beta", "ALIŞ")
+        Cevapla(Sub() kart.Show())
+        Assert.Empty(Mesajlar)
+        With kart.GridCariKartlar
+            Assert.Equal({"CK00001", "CK00002"}, .Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)))
+            Assert.Equal("Fatura", .Rows(1).Cells(9).Value)
+        End With
+        Assert.Equal("60,00", kart.LBLtoplamBakiye.Text)
+        Dim ilk As Date
+        Cevapla(Sub() kart.BtnCariExtre.PerformClick(), diyalog:=Sub(f)
+                                                                       ilk = CType(f, Frm02CariKartYazdir).DTPtarih1.Value
+                                                                       f.Close()
+                                                                   End Sub)
+        Assert.Equal(New Date(2026, 1, 5), ilk.Date)
+        kart.Close()
+    End Sub
+
+    <Fact>
     Sub Yeni_kayıt_sıradaki_kodu_alır_ve_tutarı_sayı_olarak_saklar_düzenleme_yerine_yazar()
         Dim kart = KartAç()
         Dim ekrandaki = Grafikİzle(kart.ChartCari)
@@ -48,6 +72,15 @@ Public Class CariKartTestleri
                                                              End Sub)
         Assert.Equal("100,00", okunan)
         Assert.Equal({"ALACAK", "80"}, Satırlar("select islemtürü, alacaktutarı from CariKartlar where carikod='CK00001'").Single())
+        Seç(kart.GridCariKartlar, "CK00002")
+        Cevapla(Sub() kart.BtnSec.PerformClick(), diyalog:=Sub(f)
+                                                                 Dim d As Frm02CariKartAlisDüzenle = f
+                                                                 d.TxtAlacakTutarı.Text = "yok"
+                                                                 d.BtnKaydet.PerformClick()
+                                                                 d.Close()
+                                                             End Sub)
+        Assert.StartsWith("HATA OLUŞTU", Mesajlar.Single())
+        Assert.Equal({"ALACAK", "250,5"}, Satırlar("select islemtürü, alacaktutarı from CariKartlar where carikod='CK00002'").Single())
         kart.Close()
     End Sub
 

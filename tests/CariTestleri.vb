@@ -47,6 +47,16 @@ Public Class CariTestleri
     End Sub
 
     <Fact>
+    Sub Boş_genel_bakışta_başlık_tıklaması_bir_şey_yapmaz()
+        TazeVeritabanı()
+        Dim frm = Açık()
+        BaşlığaTıkla(frm.GridSatıcılar)
+        BaşlığaTıkla(frm.GridAlıcılar)
+        Assert.Equal(0, frm.Chart1.Series(0).Points.Count)
+        frm.Close()
+    End Sub
+
+    <Fact>
     Sub Onay_kutuları_firma_başına_ve_toplu_kaydedilir()
         İkiSatıcıBirAlıcı()
         Dim frm = Açık()
@@ -90,6 +100,27 @@ Public Class CariTestleri
                      End Sub)
         Assert.Equal("Geçerli seçim için yazdırılacak veri yok.", Mesajlar.Single())
         Assert.False(IO.File.Exists(rapor))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Sub Damga_resmi_yoksa_rapor_verilmez_ve_dosyası_açık_kalmaz()
+        İkiSatıcıBirAlıcı()
+        Dim frm = Açık()
+        Dim rapor = Yol("caridemorapor.pdf")
+        IO.File.Delete(rapor)
+        IO.File.WriteAllText(rapor, "")
+        IO.File.Move(Yol("ctk.jpg"), Yol("ctk.yok"))
+        Try
+            Raporla(frm, Sub(d)
+                             d.RbtnRPRpdf.Checked = True
+                             d.RbtnPDFtablo.Checked = True
+                         End Sub)
+        Finally
+            IO.File.Move(Yol("ctk.yok"), Yol("ctk.jpg"))
+        End Try
+        Assert.Contains(Mesajlar, Function(m) m.Contains("DEMO"))
+        IO.File.Open(rapor, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Close()
         frm.Close()
     End Sub
 

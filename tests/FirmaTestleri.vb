@@ -96,6 +96,11 @@ Public Class FirmaTestleri
         End Using
         Dim frm As New Frm01FirmaAl
         frm.Show()
+        Dim metin = Yol("metin.itk")
+        IO.File.WriteAllText(metin, "veritabanı değil")
+        Cevapla(Sub() frm.BtnAc.PerformClick(), dosya:=metin)
+        Assert.StartsWith("HATA OLUŞTU", Mesajlar.Single())
+        Assert.Equal("", frm.TxtDosyaYolu.Text)
         Cevapla(Sub() frm.BtnAc.PerformClick(), dosya:=ihale)
         Assert.Equal(3, frm.GridFirmalar.Rows.Count)
         frm.GridFirmalar.Rows(0).Cells(1).Value = True

@@ -25,6 +25,9 @@ Public Class ÖdemeTestleri
             .Rows(0).Cells(9).Value = "2000"
             HücreOlayı(kart.GridÖdemeler, "OnCellEndEdit", 9, 0)
             Assert.Equal({"2.000,00", "18,96", "1.161,04"}, {9, 10, 12}.Select(Function(i) CStr(.Rows(0).Cells(i).Value)))
+            .Rows(1).Cells(9).Value = "yok"
+            HücreOlayı(kart.GridÖdemeler, "OnCellEndEdit", 9, 1)
+            Assert.Equal({"0,00", "0,00", "590,00"}, {9, 10, 12}.Select(Function(i) CStr(.Rows(1).Cells(i).Value)))
         End With
         Cevapla(Sub() kart.BtnKaydet.PerformClick())
         Assert.Equal({"15.03.2026", "2.000,00", "18,96", "1.161,04"}, Satırlar("select ödemetarihi, matrah, damgavergisi, ödenecektutar from ödemeler where ödemekodu='ÖDM00001'").Single())

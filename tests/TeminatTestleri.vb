@@ -43,6 +43,16 @@ Public Class TeminatTestleri
     End Sub
 
     <Fact>
+    Sub Boş_genel_bakışta_başlık_tıklaması_bir_şey_yapmaz()
+        TazeVeritabanı()
+        Dim frm As New Frm04TeminatTakibi
+        frm.Show()
+        BaşlığaTıkla(frm.GridFirmalar)
+        Assert.Equal(0, frm.Chart1.Series(0).Points.Count)
+        frm.Close()
+    End Sub
+
+    <Fact>
     Sub Rapor_seçime_ve_sıfır_bakiyeye_göre_pdf_grafik_ve_excel()
         Veriler()
         Teminat("TM00005", "S3", "Gama", "", "30", New Date(2026, 3, 1))
@@ -101,6 +111,32 @@ Public Class TeminatTestleri
         End With
         Assert.Equal({"1.000,00", "400,00", "600,00"}, {frm.LBLborçBakiye.Text, frm.LBLalacakBakiye.Text, frm.LBLtoplamBakiye.Text})
         Assert.Equal({1000.0, 400.0}, frm.ChartTeminat.Series(0).Points.Select(Function(p) p.YValues(0)))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Sub Tarihsiz_teminat_listelenir_hatalı_tutar_sıfırlanır_kayıt_hatası_geri_alınır()
+        Veriler()
+        Sql("insert into Teminatlar (teminatkod, firmakod, firmaadı, islemtarihi, borçtutarı, islemtürü) values ('TM00009', 'S1', 'Alfa', '', '5', 'BORÇ')")
+        Dim frm As New Frm04TeminatFirma("S1", "Alfa")
+        Cevapla(Sub() frm.Show())
+        Assert.Empty(Mesajlar)
+        Assert.Equal(3, frm.GridTeminatlar.Rows.Count)
+        Assert.Equal("605,00", frm.LBLtoplamBakiye.Text)
+        Seç(frm.GridTeminatlar, "TM00001")
+        Dim tutar As String = Nothing
+        Cevapla(Sub() frm.BtnSec.PerformClick(), diyalog:=Sub(f)
+                                                               Dim d As Frm04TeminatDüzenle = f
+                                                               d.TxtBorçTutarı.Text = "yok"
+                                                               OlayıTetikle(d.TxtBorçTutarı, "OnLostFocus", EventArgs.Empty)
+                                                               tutar = d.TxtBorçTutarı.Text
+                                                               d.TxtBorçTutarı.Text = "yok"
+                                                               d.BtnKaydet.PerformClick()
+                                                               d.Close()
+                                                           End Sub)
+        Assert.Equal("0,00", tutar)
+        Assert.StartsWith("HATA OLUŞTU", Mesajlar.Single())
+        Assert.Equal("1000", Satırlar("select borçtutarı from Teminatlar where teminatkod='TM00001'").Single()(0))
         frm.Close()
     End Sub
 

@@ -123,7 +123,17 @@ Public Module Yardımcı
     ''' <summary>Makes a cell current and raises a grid's cell event for it (OnCellClick, OnCellEndEdit, ...), as the user's action does.</summary>
     Public Sub HücreOlayı(ByVal grid As DataGridView, ByVal olay As String, ByVal sütun As Integer, ByVal satır As Integer)
         grid.CurrentCell = grid.Rows(satır).Cells(sütun)
-        GetType(DataGridView).GetMethod(olay, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(DataGridViewCellEventArgs)}, Nothing).Invoke(grid, {New DataGridViewCellEventArgs(sütun, satır)})
+        OlayıTetikle(grid, olay, New DataGridViewCellEventArgs(sütun, satır))
+    End Sub
+
+    ''' <summary>Raises a control's event through its protected On... method (OnLostFocus, OnColumnHeaderMouseClick, ...).</summary>
+    Public Sub OlayıTetikle(ByVal denetim As Control, ByVal olay As String, ByVal e As EventArgs)
+        denetim.GetType().GetMethod(olay, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(denetim, {e})
+    End Sub
+
+    ''' <summary>A click on a grid's column header.</summary>
+    Public Sub BaşlığaTıkla(ByVal grid As DataGridView)
+        OlayıTetikle(grid, "OnColumnHeaderMouseClick", New DataGridViewCellMouseEventArgs(2, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
     End Sub
 
     Public Sub CariEkle(ByVal carikod As String, ByVal firmakod As String, ByVal firmaadı As String, ByVal borç As String, ByVal alacak As String, Optional ByVal faturatarihi As String = "01.01.2026")
