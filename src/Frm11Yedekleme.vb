@@ -39,17 +39,18 @@ TekrarAl:
         varMı = False
         varMı = IO.File.Exists(Filtre)
 
-        ' File.Copy without an overwrite flag throws when the target already exists, so a backup
-        ' file with the same name is deleted first.
-        If varMı = True Then
-            IO.File.Delete(Filtre)
-        End If
-
         YedekYolu = Filtre
 
         Call BaglantıKapat()
 
-TKR:    IO.File.Copy(mdbYolu, YedekYolu)
+        ' The copy is made beside the target first, so a target that is the live file itself is
+        ' read before it is deleted. File.Move does not overwrite, so a backup file with the same
+        ' name is deleted just before it.
+TKR:    IO.File.Copy(mdbYolu, YedekYolu & ".gy", True)
+        If varMı = True Then
+            IO.File.Delete(Filtre)
+        End If
+        IO.File.Move(YedekYolu & ".gy", YedekYolu)
         Call BaglantıAc()
 
         MsgBox("Veritabanı Yedekleme İşlemi Tamamlandı.", vbInformation, "BİLGİ")

@@ -58,6 +58,8 @@ Public Class BaşlangıçTestleri
         Cevapla(Sub() frm.BtnYedekle.PerformClick(), dosya:=Yol("yok") & "/yedek.ctk")
         Assert.StartsWith("HATA OLUŞTU", Mesajlar.Last())
         Assert.Equal(ADODB.ObjectStateEnum.adStateOpen, conn.State)
+        Cevapla(Sub() frm.BtnYedekle.PerformClick(), dosya:=Yol("datacari.mdb"))
+        Assert.Equal("Veritabanı Yedekleme İşlemi Tamamlandı.", Mesajlar.Last())
         frm.Close()
         Dim geri As New Frm11GeriYükleme
         geri.Show()

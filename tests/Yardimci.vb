@@ -56,8 +56,8 @@ Public Module Yardımcı
 
     ''' <summary>
     ''' Runs iş while a timer answers each modal dialog it opens: a message box with the button
-    ''' whose text is yanıt (its first button when yanıt is Nothing), a file dialog with the path dosya,
-    ''' and any other modal form once with diyalog.
+    ''' whose text is yanıt (its first button when yanıt is Nothing), a file dialog once with the path
+    ''' dosya, and any other modal form once with diyalog.
     ''' </summary>
     Public Sub Cevapla(ByVal iş As Action, Optional ByVal yanıt As String = Nothing, Optional ByVal dosya As String = Nothing, Optional ByVal diyalog As Action(Of Form) = Nothing)
         Dim zamanlayıcı As New Timer With {.Interval = 50}
@@ -71,12 +71,12 @@ Public Module Yardımcı
                         Mesajlar.Add(CStr(metin))
                         Dim düğme = If(düğmeler.FirstOrDefault(Function(d) d.Text = yanıt), düğmeler.First())
                         düğme.PerformClick()
-                    ElseIf f.GetType().Name = "DialogForm" AndAlso f.Visible Then
+                    ElseIf f.GetType().Name = "DialogForm" AndAlso f.Visible AndAlso görülen.Add(f) Then
                         If dosya Is Nothing Then
                             düğmeler.First(Function(d) d.Text = "Cancel").PerformClick()
                         Else
                             f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = dosya
-                            düğmeler.First(Function(d) d.Text = "Save" OrElse d.Text = "Open").PerformClick()
+                            f.BeginInvoke(Sub() düğmeler.First(Function(d) d.Text = "Save" OrElse d.Text = "Open").PerformClick())
                         End If
                     ElseIf f.Modal AndAlso f.Visible AndAlso diyalog IsNot Nothing AndAlso görülen.Add(f) Then
                         f.BeginInvoke(Sub() diyalog(f))
