@@ -336,7 +336,8 @@ L0:
             Else
                 pdfReader = New iTextSharp.text.pdf.PdfReader(dysKlasörAdı)
                 oRectangle = pdfReader.GetPageSizeWithRotation(1)
-                pdfStamper = New iTextSharp.text.pdf.PdfStamper(pdfReader, New System.IO.FileStream(PdfEkle, System.IO.FileMode.Create))
+                Dim damgaAkış As New System.IO.FileStream(PdfEkle, System.IO.FileMode.Create)
+                pdfStamper = New iTextSharp.text.pdf.PdfStamper(pdfReader, damgaAkış)
                 oimage = iTextSharp.text.Image.GetInstance(Logo)
 
                 ' An image larger than the page in either direction is first shrunk to fit, and
@@ -364,6 +365,8 @@ L0:
                 Next
 
                 pdfStamper.Close()
+                ' The stamper leaves the file it wrote open, and the next report rewrites that file.
+                damgaAkış.Close()
                 pdfReader.Close()
                 ' Only the stamped copy is kept and opened in the program the system associates
                 ' with PDF files.

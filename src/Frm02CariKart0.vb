@@ -687,8 +687,8 @@ Public Class Frm02CariKart0
             End If
             reader = New iTextSharp.text.pdf.PdfReader(YeniDosyaAdi)
             pageRect = reader.GetPageSizeWithRotation(1)
-            stamper = New iTextSharp.text.pdf.PdfStamper(reader,
-                                        New FileStream(DamgayaVurulancaPDF, FileMode.Create))
+            Dim damgaAkış As New FileStream(DamgayaVurulancaPDF, FileMode.Create)
+            stamper = New iTextSharp.text.pdf.PdfStamper(reader, damgaAkış)
             stampImage = iTextSharp.text.Image.GetInstance(DamgaVurFilePath)
             ' Oversized images are scaled to fit the page, keeping their aspect ratio, and both
             ' branches centre the image. For an 842x595 page and a 1000x500 image, scale 0.842
@@ -711,6 +711,8 @@ Public Class Frm02CariKart0
                 sc.AddImage(stampImage)
             Next
             stamper.Close()
+            ' The stamper leaves the file it wrote open, and the next report rewrites that file.
+            damgaAkış.Close()
             reader.Close()
 
             If File.Exists(YeniDosyaAdi) = True Then File.Delete(YeniDosyaAdi)

@@ -128,7 +128,8 @@ Partial Public Class Frm02CariKartlar
 
             CtkOkuyucu = New iTextSharp.text.pdf.PdfReader(PdfDosyaİsmi)
             mediabox = CtkOkuyucu.GetPageSizeWithRotation(1)
-            stamper = New iTextSharp.text.pdf.PdfStamper(CtkOkuyucu, New FileStream(demoKayıt, FileMode.Create))
+            Dim damgaAkış As New FileStream(demoKayıt, FileMode.Create)
+            stamper = New iTextSharp.text.pdf.PdfStamper(CtkOkuyucu, damgaAkış)
 
             watermark = iTextSharp.text.Image.GetInstance(ctkResimYolu)
 
@@ -158,6 +159,8 @@ Partial Public Class Frm02CariKartlar
             Next
 
             stamper.Close()
+            ' The stamper leaves the file it wrote open, and the next report rewrites that file.
+            damgaAkış.Close()
             CtkOkuyucu.Close()
 
             ' The unstamped intermediate is removed, leaving only the stamped copy, which is then

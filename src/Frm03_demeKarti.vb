@@ -554,7 +554,8 @@ Tekraraldi:
             ' The size of page 1 is used for every page. This suits the output because all its
             ' pages share the same A4 landscape size.
             OnSayfaBoyutları = pdfOkuyucu.GetPageSizeWithRotation(1) 'sayfa 1de exact bounds için objeleri
-            pagestamp = New PdfStamper(pdfOkuyucu, New System.IO.FileStream(sonpdfson, System.IO.FileMode.Create))
+            Dim damgaAkış As New System.IO.FileStream(sonpdfson, System.IO.FileMode.Create)
+            pagestamp = New PdfStamper(pdfOkuyucu, damgaAkış)
 
 
             imageTürel = Image.GetInstance(logoile)
@@ -581,6 +582,8 @@ Tekraraldi:
                 Icerik.AddImage(imageTürel)
             Next
             pagestamp.Close()
+            ' The stamper leaves the file it wrote open, and the next report rewrites that file.
+            damgaAkış.Close()
             pdfOkuyucu.Close()
             If System.IO.File.Exists(pdfDosyaYeri) Then
                 System.IO.File.Delete(pdfDosyaYeri)

@@ -813,7 +813,8 @@ Hata:
             Dim fileMain As pdf.PdfReader = New iTextSharp.text.pdf.PdfReader(pdfKayıt)
             ' Sayfa boyutuna sahibiz 
             Dim mediaBox As iTextSharp.text.Rectangle = CType(fileMain.GetPageSizeWithRotation(1), iTextSharp.text.Rectangle)
-            Dim writer As pdf.PdfStamper = New iTextSharp.text.pdf.PdfStamper(fileMain, New System.IO.FileStream(DosyaAdı, System.IO.FileMode.Create))
+            Dim damgaAkış As New System.IO.FileStream(DosyaAdı, System.IO.FileMode.Create)
+            Dim writer As pdf.PdfStamper = New iTextSharp.text.pdf.PdfStamper(fileMain, damgaAkış)
 
             Dim img As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(VeriDosyaAdı)
             ' An image larger than the page is scaled to fit and centred, with "scale" and "left"
@@ -844,6 +845,8 @@ Hata:
                 cb1.AddImage(img)
             Next
             writer.Close()
+            ' The stamper leaves the file it wrote open, and the next report rewrites that file.
+            damgaAkış.Close()
             r.Close()
 
             ' Only caridemorapor.pdf remains, and Process.Start opens it with the default PDF

@@ -1097,7 +1097,8 @@ H0:
             End If
             oreader1 = New PdfReader(KayıtTamAdı0)
             oPageSize = oreader1.GetPageSizeWithRotation(1)
-            opdfstamp = New PdfStamper(oreader1, New FileStream(kayityeri22, FileMode.Create))
+            Dim damgaAkış As New FileStream(kayityeri22, FileMode.Create)
+            opdfstamp = New PdfStamper(oreader1, damgaAkış)
 
             oimages = iTextSharp.text.Image.GetInstance(dosya)
 
@@ -1123,6 +1124,8 @@ H0:
             Next
 
             opdfstamp.Close()
+            ' The stamper leaves the file it wrote open, and the next report rewrites that file.
+            damgaAkış.Close()
             oreader1.Close()
             If File.Exists(KayıtTamAdı0) Then
                 File.Delete(KayıtTamAdı0)

@@ -125,6 +125,8 @@ Public Class FirmaTestleri
         Dim metin = PdfMetni(rapor)
         Assert.Contains("Akın Ltd", metin)
         Assert.DoesNotContain("Bakır", metin)
+        Cevapla(Sub() frm.SATICILARTEDARİKÇİLERToolStripMenuItem.PerformClick())
+        Assert.Contains("Bakır", PdfMetni(rapor))
         Cevapla(Sub() frm.TÜMÜToolStripMenuItem1.PerformClick())
         Assert.Equal({"Programı DEMO olarak çalıştırdığınız için EXCEL' e aktarma işlemi iptal edildi."}, Mesajlar)
         frm.Close()
