@@ -39,15 +39,20 @@ Public Class BaşlangıçTestleri
         Assert.Equal("Yedekli", Satırlar("select adi from firma", "yedek.ctk").Single()(0))
         frm.Close()
         Sql("delete from firma")
+        Assert.Equal("Yedekli", GeriYükle(yedek))
+    End Sub
+
+    ''' <summary>Restores the database from dosya in the restore window and gives the name of its firm, read through the program's connection.</summary>
+    Private Function GeriYükle(ByVal dosya As String) As String
         Dim geri As New Frm11GeriYükleme
         geri.Show()
-        Cevapla(Sub() geri.BtnYedekle.PerformClick(), dosya:=yedek)
+        Cevapla(Sub() geri.BtnYedekle.PerformClick(), dosya:=dosya)
         Assert.Equal("Veritabanı geri yükleme işlemi tamamlandı.", Mesajlar.Last())
+        geri.Close()
         Dim rs As New ADODB.Recordset
         rs.Open("select * from firma", conn)
-        Assert.Equal("Yedekli", rs.Fields("adi").Value)
-        geri.Close()
-    End Sub
+        Return rs.Fields("adi").Value
+    End Function
 
     <Fact>
     Sub Yedek_ve_geri_yükleme_hatası_veritabanını_açık_ve_yerinde_bırakır()
@@ -61,13 +66,6 @@ Public Class BaşlangıçTestleri
         Cevapla(Sub() frm.BtnYedekle.PerformClick(), dosya:=Yol("datacari.mdb"))
         Assert.Equal("Veritabanı Yedekleme İşlemi Tamamlandı.", Mesajlar.Last())
         frm.Close()
-        Dim geri As New Frm11GeriYükleme
-        geri.Show()
-        Cevapla(Sub() geri.BtnYedekle.PerformClick(), dosya:=Yol("datacari.mdb"))
-        Assert.Equal("Veritabanı geri yükleme işlemi tamamlandı.", Mesajlar.Last())
-        Dim rs As New ADODB.Recordset
-        rs.Open("select * from firma", conn)
-        Assert.Equal("Canlı", rs.Fields("adi").Value)
-        geri.Close()
+        Assert.Equal("Canlı", GeriYükle(Yol("datacari.mdb")))
     End Sub
 End Class
