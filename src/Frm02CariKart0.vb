@@ -713,7 +713,7 @@ Public Class Frm02CariKart0
             stamper.Close()
             ' The stamper leaves the file it wrote open, and the next report rewrites that file.
             damgaAkış.Close()
-            reader.Close()
+            SourceReader.Close()
 
             If File.Exists(YeniDosyaAdi) = True Then File.Delete(YeniDosyaAdi)
             ' Process.Start on a file path opens it with the viewer associated with .pdf files.

@@ -222,16 +222,20 @@ Hata:
 
     End Sub
 
+    ''' <summary>
+    ''' Formats the amount when the box is left, as the credit box does below; text that is not a
+    ''' number is left as typed, and saving reports it.
+    ''' </summary>
     Private Sub TxtBorçTutarı_LostFocus(sender As Object, e As EventArgs) Handles TxtBorçTutarı.LostFocus, TxtBankaFisNo.LostFocus
-        If Not IsNumeric(TxtBorçTutarı.Text) Then TxtBorçTutarı.Text = "0"
-        TxtBorçTutarı.Text = Format(Convert.ToDouble(TxtBorçTutarı.Text), "N")
+        If TxtBorçTutarı.Text = "" Then TxtBorçTutarı.Text = "0"
+        If IsNumeric(TxtBorçTutarı.Text) Then TxtBorçTutarı.Text = Format(Convert.ToDouble(TxtBorçTutarı.Text), "N")
     End Sub
     Private Sub TxtAlacakTutarı_TextChanged(sender As Object, e As EventArgs) Handles TxtAlacakTutarı.TextChanged
 
     End Sub
     Private Sub TxtAlacakTutarı_LostFocus(sender As Object, e As EventArgs) Handles TxtAlacakTutarı.LostFocus
-        If Not IsNumeric(TxtAlacakTutarı.Text) Then TxtAlacakTutarı.Text = "0"
-        TxtAlacakTutarı.Text = Format(Convert.ToDouble(TxtAlacakTutarı.Text), "N")
+        If TxtAlacakTutarı.Text = "" Then TxtAlacakTutarı.Text = "0"
+        If IsNumeric(TxtAlacakTutarı.Text) Then TxtAlacakTutarı.Text = Format(Convert.ToDouble(TxtAlacakTutarı.Text), "N")
     End Sub
 
     Private Sub RBtnBorc_CheckedChanged(sender As Object, e As EventArgs) Handles RBtnBorc.CheckedChanged

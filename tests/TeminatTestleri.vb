@@ -115,7 +115,7 @@ Public Class TeminatTestleri
     End Sub
 
     <Fact>
-    Sub Tarihsiz_teminat_listelenir_hatalı_tutar_sıfırlanır_kayıt_hatası_geri_alınır()
+    Sub Tarihsiz_teminat_listelenir_sayı_olmayan_tutar_kalır_kayıt_hatası_geri_alınır()
         Veriler()
         Sql("insert into Teminatlar (teminatkod, firmakod, firmaadı, islemtarihi, borçtutarı, islemtürü) values ('TM00009', 'S1', 'Alfa', '', '5', 'BORÇ')")
         Dim frm As New Frm04TeminatFirma("S1", "Alfa")
@@ -130,11 +130,10 @@ Public Class TeminatTestleri
                                                                d.TxtBorçTutarı.Text = "yok"
                                                                OlayıTetikle(d.TxtBorçTutarı, "OnLostFocus", EventArgs.Empty)
                                                                tutar = d.TxtBorçTutarı.Text
-                                                               d.TxtBorçTutarı.Text = "yok"
                                                                d.BtnKaydet.PerformClick()
                                                                d.Close()
                                                            End Sub)
-        Assert.Equal("0,00", tutar)
+        Assert.Equal("yok", tutar)
         Assert.StartsWith("HATA OLUŞTU", Mesajlar.Single())
         Assert.Equal("1000", Satırlar("select borçtutarı from Teminatlar where teminatkod='TM00001'").Single()(0))
         frm.Close()
