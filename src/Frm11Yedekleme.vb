@@ -1,8 +1,8 @@
 ''' <summary>
 ''' Copies the live database file at mdbYolu to a path the user picks in a save dialog, and
-''' VeriTabanıYedekle does all of the work. It removes any file already at that path and closes the
-''' connection before the copy. It then reopens the connection, also after an error from any step,
-''' which goes to RealHata.
+''' VeriTabanıYedekle does all of the work. It closes the connection, copies the file beside that
+''' path and then puts the copy in place of any file already there. It then reopens the connection,
+''' also after an error from any step, which goes to RealHata.
 ''' </summary>
 Public Class Frm11Yedekleme
     Dim Bugün As Date
