@@ -1041,7 +1041,7 @@ L0:
         End If
     End Sub
 
-    Private Sub BtnSec_Click(sender As Object, e As EventArgs) Handles BtnDüzenle.Click
+    Private Sub BtnDüzenle_Click(sender As Object, e As EventArgs) Handles BtnDüzenle.Click
         Düzenle()
     End Sub
 

@@ -95,7 +95,7 @@ Public Class Frm02CariKart0
     ''' Load runs after the constructor has set Durum, so the combo is filled for the right account
     ''' side before any firm is selected.
     ''' </summary>
-    Private Sub Frm02CariKart_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm02CariKart0_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         Me.Icon = AnaFrm.Icon
 
@@ -1244,7 +1244,7 @@ Public Class Frm02CariKart0
     ''' Every close, including the KAPAT button, reports OK to a caller that opened this form with
     ''' ShowDialog.
     ''' </summary>
-    Private Sub Frm02CariKart_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Frm02CariKart0_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Me.DialogResult = DialogResult.OK
     End Sub
 

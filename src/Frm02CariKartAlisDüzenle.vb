@@ -30,7 +30,7 @@ Public Class Frm02CariKartAlisDüzenle
         Me.Close()
     End Sub
 
-    Private Sub Frm02CariKartDüzenle_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frm02CariKartAlisDüzenle_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The form takes its icon from AnaFrm.
         Me.Icon = AnaFrm.Icon
 

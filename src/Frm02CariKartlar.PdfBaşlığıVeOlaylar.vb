@@ -298,7 +298,7 @@ Partial Public Class Frm02CariKartlar
     ''' In full-row select mode, a selected column's header keeps the normal header colour instead
     ''' of showing the selection colour.
     ''' </summary>
-    Private Sub GridFirmalar_ColumnStateChanged(sender As Object, e As DataGridViewColumnStateChangedEventArgs) Handles GridSatıcılar.ColumnStateChanged
+    Private Sub GridSatıcılar_ColumnStateChanged(sender As Object, e As DataGridViewColumnStateChangedEventArgs) Handles GridSatıcılar.ColumnStateChanged
         Dim GrdVw As DataGridView = sender
         If GrdVw.SelectionMode = DataGridViewSelectionMode.FullRowSelect Then
             e.Column.HeaderCell.Style.SelectionBackColor = GrdVw.ColumnHeadersDefaultCellStyle.BackColor
@@ -310,7 +310,7 @@ Partial Public Class Frm02CariKartlar
     ''' Clicking a header re-sorts the grid, so the charts are reloaded and recoloured for the
     ''' current row, when there is one.
     ''' </summary>
-    Private Sub GridFirmalar_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles GridSatıcılar.ColumnHeaderMouseClick
+    Private Sub GridSatıcılar_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles GridSatıcılar.ColumnHeaderMouseClick
 
         GrafikYükleSatıcılar()
         If GridSatıcılar.CurrentCell Is Nothing Then Exit Sub
@@ -321,7 +321,7 @@ Partial Public Class Frm02CariKartlar
 
     End Sub
 
-    Private Sub BtnGrafikGizle_Click(sender As Object, e As EventArgs) Handles BtnGrafikGizleAlış.Click
+    Private Sub BtnGrafikGizleAlış_Click(sender As Object, e As EventArgs) Handles BtnGrafikGizleAlış.Click
         ' The button caption doubles as the state flag: ">" means the charts are shown, and
         ' clicking swaps both visibility and caption.
         If BtnGrafikGizleAlış.Text = ">" Then
@@ -338,7 +338,7 @@ Partial Public Class Frm02CariKartlar
     ''' Runs for every cell painted, so both helpers are called many times on each redraw of the
     ''' grid.
     ''' </summary>
-    Private Sub GridFirmalar_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs) Handles GridSatıcılar.CellPainting
+    Private Sub GridSatıcılar_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs) Handles GridSatıcılar.CellPainting
         TxtDüzenleAlış()
         CBoxGösterAlış()
     End Sub
@@ -346,7 +346,7 @@ Partial Public Class Frm02CariKartlar
     ''' <summary>
     ''' Filters on column 2 of the supplier grid.
     ''' </summary>
-    Private Sub TxtArama_TextChanged(sender As Object, e As EventArgs) Handles TxtAramaAlış.TextChanged
+    Private Sub TxtAramaAlış_TextChanged(sender As Object, e As EventArgs) Handles TxtAramaAlış.TextChanged
         FirmaAdıArama(GridSatıcılar, 2, TxtAramaAlış)
     End Sub
 

@@ -468,20 +468,20 @@ Partial Public Class Frm02CariKartlar
             Next i
         End With
     End Sub
-    Private Sub GridFirmalar_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridSatıcılar.CellContentClick
+    Private Sub GridSatıcılar_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridSatıcılar.CellContentClick
     End Sub
     ''' <summary>
     ''' Double-click edits the supplier under the current cell, which the preceding click has
     ''' already moved to.
     ''' </summary>
-    Private Sub GridFirmalar_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridSatıcılar.CellDoubleClick
+    Private Sub GridSatıcılar_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridSatıcılar.CellDoubleClick
         Düzenle(GridSatıcılar)
     End Sub
     ''' <summary>
     ''' The header overlays follow column rectangles, so they are repositioned whenever the grid
     ''' resizes.
     ''' </summary>
-    Private Sub GridFirmalar_Resize(sender As Object, e As EventArgs) Handles GridSatıcılar.Resize
+    Private Sub GridSatıcılar_Resize(sender As Object, e As EventArgs) Handles GridSatıcılar.Resize
         CBoxGösterAlış()
     End Sub
     ''' <summary>
@@ -496,7 +496,7 @@ Partial Public Class Frm02CariKartlar
     ''' row's bars are highlighted, and the grid is passed to OnayKaydet. Header clicks (RowIndex
     ''' -1) exit before any of this.
     ''' </summary>
-    Private Sub GridFirmalar_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridSatıcılar.CellClick
+    Private Sub GridSatıcılar_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridSatıcılar.CellClick
         With GridSatıcılar
             If e.RowIndex < 0 Then
                 Exit Sub
@@ -526,7 +526,7 @@ Partial Public Class Frm02CariKartlar
     ''' The header checkbox sets the no-debt flag on every supplier row to its own state, then
     ''' passes the grid to OnayKaydet.
     ''' </summary>
-    Private Sub CBoxBorcuYoktur_CheckedChanged(sender As Object, e As EventArgs) Handles CBoxBorcuYokturAlış.CheckedChanged
+    Private Sub CBoxBorcuYokturAlış_CheckedChanged(sender As Object, e As EventArgs) Handles CBoxBorcuYokturAlış.CheckedChanged
         With GridSatıcılar
             If CBoxBorcuYokturAlış.Checked = True Then
                 For i = 0 To .Rows.Count - 1
@@ -543,7 +543,7 @@ Partial Public Class Frm02CariKartlar
     ''' <summary>
     ''' Same bulk update for the approval flag in column 7.
     ''' </summary>
-    Private Sub CBoxTKYSOnay_CheckedChanged(sender As Object, e As EventArgs) Handles CBoxTKYSOnayAlış.CheckedChanged
+    Private Sub CBoxTKYSOnayAlış_CheckedChanged(sender As Object, e As EventArgs) Handles CBoxTKYSOnayAlış.CheckedChanged
         With GridSatıcılar
             If CBoxTKYSOnayAlış.Checked = True Then
                 For i = 0 To .Rows.Count - 1

@@ -13,7 +13,7 @@ Public Class Frm02CariAlisListeYazdır
     Public BakiyeSıfır As Boolean
 
 
-    Private Sub Frm02CariListeYazdır_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frm02CariAlisListeYazdır_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         GroupBox6.Enabled = False
     End Sub
 
