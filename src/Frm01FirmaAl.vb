@@ -34,7 +34,6 @@ Public Class Frm01FirmaAl
     ''' </summary>
     Dim conni As ADODB.Connection
     Dim rsi As ADODB.Recordset
-    Dim rsc As New ADODB.Recordset
     ''' <summary>
     ''' Both action buttons stay disabled until a backup has been loaded; SeçimKontrol runs on an
     ''' empty grid here, so it leaves BtnBilgiAl off.
@@ -84,7 +83,6 @@ Hata:
     End Sub
 
     Public Sub Baglanİhale(ByVal xDosyaYolu As String)
-        Dim xSifre As Boolean = False
         Dim xcon As String
         ' Each call creates a new Connection, so a connection left in conni is replaced rather
         ' than reused.

@@ -225,9 +225,6 @@ L0:
     ''' into a separate file or opens the new file directly.
     ''' </summary>
     Sub AddHeaderToPDF(KayıtDosyaAdi As String, xDurumu As String)
-        Dim Ozet As Boolean = False
-        Dim l, kl As Integer
-        Dim cumle As String = String.Empty
 
         Dim reader As PdfReader = Nothing
         Dim sayısı As Integer = 0
@@ -579,7 +576,6 @@ L0:
             End If
         Loop
 
-        Dim SayfaBasiSatirSayisi As Integer = 6
         Dim pdfDosya As Document
         ' The 105-point top margin leaves an empty band on every page; AddHeaderToPDF later draws
         ' the title and column header into that band.
@@ -593,8 +589,6 @@ L0:
         Dim font3 As New iTextSharp.text.Font(xBaseFont, 7, iTextSharp.text.Font.BOLD)
         Dim font4 As New iTextSharp.text.Font(xBaseFont, 8, iTextSharp.text.Font.NORMAL)
         Dim font5 As New iTextSharp.text.Font(xBaseFont, 7, iTextSharp.text.Font.NORMAL)
-        Dim font6 As New iTextSharp.text.Font(xBaseFont, 7, iTextSharp.text.Font.ITALIC)
-        Dim font7 As New iTextSharp.text.Font(xBaseFont, 6, iTextSharp.text.Font.NORMAL)
         If pdfDosya.IsOpen = False Then
             pdfDosya.Open()
         End If
@@ -740,8 +734,6 @@ L0:
         End If
 
         Dim ExcelAciklama As String
-        Dim ExcelDosyaAdi As String = "firmalistesi"
-        Dim Dosya_Duzenle_Adi As String = ""
 
         Me.Cursor = Cursors.WaitCursor
 

@@ -56,7 +56,6 @@ Public Class Frm02CariKart0
     Dim arial As BaseFont
     Dim font0, font1, font2, font3, font4 As iTextSharp.text.Font
     Dim cb As PdfContentByte
-    Dim txt As Phrase
     ''' <summary>
     ''' Subfolder under the startup path that receives statement files. YazdırPDF sets it and
     ''' AddHeaderToPDF reuses it, so it must be set first.
@@ -191,7 +190,6 @@ Public Class Frm02CariKart0
     ''' fields as the previous call set them.
     ''' </summary>
     Sub FirmaKoduAyır(ByVal xFirma As String)
-        Dim xDeger As String = ""
         Dim KL As Integer
         KL = xFirma.Length
         For i = 1 To KL
@@ -577,17 +575,14 @@ Public Class Frm02CariKart0
     ''' or first stamped with a background image into a separate file.
     ''' </summary>
     Sub AddHeaderToPDF(ByVal KayıtDosyaAdi As String)
-        Dim DemoVarmı As Boolean = False
         Dim GeciciSayaç As Integer
         Dim SayfaSayacı As Integer
-        Dim PublicInfoString As String = String.Empty
         Dim SourceReader As PdfReader = Nothing
         Dim SourceReaderPages As Integer = 0
         Dim PDFContent As PdfContentByte = Nothing
         Dim PDFImportedPage As PdfImportedPage = Nothing
         Dim Rotate As Integer = 0
 
-        Dim Font As iTextSharp.text.Font = FontFactory.GetFont("Helvetica", 12, 1, iTextSharp.text.BaseColor.BLUE)
 
         '------------------------------------ Dosya oluşturma bölümü    
         Dim EvrakAdı As String = "cari_extre_alis"
@@ -977,10 +972,7 @@ Public Class Frm02CariKart0
         Dim Font1 As New iTextSharp.text.Font(bfArial, 9, iTextSharp.text.Font.BOLD)
         Dim font2 As New iTextSharp.text.Font(bfArial, 8, iTextSharp.text.Font.BOLD)
         Dim font3 As New iTextSharp.text.Font(bfArial, 7, iTextSharp.text.Font.BOLD)
-        Dim font3_ As New iTextSharp.text.Font(bfArial, 8, iTextSharp.text.Font.NORMAL)
         Dim font4 As New iTextSharp.text.Font(bfArial, 7, iTextSharp.text.Font.NORMAL)
-        Dim font4b As New iTextSharp.text.Font(bfArial, 7, iTextSharp.text.Font.ITALIC)
-        Dim font5 As New iTextSharp.text.Font(bfArial, 6, iTextSharp.text.Font.NORMAL)
         '........................................................................................................
         If pdfDoc.IsOpen() = False Then pdfDoc.Open()
 
@@ -1282,7 +1274,6 @@ Public Class Frm02CariKart0
 
         SutAdı = 1 : SutDeğer = 2 : SutDetay = 3
 
-        Dim strWebSayfasiniKaydetmeKlasoru As String = "cari-extre-"
         Dim EvrakAdi As String = ""
 
         Me.Cursor = Cursors.WaitCursor

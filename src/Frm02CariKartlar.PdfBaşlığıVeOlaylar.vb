@@ -197,7 +197,6 @@ Partial Public Class Frm02CariKartlar
         font1 = New iTextSharp.text.Font(Font, 14, iTextSharp.text.Font.BOLD)
         font2 = New iTextSharp.text.Font(Font, 9, iTextSharp.text.Font.BOLD)
         font3 = New iTextSharp.text.Font(Font, 7, iTextSharp.text.Font.BOLD)
-        Dim yukseklik As Integer = 20
         Dim Boslukluk As Integer = 25
         Dim renk As New iTextSharp.text.BaseColor(System.Drawing.Color.LightBlue)
 
@@ -393,7 +392,6 @@ Partial Public Class Frm02CariKartlar
 
     Private Sub TabControlDurum_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControlDurum.SelectedIndexChanged
         Dim ındex As Integer = TabControlDurum.SelectedIndex
-        Dim secilitab As TabPage = TabControlDurum.SelectedTab
 
         If ındex = 0 Then
             ' The chart panel is sized to two fifths of the form. For a form 1001 pixels wide,

@@ -32,7 +32,6 @@ Public Class Frm03ÖdemeKarti
     ''' is drawn.
     ''' </summary>
     Dim cb As PdfContentByte
-    Dim txt As Phrase
     ''' <summary>
     ''' Subfolder under the startup path where PDFs are written. YazdırPDF sets it and
     ''' AddHeaderToPDF reads it, so YazdırPDF must run first.
@@ -445,7 +444,6 @@ Tekraraldi:
     ''' the result directly.
     ''' </summary>
     Sub AddHeaderToPDF(KayıtDosyaAdi As String)
-        Dim VARMI As Boolean = False
         Dim sayac As Integer = 0
         Dim SayfaSırası As Integer = 0
         Dim EvrakAdı As String = String.Empty
@@ -788,9 +786,6 @@ Tekrar:
         Dim font2 As Font = New Font(arialp, 8, iTextSharp.text.Font.BOLD)
         Dim font3 As Font = New Font(arialp, 7, iTextSharp.text.Font.BOLD)
         Dim font5 As Font = New Font(arialp, 8, iTextSharp.text.Font.NORMAL)
-        Dim font5D As Font = New Font(arialp, 7, iTextSharp.text.Font.NORMAL)
-        Dim font5Y As Font = New Font(arialp, 7, iTextSharp.text.Font.ITALIC)
-        Dim font6 As Font = New Font(arialp, 6, iTextSharp.text.Font.NORMAL)
 
         If Not pdfDoc.IsOpen Then
             pdfDoc.Open()
@@ -900,7 +895,6 @@ Hata:
         End If
 
         Dim dosyaismi As String = "ödeme_kartı-"
-        Dim dosyaNo As String = ""
         Me.Cursor = Cursors.WaitCursor
         Call ModülCari.KurumBilgileriYükleme()
         Dim KlasörAdi As String = Application.StartupPath

@@ -7,7 +7,6 @@ Public Class Frm04TeminatDüzenle
     Dim FirmaKodu As String
     Dim FirmaAdı As String
     Dim SonTeminatKod As String
-    Dim TeminatTürü As String
     ''' <summary>
     ''' Pass an empty xTeminatKod to open the form for a new record, or an existing code to edit it.
     ''' xSonTeminatKod is the code the next free guarantee code is counted up from.

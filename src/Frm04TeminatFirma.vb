@@ -624,7 +624,6 @@ Public Class Frm04TeminatFirma
             varSayı = varSayı + 1
             GoTo 10
         End If
-        Dim XSatirSayisi As Integer = 6
         ' Landscape A4 with a 115-point top margin. The body rows start that far down, leaving
         ' room for the title block and header row that are drawn above them on the final pages.
         Dim pdfDoc As New Document(PageSize.A4.Rotate, 20, 20, 115, 20)
@@ -632,14 +631,8 @@ Public Class Frm04TeminatFirma
         Dim PdfYaz As pdf.PdfWriter = PdfWriter.GetInstance(pdfDoc, pdfAkış)
         Dim bfTimes As pdf.BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         ' ArialFont5, built on Tahoma at 7 points, is the only font used for body cells.
-        Dim ArialFont0 As New Font(bfTimes, 12, iTextSharp.text.Font.BOLD)
         Dim ArialFont1 As New Font(bfTimes, 9, iTextSharp.text.Font.BOLD)
-        Dim ArialFont2 As New Font(bfTimes, 8, iTextSharp.text.Font.BOLD)
-        Dim ArialFont3 As New Font(bfTimes, 7, iTextSharp.text.Font.BOLD)
-        Dim ArialFont4 As New Font(bfTimes, 8, iTextSharp.text.Font.NORMAL)
         Dim ArialFont5 As New Font(bfTimes, 7, iTextSharp.text.Font.NORMAL)
-        Dim ArialFont6 As New Font(bfTimes, 7, iTextSharp.text.Font.ITALIC)
-        Dim ArialFont7 As New Font(bfTimes, 6, iTextSharp.text.Font.NORMAL)
         If pdfDoc.IsOpen() = False Then
             pdfDoc.Open()
         End If
@@ -724,10 +717,7 @@ Hata:
     ''' branch.
     ''' </summary>
     Sub AddHeaderToPDF(KayıtDosyaAdi As String)
-        Dim iVarligi = False
-        Dim sayfasayisi = 0
         Dim i = 0
-        Dim strTempFile = String.Empty
         Dim r As pdf.PdfReader = Nothing
         Dim n As Integer = 0
         Dim cb As pdf.PdfContentByte = Nothing
@@ -980,7 +970,7 @@ Hata:
 
         pdfDoc.Add(Ptablo)
 
-        Dim tas, i As Integer
+        Dim i As Integer
         Dim Ksutunsayisi As Integer = GridTeminatlar.ColumnCount
         Dim Ptablo1 = New pdf.PdfPTable(Ksutunsayisi)
         Ptablo1.TotalWidth = pdfDoc.PageSize.Width - pdfDoc.LeftMargin - pdfDoc.RightMargin
@@ -1001,7 +991,6 @@ Hata:
             End If
         Next
         Ptablo1.SetWidths(vGenisidencel)
-        Dim k As Integer
         With GridTeminatlar
             For i = 0 To .ColumnCount - 1
                 ' Header text comes from the bound grid columns, which carry the DataTable column
@@ -1022,7 +1011,6 @@ Hata:
         ' pdfyazar.PageNumber is the page being written and xSayfaSayısı is the source page count,
         ' e.g. "Sayfa 2 / 3".
         altsayfamet = "Sayfa " & pdfyazar.PageNumber & " / " & xSayfaSayısı
-        Dim sayfaNofontgenis As Single = arialBase.GetWidthPoint(altsayfamet, 8)
         Dim arial As pdf.BaseFont = pdf.BaseFont.CreateFont(pdf.BaseFont.HELVETICA, pdf.BaseFont.CP1252, pdf.BaseFont.NOT_EMBEDDED)
         cb = pdfyazar.DirectContent
         Dim placeHolder As pdf.PdfTemplate = cb.CreateTemplate(100, 100)
@@ -1091,10 +1079,7 @@ Hata:
         Dim x1satır As Integer = 1
         Dim x1Sutun As Integer = 1
         Dim x1Metin As String
-        Dim x1Hucre As String
         Dim X1RowSayısı As Integer
-        Dim Brc As Excel.Border
-        Dim Aln As Excel.XlHAlign
         x1Metin = ""
         x1Metin = "T E M İ N A T     E X T R E"
         ' The summary rows keep the last three columns for labels and amounts. With 12 columns the

@@ -39,7 +39,6 @@ Public Class Frm04TeminatTakibi
     Dim arial As BaseFont
     Dim font0, font1, font2, font3, font4 As iTextSharp.text.Font
     Dim cb As PdfContentByte
-    Dim txt As Phrase
     ''' <summary>
     ''' The folder name and numbering counter are set by YazdırPDF and read again by AddHeaderToPDF,
     ''' which continues counting from Dsy when it names the final file.
@@ -354,7 +353,6 @@ Public Class Frm04TeminatTakibi
 
         Cursor = Cursors.WaitCursor
         KurumBilgileriYükleme()
-        Dim Yol As String = Application.StartupPath
         Dim excel As Microsoft.Office.Interop.Excel.Application
         Dim WB As Microsoft.Office.Interop.Excel.Workbook
         Dim WS As Microsoft.Office.Interop.Excel.Worksheet
@@ -998,8 +996,6 @@ H0:
     Sub AddHeaderToPDF(KayıtDosyaAdi As String, xRaporSecimi As String)
         Dim Kontrol As Boolean = False
         Dim x As Integer = 0
-        Dim fx As Integer = 0
-        Dim Kayityeri As String = String.Empty
         Dim oreader As PdfReader = Nothing
         Dim pagescont As Integer = 0
         Dim pdfcb As PdfContentByte = Nothing
@@ -1149,7 +1145,6 @@ H0:
         Dim pFont0 As Font = New iTextSharp.text.Font(arial, 14, iTextSharp.text.Font.BOLD)
         Dim Font01 As Font = New iTextSharp.text.Font(arial, 9, iTextSharp.text.Font.BOLD)
         Dim pFont2 As Font = New iTextSharp.text.Font(arial, 7, iTextSharp.text.Font.BOLD)
-        Dim pdfboslukbir As Integer = 20
         Dim pdfboslukiki As Integer = 25
         Dim BC_1 As iTextSharp.text.BaseColor = New BaseColor(System.Drawing.Color.LightBlue)
 

@@ -6,7 +6,6 @@
 ''' number and description.
 ''' </summary>
 Public Class Frm11GeriYükleme
-    Dim Bugün As Date
     Dim YedekYolu As String
     Private ConnYedek As New ADODB.Connection
     Private rsYedek As New ADODB.Recordset

@@ -5,7 +5,6 @@
 ''' also after an error from any step, which goes to RealHata.
 ''' </summary>
 Public Class Frm11Yedekleme
-    Dim Bugün As Date
     Dim YedekYolu As String
     Private ConnYedek As New ADODB.Connection
     Private rsYedek As New ADODB.Recordset
