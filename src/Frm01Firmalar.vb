@@ -324,7 +324,7 @@ L0:
             Dim Top As Single = 0
             Dim numberOfPages As Integer = 0
             Dim Logo As String = Application.StartupPath & "\ctk.jpg"
-            Dim PdfEkle As String = Application.StartupPath & "\caridemorapor.pdf"
+            Dim demoKayıt As String = Application.StartupPath & "\caridemorapor.pdf"
             ' Without the logo file, a message is shown and the file from the previous pass is
             ' deleted; it is opened for stamping only when the logo is there.
             If Not System.IO.File.Exists(Logo) Then
@@ -333,7 +333,7 @@ L0:
             Else
                 pdfReader = New iTextSharp.text.pdf.PdfReader(dysKlasörAdı)
                 oRectangle = pdfReader.GetPageSizeWithRotation(1)
-                Dim damgaAkış As New System.IO.FileStream(PdfEkle, System.IO.FileMode.Create)
+                Dim damgaAkış As New System.IO.FileStream(demoKayıt, System.IO.FileMode.Create)
                 pdfStamper = New iTextSharp.text.pdf.PdfStamper(pdfReader, damgaAkış)
                 oimage = iTextSharp.text.Image.GetInstance(Logo)
 
@@ -368,7 +368,7 @@ L0:
                 ' Only the stamped copy is kept and opened in the program the system associates
                 ' with PDF files.
                 If System.IO.File.Exists(dysKlasörAdı) Then System.IO.File.Delete(dysKlasörAdı)
-                System.Diagnostics.Process.Start(PdfEkle)
+                System.Diagnostics.Process.Start(demoKayıt)
             End If
         Else
             System.Diagnostics.Process.Start(dysKlasörAdı)

@@ -740,8 +740,8 @@ Public Class Frm02CariKart0
         FirmaTable.LockedWidth = True
         ' Relative widths 3:14:2:2:2 over the full text width, for label, wide value, total
         ' caption, total amount and chart.
-        Dim FirmaWidts = New Single() {3, 14, 2, 2, 2}
-        FirmaTable.SetWidths(FirmaWidts)
+        Dim FirmaWidths = New Single() {3, 14, 2, 2, 2}
+        FirmaTable.SetWidths(FirmaWidths)
         '-1-
         Dim FirmaCell = New PdfPCell(New Phrase("C A R İ   E X T R E", Font0))
         FirmaCell.VerticalAlignment = Element.ALIGN_MIDDLE
@@ -773,12 +773,12 @@ Public Class Frm02CariKart0
         ChartCari.SaveImage(ms, DataVisualization.Charting.ChartImageFormat.Jpeg)
 
         '-Resmi oluştur
-        Dim QRcod As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(ms.GetBuffer())
+        Dim GrafikResmi As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(ms.GetBuffer())
         '-PDF üzerinde yükseklik gen oranla
-        QRcod.ScaleToFit(99, 99)
-        QRcod.Border = iTextSharp.text.Rectangle.BOX
-        QRcod.BorderColor = iTextSharp.text.BaseColor.BLACK
-        Dim ResimHucre = New PdfPCell(QRcod)
+        GrafikResmi.ScaleToFit(99, 99)
+        GrafikResmi.Border = iTextSharp.text.Rectangle.BOX
+        GrafikResmi.BorderColor = iTextSharp.text.BaseColor.BLACK
+        Dim ResimHucre = New PdfPCell(GrafikResmi)
         ResimHucre.VerticalAlignment = Element.ALIGN_MIDDLE
         ResimHucre.HorizontalAlignment = Element.ALIGN_RIGHT
         ' The image cell spans several rows in the last column, so the following cells fill the

@@ -47,11 +47,11 @@ Partial Public Class Frm02CariKartlar
 
         ' Running sums of grid columns 3, 4 and 5 over the exported rows only; they end up in
         ' sheet columns D, E and F of the totals row.
-        Dim PuanTop, OrtFiyatTop, MinFiyatTop As Double
-        PuanTop = 0
+        Dim BorçTop, AlacakTop, BakiyeTop As Double
+        BorçTop = 0
 
-        OrtFiyatTop = 0
-        MinFiyatTop = 0
+        AlacakTop = 0
+        BakiyeTop = 0
 
         '------------------------------------OFFİCE MODÜLÜ Kİ EXCEL'DİR--------------------------------
         XlsPath = Application.StartupPath
@@ -225,11 +225,11 @@ Partial Public Class Frm02CariKartlar
 
                             ' Columns 3–5 are summed from the same string just written, so each
                             ' exported row needs a numeric value in them. With values 10 and 2.5
-                            ' in column 3 across two rows, PuanTop ends as 12.5; a non-numeric
+                            ' in column 3 across two rows, BorçTop ends as 12.5; a non-numeric
                             ' value raises an error and goes to Hata.
-                            If j = 3 Then PuanTop = PuanTop + Convert.ToDouble(SatırBilgisi)
-                            If j = 4 Then OrtFiyatTop = OrtFiyatTop + Convert.ToDouble(SatırBilgisi)
-                            If j = 5 Then MinFiyatTop = MinFiyatTop + Convert.ToDouble(SatırBilgisi)
+                            If j = 3 Then BorçTop = BorçTop + Convert.ToDouble(SatırBilgisi)
+                            If j = 4 Then AlacakTop = AlacakTop + Convert.ToDouble(SatırBilgisi)
+                            If j = 5 Then BakiyeTop = BakiyeTop + Convert.ToDouble(SatırBilgisi)
                         Next
 
                         ' The sheet row moves on only after a row has been written, so filtered
@@ -274,9 +274,9 @@ Partial Public Class Frm02CariKartlar
                                 MyRange4.Borders.LineStyle = Excel.XlLineStyle.xlContinuous
                                 MyRange4 = Nothing
 
-                                If j = 3 Then PuanTop = PuanTop + Convert.ToDouble(SatırBilgisi)
-                                If j = 4 Then OrtFiyatTop = OrtFiyatTop + Convert.ToDouble(SatırBilgisi)
-                                If j = 5 Then MinFiyatTop = MinFiyatTop + Convert.ToDouble(SatırBilgisi)
+                                If j = 3 Then BorçTop = BorçTop + Convert.ToDouble(SatırBilgisi)
+                                If j = 4 Then AlacakTop = AlacakTop + Convert.ToDouble(SatırBilgisi)
+                                If j = 5 Then BakiyeTop = BakiyeTop + Convert.ToDouble(SatırBilgisi)
                             Next
 
                             SatırSayısı = SatırSayısı + 1
@@ -319,9 +319,9 @@ Partial Public Class Frm02CariKartlar
                                 MyRange4.Borders.LineStyle = Excel.XlLineStyle.xlContinuous
                                 MyRange4 = Nothing
 
-                                If j = 3 Then PuanTop = PuanTop + Convert.ToDouble(SatırBilgisi)
-                                If j = 4 Then OrtFiyatTop = OrtFiyatTop + Convert.ToDouble(SatırBilgisi)
-                                If j = 5 Then MinFiyatTop = MinFiyatTop + Convert.ToDouble(SatırBilgisi)
+                                If j = 3 Then BorçTop = BorçTop + Convert.ToDouble(SatırBilgisi)
+                                If j = 4 Then AlacakTop = AlacakTop + Convert.ToDouble(SatırBilgisi)
+                                If j = 5 Then BakiyeTop = BakiyeTop + Convert.ToDouble(SatırBilgisi)
                             Next
 
                             SatırSayısı = SatırSayısı + 1
@@ -364,9 +364,9 @@ Partial Public Class Frm02CariKartlar
                                 MyRange4.Borders.LineStyle = Excel.XlLineStyle.xlContinuous
                                 MyRange4 = Nothing
 
-                                If j = 3 Then PuanTop = PuanTop + Convert.ToDouble(SatırBilgisi)
-                                If j = 4 Then OrtFiyatTop = OrtFiyatTop + Convert.ToDouble(SatırBilgisi)
-                                If j = 5 Then MinFiyatTop = MinFiyatTop + Convert.ToDouble(SatırBilgisi)
+                                If j = 3 Then BorçTop = BorçTop + Convert.ToDouble(SatırBilgisi)
+                                If j = 4 Then AlacakTop = AlacakTop + Convert.ToDouble(SatırBilgisi)
+                                If j = 5 Then BakiyeTop = BakiyeTop + Convert.ToDouble(SatırBilgisi)
                             Next
 
                             SatırSayısı = SatırSayısı + 1
@@ -409,9 +409,9 @@ Partial Public Class Frm02CariKartlar
                                 MyRange4.Borders.LineStyle = Excel.XlLineStyle.xlContinuous
                                 MyRange4 = Nothing
 
-                                If j = 3 Then PuanTop = PuanTop + Convert.ToDouble(SatırBilgisi)
-                                If j = 4 Then OrtFiyatTop = OrtFiyatTop + Convert.ToDouble(SatırBilgisi)
-                                If j = 5 Then MinFiyatTop = MinFiyatTop + Convert.ToDouble(SatırBilgisi)
+                                If j = 3 Then BorçTop = BorçTop + Convert.ToDouble(SatırBilgisi)
+                                If j = 4 Then AlacakTop = AlacakTop + Convert.ToDouble(SatırBilgisi)
+                                If j = 5 Then BakiyeTop = BakiyeTop + Convert.ToDouble(SatırBilgisi)
                             Next
 
                             SatırSayısı = SatırSayısı + 1
@@ -454,9 +454,9 @@ Partial Public Class Frm02CariKartlar
                                 MyRange4.Borders.LineStyle = Excel.XlLineStyle.xlContinuous
                                 MyRange4 = Nothing
 
-                                If j = 3 Then PuanTop = PuanTop + Convert.ToDouble(SatırBilgisi)
-                                If j = 4 Then OrtFiyatTop = OrtFiyatTop + Convert.ToDouble(SatırBilgisi)
-                                If j = 5 Then MinFiyatTop = MinFiyatTop + Convert.ToDouble(SatırBilgisi)
+                                If j = 3 Then BorçTop = BorçTop + Convert.ToDouble(SatırBilgisi)
+                                If j = 4 Then AlacakTop = AlacakTop + Convert.ToDouble(SatırBilgisi)
+                                If j = 5 Then BakiyeTop = BakiyeTop + Convert.ToDouble(SatırBilgisi)
                             Next
 
                             SatırSayısı = SatırSayısı + 1
@@ -480,27 +480,27 @@ Partial Public Class Frm02CariKartlar
             MyRange10.Borders.LineStyle = Excel.XlLineStyle.xlContinuous
             MyRange10 = Nothing
 
-            '----------PUAN TOPLAMI SATIRI 
+            '----------BORÇ TOPLAMI SATIRI 
             Dim MyRange11 As Excel.Range = CType(objWorkSheet, _
              Excel._Worksheet).Range(objWorkSheet.Cells(SatırSayısı, 4), objWorkSheet.Cells(SatırSayısı, 4))
             ' The "N" format uses the current culture with two decimals, and the result is stored
             ' as text. For example, 1234.5 becomes "1,234.50" under en-US and "1.234,50" under
             ' tr-TR.
-            MyRange11.Value = PuanTop.ToString("N")
+            MyRange11.Value = BorçTop.ToString("N")
             MyRange11.Borders.LineStyle = Excel.XlLineStyle.xlContinuous
             MyRange11 = Nothing
-            '----------ORTALAMA FİYAT TOPLAM SATIRI 
+            '----------ALACAK TOPLAMI SATIRI 
             Dim MyRange12 As Excel.Range = CType(objWorkSheet, _
              Excel._Worksheet).Range(objWorkSheet.Cells(SatırSayısı, 5), objWorkSheet.Cells(SatırSayısı, 5))
             ' Lands in column E, under grid column 4, following the j + 1 mapping.
-            MyRange12.Value = OrtFiyatTop.ToString("N")
+            MyRange12.Value = AlacakTop.ToString("N")
             MyRange12.Borders.LineStyle = Excel.XlLineStyle.xlContinuous
             MyRange12 = Nothing
-            '----------MİNİMUM FİYAT TOPLAMI SATIRI 
+            '----------BAKİYE TOPLAMI SATIRI 
             Dim MyRange13 As Excel.Range = CType(objWorkSheet, _
              Excel._Worksheet).Range(objWorkSheet.Cells(SatırSayısı, 6), objWorkSheet.Cells(SatırSayısı, 6))
             ' Lands in column F, under grid column 5.
-            MyRange13.Value = MinFiyatTop.ToString("N")
+            MyRange13.Value = BakiyeTop.ToString("N")
             MyRange13.Borders.LineStyle = Excel.XlLineStyle.xlContinuous
             MyRange13 = Nothing
 

@@ -41,8 +41,6 @@ Partial Public Class Frm02CariKartlar
             Dim R As Rectangle
             Dim P As New Point
             Dim S As New Size()
-            ColumnIndex = 1
-            R = New Rectangle
             ColumnIndex = 2
             ' With cutOverflow False the full column width is returned even when the column is
             ' partly scrolled out of view.
@@ -71,8 +69,6 @@ Partial Public Class Frm02CariKartlar
             Dim R As Rectangle
             Dim P As New Point
             Dim S As New Size()
-            ColumnIndex = 1
-            R = New Rectangle
             ColumnIndex = 6
             R = .GetColumnDisplayRectangle(ColumnIndex, False)
             P = R.Location
@@ -105,8 +101,6 @@ Partial Public Class Frm02CariKartlar
             Dim R As Rectangle
             Dim P As New Point
             Dim S As New Size()
-            ColumnIndex = 1
-            R = New Rectangle
             ColumnIndex = 2
             R = .GetColumnDisplayRectangle(ColumnIndex, False)
             P = R.Location
@@ -131,8 +125,6 @@ Partial Public Class Frm02CariKartlar
             Dim R As Rectangle
             Dim P As New Point
             Dim S As New Size()
-            ColumnIndex = 1
-            R = New Rectangle
             ColumnIndex = 6
             R = .GetColumnDisplayRectangle(ColumnIndex, False)
             P = R.Location
@@ -175,8 +167,6 @@ Partial Public Class Frm02CariKartlar
             rs = New Recordset
             rs.Open(sql, conn, Adodb.CursorTypeEnum.adOpenDynamic, Adodb.LockTypeEnum.adLockOptimistic)
             Dim n As Integer
-            Dim firma As String
-            Dim Satir As String()
             ' EOF and BOF both true means the query returned no rows; the empty branch then leaves
             ' the grid empty.
             If rs.EOF And rs.BOF Then
@@ -186,9 +176,7 @@ Partial Public Class Frm02CariKartlar
                     ' The row about to be added sits at index n-1; column 0 gets n only as a
                     ' provisional number, which is replaced after sorting.
                     n = .Rows.Count + 1
-                    firma = n.ToString
-                    Satir = {firma}
-                    .Rows.Add(Satir)
+                    .Rows.Add(n.ToString)
                     .Rows(n - 1).Cells(1).Value = rs.Fields("kodu").Value & ""
                     .Rows(n - 1).Cells(2).Value = rs.Fields("adi").Value & ""
                     .Rows(n - 1).Cells(3).Value = BorcGöster(GridSatıcılar.Rows(n - 1).Cells(1).Value & "").ToString("N")
@@ -202,7 +190,6 @@ Partial Public Class Frm02CariKartlar
                     If rs.Fields("tkysonay").Value & "" = "EVET" Then GridSatıcılar.Rows(n - 1).Cells(7).Value = True Else GridSatıcılar.Rows(n - 1).Cells(7).Value = False
                     ' A negative balance tints the whole row, so the -750.00 example turns pink.
                     If CDbl(.Rows(n - 1).Cells(5).Value) < 0 Then .Rows(n - 1).DefaultCellStyle.BackColor = Color.LightPink
-                    n += 1
                     rs.MoveNext()
                 End While
             End If
@@ -255,15 +242,12 @@ Partial Public Class Frm02CariKartlar
             rs = New Recordset
             rs.Open(sql, conn, Adodb.CursorTypeEnum.adOpenDynamic, Adodb.LockTypeEnum.adLockOptimistic)
             Dim n As Integer
-            Dim firma As String, Satir As String()
             If rs.EOF And rs.BOF Then
             Else
                 rs.MoveFirst()
                 While Not rs.EOF
                     n = .Rows.Count + 1
-                    firma = n.ToString
-                    Satir = {firma}
-                    .Rows.Add(Satir)
+                    .Rows.Add(n.ToString)
                     .Rows(n - 1).Cells(1).Value = rs.Fields("kodu").Value & ""
                     .Rows(n - 1).Cells(2).Value = rs.Fields("adi").Value & ""
                     .Rows(n - 1).Cells(3).Value = BorcGöster(GridAlıcılar.Rows(n - 1).Cells(1).Value & "").ToString("N")
@@ -272,7 +256,6 @@ Partial Public Class Frm02CariKartlar
                     If rs.Fields("borcuyoktur").Value & "" = "EVET" Then GridAlıcılar.Rows(n - 1).Cells(6).Value = True Else GridAlıcılar.Rows(n - 1).Cells(6).Value = False
                     If rs.Fields("tkysonay").Value & "" = "EVET" Then GridAlıcılar.Rows(n - 1).Cells(7).Value = True Else GridAlıcılar.Rows(n - 1).Cells(7).Value = False
                     If CDbl(.Rows(n - 1).Cells(5).Value) < 0 Then .Rows(n - 1).DefaultCellStyle.BackColor = Color.LightPink
-                    n += 1
                     rs.MoveNext()
                 End While
             End If

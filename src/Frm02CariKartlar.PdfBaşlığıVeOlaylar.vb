@@ -391,9 +391,9 @@ Partial Public Class Frm02CariKartlar
     End Sub
 
     Private Sub TabControlDurum_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControlDurum.SelectedIndexChanged
-        Dim ındex As Integer = TabControlDurum.SelectedIndex
+        Dim index As Integer = TabControlDurum.SelectedIndex
 
-        If ındex = 0 Then
+        If index = 0 Then
             ' The chart panel is sized to two fifths of the form. For a form 1001 pixels wide,
             ' 2002 / 5 = 400.4, which is stored as 400.
             TabControl1.Width = ((Me.Width * 2) / 5)
@@ -404,7 +404,7 @@ Partial Public Class Frm02CariKartlar
             FirmaYükleSatıcılar()
 
 
-        ElseIf ındex = 1 Then
+        ElseIf index = 1 Then
             TabControl2.Width = ((Me.Width * 2) / 5)
             CBoxGösterSatış()
             TxtDüzenleSatış()

@@ -526,7 +526,7 @@ Tekraraldi:
         If ihaleModülPssw.DemoBoolean = False Then
             Dim pdfOkuyucu As PdfReader = Nothing
             Dim pagestamp As PdfStamper = Nothing
-            Dim imageTürel As Image = Nothing
+            Dim damgaResmi As Image = Nothing
             Dim Icerik As PdfContentByte = Nothing
             Dim OnSayfaBoyutları As Rectangle = Nothing
             Dim deltaX As Single
@@ -534,12 +534,12 @@ Tekraraldi:
 
             Dim sayfasayaçi As Integer = 0
 
-            Dim logoile As String = Application.StartupPath & "\ctk.jpg"
-            Dim sonpdfson As String = Application.StartupPath & "\caridemorapor.pdf"
+            Dim ctkResimYolu As String = Application.StartupPath & "\ctk.jpg"
+            Dim demoKayıt As String = Application.StartupPath & "\caridemorapor.pdf"
 
             ' If the image is missing, the user is warned and the numbered file is deleted,
             ' leaving no report; it is opened for stamping only after this check.
-            If Not System.IO.File.Exists(logoile) Then
+            If Not System.IO.File.Exists(ctkResimYolu) Then
 
                 MsgBox("Programı DEMO olarak çalıştırdığınız için raporlar bölümünü kullanamazsınız.", MsgBoxStyle.Critical, "UYARI")
                 If System.IO.File.Exists(pdfDosyaYeri) Then
@@ -552,32 +552,32 @@ Tekraraldi:
             ' The size of page 1 is used for every page. This suits the output because all its
             ' pages share the same A4 landscape size.
             OnSayfaBoyutları = pdfOkuyucu.GetPageSizeWithRotation(1) 'sayfa 1de exact bounds için objeleri
-            Dim damgaAkış As New System.IO.FileStream(sonpdfson, System.IO.FileMode.Create)
+            Dim damgaAkış As New System.IO.FileStream(demoKayıt, System.IO.FileMode.Create)
             pagestamp = New PdfStamper(pdfOkuyucu, damgaAkış)
 
 
-            imageTürel = Image.GetInstance(logoile)
+            damgaResmi = Image.GetInstance(ctkResimYolu)
             ' The image is scaled down only if it is larger than the page. In either case it is
             ' centred by splitting the spare width and height evenly.
-            If imageTürel.Width > OnSayfaBoyutları.Width OrElse imageTürel.Height > OnSayfaBoyutları.Height Then
-                imageTürel.ScaleToFit(OnSayfaBoyutları.Width, OnSayfaBoyutları.Height)
+            If damgaResmi.Width > OnSayfaBoyutları.Width OrElse damgaResmi.Height > OnSayfaBoyutları.Height Then
+                damgaResmi.ScaleToFit(OnSayfaBoyutları.Width, OnSayfaBoyutları.Height)
                 ' On an 842x595 A4 landscape page, a 400x300 image gets deltaX = (842 - 400) / 2 =
                 ' 221 and deltaY = (595 - 300) / 2 = 147.5.
-                deltaX = (OnSayfaBoyutları.Width - imageTürel.ScaledWidth) / 2
-                deltaY = (OnSayfaBoyutları.Height - imageTürel.ScaledHeight) / 2
+                deltaX = (OnSayfaBoyutları.Width - damgaResmi.ScaledWidth) / 2
+                deltaY = (OnSayfaBoyutları.Height - damgaResmi.ScaledHeight) / 2
             Else
-                deltaX = (OnSayfaBoyutları.Width - imageTürel.Width) / 2
-                deltaY = (OnSayfaBoyutları.Height - imageTürel.Height) / 2
+                deltaX = (OnSayfaBoyutları.Width - damgaResmi.Width) / 2
+                deltaY = (OnSayfaBoyutları.Height - damgaResmi.Height) / 2
             End If
 
-            imageTürel.SetAbsolutePosition(deltaX, deltaY)
+            damgaResmi.SetAbsolutePosition(deltaX, deltaY)
             sayfasayaçi = pdfOkuyucu.NumberOfPages
             For i = 1 To sayfasayaçi
                 ' Using the under-content layer puts the image beneath the page's own text and
                 ' tables.
                 Icerik = pagestamp.GetUnderContent(i)
 
-                Icerik.AddImage(imageTürel)
+                Icerik.AddImage(damgaResmi)
             Next
             pagestamp.Close()
             ' The stamper leaves the file it wrote open, and the next report rewrites that file.
@@ -588,7 +588,7 @@ Tekraraldi:
             End If
 
             ' Opens the stamped file with the program the system associates with PDF.
-            Process.Start(sonpdfson)
+            Process.Start(demoKayıt)
         Else
             Process.Start(pdfDosyaYeri)
         End If

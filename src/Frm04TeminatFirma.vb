@@ -788,11 +788,11 @@ Hata:
         ' beneath the text of every page. Otherwise the teminat-N.pdf file is opened as it is.
         If DemoBoolean = False Then
             Dim DosyaAdı As String
-            Dim VeriDosyaAdı As String = Application.StartupPath & "\ctk.jpg"
+            Dim ctkResimYolu As String = Application.StartupPath & "\ctk.jpg"
             DosyaAdı = Application.StartupPath & "\caridemorapor.pdf"
             ' Without ctk.jpg, a message is shown, the teminat-N.pdf file is deleted and the
             ' export stops before the file is opened for stamping.
-            If System.IO.File.Exists(VeriDosyaAdı) = False Then
+            If System.IO.File.Exists(ctkResimYolu) = False Then
                 MsgBox("Programı DEMO olarak çalıştırdığınız için raporlar bölümünü kullanamazsınız.", MsgBoxStyle.Critical, "UYARI")
                 If System.IO.File.Exists(pdfKayıt) Then
                     System.IO.File.Delete(pdfKayıt)
@@ -806,7 +806,7 @@ Hata:
             Dim damgaAkış As New System.IO.FileStream(DosyaAdı, System.IO.FileMode.Create)
             Dim writer As pdf.PdfStamper = New iTextSharp.text.pdf.PdfStamper(fileMain, damgaAkış)
 
-            Dim img As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(VeriDosyaAdı)
+            Dim img As iTextSharp.text.Image = iTextSharp.text.Image.GetInstance(ctkResimYolu)
             ' An image larger than the page is scaled to fit and centred, with "scale" and "left"
             ' holding the x and y offsets. For an 842x595 page and a 1000x500 image the fit factor
             ' is 0.842, giving 842x421 placed at (0, 87).

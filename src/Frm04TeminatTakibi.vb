@@ -1082,7 +1082,7 @@ H0:
             Dim nop As Integer = 0
 
             Dim dosya As String = Application.StartupPath + "\ctk.jpg"
-            Dim kayityeri22 As String = Application.StartupPath + "\caridemorapor.pdf"
+            Dim demoKayıt As String = Application.StartupPath + "\caridemorapor.pdf"
             ' Without ctk.jpg, the report is refused: the unstamped final file is deleted and
             ' nothing is opened, before the file is opened for stamping.
             If File.Exists(dosya) Then
@@ -1093,7 +1093,7 @@ H0:
             End If
             oreader1 = New PdfReader(KayıtTamAdı0)
             oPageSize = oreader1.GetPageSizeWithRotation(1)
-            Dim damgaAkış As New FileStream(kayityeri22, FileMode.Create)
+            Dim damgaAkış As New FileStream(demoKayıt, FileMode.Create)
             opdfstamp = New PdfStamper(oreader1, damgaAkış)
 
             oimages = iTextSharp.text.Image.GetInstance(dosya)
@@ -1126,7 +1126,7 @@ H0:
             If File.Exists(KayıtTamAdı0) Then
                 File.Delete(KayıtTamAdı0)
             End If
-            Process.Start(kayityeri22)
+            Process.Start(demoKayıt)
 
         Else
             ' When DemoBoolean is True, the final file is opened directly with no stamp.
