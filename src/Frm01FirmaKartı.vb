@@ -196,7 +196,7 @@ L0:
 L1:
         If Not rs Is Nothing AndAlso rs.State = ObjectStateEnum.adStateOpen Then rs.Close()
         rs = Nothing
-        MsgBox(Err.Description.ToString, MsgBoxStyle.MsgBoxHelp, "Hata Uyarısı")
+        MsgBox(Err.Description, MsgBoxStyle.MsgBoxHelp, "Hata Uyarısı")
     End Sub
 
     ''' <summary>

@@ -580,7 +580,7 @@ L0:
         ' The 105-point top margin leaves an empty band on every page; AddHeaderToPDF later draws
         ' the title and column header into that band.
         pdfDosya = New Document(PageSize.A4.Rotate, 20, 20, 105, 20)
-        Dim pdfAkış As New System.IO.FileStream(KayıtDosyaAdi.ToString, System.IO.FileMode.Create)
+        Dim pdfAkış As New System.IO.FileStream(KayıtDosyaAdi, System.IO.FileMode.Create)
         Dim pdfYazici As PdfWriter = PdfWriter.GetInstance(pdfDosya, pdfAkış)
         Dim xBaseFont As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
         Dim font0 As New iTextSharp.text.Font(xBaseFont, 12, iTextSharp.text.Font.BOLD)

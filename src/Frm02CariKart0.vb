@@ -892,8 +892,8 @@ Public Class Frm02CariKart0
             For i = 0 To .ColumnCount - 1
                 Yazi = .Columns(i).HeaderText
                 Dim kolonisimi As New PdfPCell(New Phrase(Yazi, font2))
-                kolonisimi.VerticalAlignment = 5
-                kolonisimi.HorizontalAlignment = 1
+                kolonisimi.VerticalAlignment = Element.ALIGN_MIDDLE
+                kolonisimi.HorizontalAlignment = Element.ALIGN_CENTER
                 kolonisimi.MinimumHeight = SatirYuksekligi * 1.4
                 kolonisimi.BorderWidth = 0.3
                 kolonisimi.BackgroundColor = clr
@@ -965,7 +965,7 @@ Public Class Frm02CariKart0
         ' at the top of each final page. This local pdfDoc hides the class field that
         ' PDF_üst_baslik uses later.
         Dim pdfDoc = New Document(PageSize.A4.Rotate, 20, 20, 115, 20) '(soldan,sağdan, üstten, alttan)
-        Dim writer = PdfWriter.GetInstance(pdfDoc, New FileStream(Kayıtİsim.ToString, FileMode.Create))
+        Dim writer = PdfWriter.GetInstance(pdfDoc, New FileStream(Kayıtİsim, FileMode.Create))
 
         Dim bfArial As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim Font0 As New iTextSharp.text.Font(bfArial, 12, iTextSharp.text.Font.BOLD)
@@ -1035,14 +1035,14 @@ Public Class Frm02CariKart0
                         ' Debit, credit and balance are reprinted with two decimals and grouping,
                         ' right aligned. Other cells print their text, left aligned.
                         Yazi = FormatNumber(CDbl(.Rows(i).Cells(j).Value), 2, , , TriState.True)
-                        bosCell.HorizontalAlignment = 2
+                        bosCell.HorizontalAlignment = Element.ALIGN_RIGHT
                         bosCell = New PdfPCell(New Phrase(Yazi, font4))
-                        bosCell.VerticalAlignment = 5
-                        bosCell.HorizontalAlignment = 2  ' Yatay hizalama
+                        bosCell.VerticalAlignment = Element.ALIGN_MIDDLE
+                        bosCell.HorizontalAlignment = Element.ALIGN_RIGHT  ' Yatay hizalama
                     Else
                         Yazi = .Rows(i).Cells(j).Value & ""
                         bosCell = New PdfPCell(New Phrase(Yazi, font4))
-                        bosCell.VerticalAlignment = 5
+                        bosCell.VerticalAlignment = Element.ALIGN_MIDDLE
                         bosCell.HorizontalAlignment = Element.ALIGN_LEFT
                     End If
                     bosCell.MinimumHeight = 22

@@ -683,8 +683,8 @@ hata:
             ' The image is wrapped in a borderless one-cell table that spans the full content
             ' width, so the cell's alignment settings place it on the page.
             Dim hucre = New PdfPCell(pdfImage)
-            hucre.HorizontalAlignment = 1
-            hucre.VerticalAlignment = 5
+            hucre.HorizontalAlignment = Element.ALIGN_CENTER
+            hucre.VerticalAlignment = Element.ALIGN_MIDDLE
             hucre.BorderWidth = 0
 
             pdfTabloAna.AddCell(hucre)

@@ -1,6 +1,3 @@
-#Disable Warning BC42105 ' İşlev, tüm kod yollarından değer döndürmüyor
-#Disable Warning BC42105 ' İşlev, tüm kod yollarından değer döndürmüyor
-#Disable Warning BC42105 ' İşlev, tüm kod yollarından değer döndürmüyor
 Imports System.Data.OleDb
 Imports System.Drawing.Printing
 Imports System.IO

@@ -779,7 +779,7 @@ Tekrar:
         ' page.
         pdfDoc = New Document(PageSize.A4.Rotate, 20, 20, 95, 20)
 
-        pdfyazar = PdfWriter.GetInstance(pdfDoc, New System.IO.FileStream(pdfDosyaYeri.ToString, IO.FileMode.Create))
+        pdfyazar = PdfWriter.GetInstance(pdfDoc, New System.IO.FileStream(pdfDosyaYeri, IO.FileMode.Create))
         Dim arialp As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim font0 As Font = New Font(arialp, 12, iTextSharp.text.Font.BOLD)
         Dim font1 As Font = New Font(arialp, 9, iTextSharp.text.Font.BOLD)

@@ -627,7 +627,7 @@ Public Class Frm04TeminatFirma
         ' Landscape A4 with a 115-point top margin. The body rows start that far down, leaving
         ' room for the title block and header row that are drawn above them on the final pages.
         Dim pdfDoc As New Document(PageSize.A4.Rotate, 20, 20, 115, 20)
-        Dim pdfAkış As New FileStream(pdfKayıt.ToString, FileMode.Create)
+        Dim pdfAkış As New FileStream(pdfKayıt, FileMode.Create)
         Dim PdfYaz As pdf.PdfWriter = PdfWriter.GetInstance(pdfDoc, pdfAkış)
         Dim bfTimes As pdf.BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         ' ArialFont5, built on Tahoma at 7 points, is the only font used for body cells.
@@ -669,15 +669,15 @@ Public Class Frm04TeminatFirma
                     ' left-aligned (0).
                     If k = 5 Or k = 6 Or k = 7 Then
                         XSatirMetin = FormatNumber(CDbl(.Rows(i).Cells(k).Value), 2, , , TriState.True)
-                        pc1.HorizontalAlignment = 2
+                        pc1.HorizontalAlignment = pdf.PdfPCell.ALIGN_RIGHT
                         pc1 = New pdf.PdfPCell(New Phrase(XSatirMetin, ArialFont5))
                         pc1.VerticalAlignment = pdf.PdfPCell.ALIGN_MIDDLE
-                        pc1.HorizontalAlignment = 2
+                        pc1.HorizontalAlignment = pdf.PdfPCell.ALIGN_RIGHT
                     Else
                         XSatirMetin = .Rows(i).Cells(k).Value & ""
                         pc1 = New pdf.PdfPCell(New Phrase(XSatirMetin, ArialFont5))
                         pc1.VerticalAlignment = pdf.PdfPCell.ALIGN_MIDDLE
-                        pc1.HorizontalAlignment = 0
+                        pc1.HorizontalAlignment = pdf.PdfPCell.ALIGN_LEFT
                     End If
 
                     pc1.MinimumHeight = 22
@@ -802,7 +802,7 @@ Hata:
             ' Dosyaları belirtilen yollara göre açıyoruz 
             Dim fileMain As pdf.PdfReader = New iTextSharp.text.pdf.PdfReader(pdfKayıt)
             ' Sayfa boyutuna sahibiz 
-            Dim mediaBox As iTextSharp.text.Rectangle = CType(fileMain.GetPageSizeWithRotation(1), iTextSharp.text.Rectangle)
+            Dim mediaBox As iTextSharp.text.Rectangle = fileMain.GetPageSizeWithRotation(1)
             Dim damgaAkış As New System.IO.FileStream(DosyaAdı, System.IO.FileMode.Create)
             Dim writer As pdf.PdfStamper = New iTextSharp.text.pdf.PdfStamper(fileMain, damgaAkış)
 
@@ -889,27 +889,27 @@ Hata:
         ' the chart cell, which spans the following rows in the last column.
         Dim pc1 = New pdf.PdfPCell(New Phrase("T E M İ N A T     E X T R E", FontT))
         pc1.VerticalAlignment = pdf.PdfPCell.ALIGN_MIDDLE
-        pc1.HorizontalAlignment = 1
+        pc1.HorizontalAlignment = pdf.PdfPCell.ALIGN_CENTER
         pc1.BorderWidth = 0
         pc1.Colspan = 2
         pc1.MinimumHeight = ilkh
         Ptablo.AddCell(pc1)
         pc1 = New pdf.PdfPCell(New Phrase(LBL1.Text, FontK))
         pc1.VerticalAlignment = pdf.PdfPCell.ALIGN_MIDDLE
-        pc1.HorizontalAlignment = 0
+        pc1.HorizontalAlignment = pdf.PdfPCell.ALIGN_LEFT
         pc1.BorderWidth = 0
         pc1.MinimumHeight = ilkh
         Ptablo.AddCell(pc1)
         pc1 = New pdf.PdfPCell(New Phrase(LBLborçBakiye.Text, FontK))
         pc1.VerticalAlignment = pdf.PdfPCell.ALIGN_MIDDLE
-        pc1.HorizontalAlignment = 2
+        pc1.HorizontalAlignment = pdf.PdfPCell.ALIGN_RIGHT
         pc1.BorderWidth = 0
         pc1.MinimumHeight = ilkh
         Ptablo.AddCell(pc1)
 
         Dim Pc2 As New PdfPCell(grafik)
         Pc2.VerticalAlignment = PdfPCell.ALIGN_MIDDLE
-        Pc2.HorizontalAlignment = 2
+        Pc2.HorizontalAlignment = pdf.PdfPCell.ALIGN_RIGHT
         Pc2.Rowspan = 4
         Pc2.BorderWidth = 0
         Pc2.MinimumHeight = ilkh
@@ -919,51 +919,51 @@ Hata:
         Yazi = "KURUM :"
         pc1 = New pdf.PdfPCell(New Phrase(Yazi, FontK))
         pc1.VerticalAlignment = pdf.PdfPCell.ALIGN_MIDDLE
-        pc1.HorizontalAlignment = 0
+        pc1.HorizontalAlignment = pdf.PdfPCell.ALIGN_LEFT
         pc1.BorderWidth = 0
         pc1.MinimumHeight = ilkh
         Ptablo.AddCell(pc1)
         Yazi = KurumAdı
         pc1 = New pdf.PdfPCell(New Phrase(Yazi, FontK))
         pc1.VerticalAlignment = pdf.PdfPCell.ALIGN_MIDDLE
-        pc1.HorizontalAlignment = 0
+        pc1.HorizontalAlignment = pdf.PdfPCell.ALIGN_LEFT
         pc1.BorderWidth = 0
         pc1.MinimumHeight = ilkh
         Ptablo.AddCell(pc1)
         pc1 = New pdf.PdfPCell(New Phrase(LBL2.Text, FontK))
         pc1.VerticalAlignment = pdf.PdfPCell.ALIGN_MIDDLE
-        pc1.HorizontalAlignment = 0
+        pc1.HorizontalAlignment = pdf.PdfPCell.ALIGN_LEFT
         pc1.BorderWidth = 0
         pc1.MinimumHeight = ilkh
         Ptablo.AddCell(pc1)
         pc1 = New pdf.PdfPCell(New Phrase(LBLalacakBakiye.Text, FontK))
         pc1.VerticalAlignment = pdf.PdfPCell.ALIGN_MIDDLE
-        pc1.HorizontalAlignment = 2
+        pc1.HorizontalAlignment = pdf.PdfPCell.ALIGN_RIGHT
         pc1.BorderWidth = 0
         pc1.MinimumHeight = ilkh
         Ptablo.AddCell(pc1)
         ' Row three holds the firm's combo text, then the balance label and amount.
         pc1 = New pdf.PdfPCell(New Phrase("AİT OLDUĞU FİRMA : ", FontK))
         pc1.VerticalAlignment = pdf.PdfPCell.ALIGN_MIDDLE
-        pc1.HorizontalAlignment = 0
+        pc1.HorizontalAlignment = pdf.PdfPCell.ALIGN_LEFT
         pc1.BorderWidth = 0
         pc1.MinimumHeight = ilkh
         Ptablo.AddCell(pc1)
         pc1 = New pdf.PdfPCell(New Phrase(CBoxFirma.Text, FontK))
         pc1.VerticalAlignment = pdf.PdfPCell.ALIGN_MIDDLE
-        pc1.HorizontalAlignment = 0
+        pc1.HorizontalAlignment = pdf.PdfPCell.ALIGN_LEFT
         pc1.BorderWidth = 0
         pc1.MinimumHeight = ilkh
         Ptablo.AddCell(pc1)
         pc1 = New pdf.PdfPCell(New Phrase(LBL3.Text, FontK))
         pc1.VerticalAlignment = pdf.PdfPCell.ALIGN_MIDDLE
-        pc1.HorizontalAlignment = 0
+        pc1.HorizontalAlignment = pdf.PdfPCell.ALIGN_LEFT
         pc1.BorderWidth = 0
         pc1.MinimumHeight = ilkh
         Ptablo.AddCell(pc1)
         pc1 = New pdf.PdfPCell(New Phrase(LBLtoplamBakiye.Text, FontK))
         pc1.VerticalAlignment = pdf.PdfPCell.ALIGN_MIDDLE
-        pc1.HorizontalAlignment = 2
+        pc1.HorizontalAlignment = pdf.PdfPCell.ALIGN_RIGHT
         pc1.BorderWidth = 0
         pc1.MinimumHeight = ilkh
         Ptablo.AddCell(pc1)
@@ -998,7 +998,7 @@ Hata:
                 Yazi = .Columns(i).HeaderText
                 pc1 = New pdf.PdfPCell(New Phrase(Yazi, FontS))
                 pc1.VerticalAlignment = pdf.PdfPCell.ALIGN_MIDDLE
-                pc1.HorizontalAlignment = 1
+                pc1.HorizontalAlignment = pdf.PdfPCell.ALIGN_CENTER
                 ' Header cells are 28 points high (20 x 1.4) on a light green background.
                 pc1.MinimumHeight = ilkh * 1.4
                 pc1.BorderWidth = 0.3

@@ -656,7 +656,7 @@ H0:
         ' draws the title and column headers. That method draws each imported page at the origin
         ' of a same-size A4 page.
         Dim pdfDoc As Document = New Document(iTextSharp.text.PageSize.A4, 20.0F, 20.0F, 98.0F, 20.0F)
-        Dim pdfAkış As New FileStream(KayıtTamAdı.ToString, FileMode.Create)
+        Dim pdfAkış As New FileStream(KayıtTamAdı, FileMode.Create)
         Dim pdfyazar As PdfWriter = PdfWriter.GetInstance(pdfDoc, pdfAkış)
 
         Dim arial As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
@@ -932,7 +932,7 @@ H0:
         ' Same page setup as the table PDF, so the reserved top area again stays clear for the
         ' header drawn later.
         Dim pdfDoc As Document = New Document(iTextSharp.text.PageSize.A4, 20.0F, 20.0F, 98.0F, 20.0F)
-        Dim pdfyazar As PdfWriter = PdfWriter.GetInstance(pdfDoc, New FileStream(KayıtTamAdı.ToString, FileMode.Create))
+        Dim pdfyazar As PdfWriter = PdfWriter.GetInstance(pdfDoc, New FileStream(KayıtTamAdı, FileMode.Create))
 
         Dim arial As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
         Dim pFont0 As Font = New iTextSharp.text.Font(arial, 12, iTextSharp.text.Font.BOLD)

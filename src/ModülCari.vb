@@ -228,7 +228,7 @@ Hata:
 Hata:
         If Not rs Is Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
         rs = Nothing
-        MsgBox(Err.Description.ToString, MsgBoxStyle.MsgBoxHelp, "Hata Uyarısı")
+        MsgBox(Err.Description, MsgBoxStyle.MsgBoxHelp, "Hata Uyarısı")
     End Sub
 
     Public Sub KurumBilgiTemizle()
