@@ -3,7 +3,6 @@ Imports ADODB
 Imports iTextSharp.text
 Imports iTextSharp.text.pdf
 Imports iTextSharp.text.html
-Imports iTextSharp.text.io
 Imports System.IO
 Imports Excel = Microsoft.Office.Interop.Excel
 Imports System.Drawing.Printing
