@@ -232,7 +232,6 @@ L0:
         Dim page As PdfImportedPage = Nothing
         Dim rotation As Integer = 0
 
-        Dim İçerikFont As Font = FontFactory.GetFont("Helvetica", 12, Font.BOLD, BaseColor.BLUE)
 
         Dim dvschDosyaAdi As String = "firma_listesi"
         Dim dysKlasörAdı As String
@@ -387,7 +386,6 @@ L0:
         Dim font1 As New iTextSharp.text.Font(xBaseFont, 9, iTextSharp.text.Font.BOLD)
         Dim font2 As New iTextSharp.text.Font(xBaseFont, 7, iTextSharp.text.Font.BOLD)
 
-        Dim SatırYükseliği As Integer = 20
         Dim HücreYükseliği As Integer = 25
         Dim BaslıkArkaPlan As New BaseColor(Color.LightBlue)
         Dim Tablo As New PdfPTable(1)
@@ -583,11 +581,7 @@ L0:
         Dim pdfAkış As New System.IO.FileStream(KayıtDosyaAdi, System.IO.FileMode.Create)
         Dim pdfYazici As PdfWriter = PdfWriter.GetInstance(pdfDosya, pdfAkış)
         Dim xBaseFont As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
-        Dim font0 As New iTextSharp.text.Font(xBaseFont, 12, iTextSharp.text.Font.BOLD)
         Dim font1 As New iTextSharp.text.Font(xBaseFont, 9, iTextSharp.text.Font.BOLD)
-        Dim font2 As New iTextSharp.text.Font(xBaseFont, 8, iTextSharp.text.Font.BOLD)
-        Dim font3 As New iTextSharp.text.Font(xBaseFont, 7, iTextSharp.text.Font.BOLD)
-        Dim font4 As New iTextSharp.text.Font(xBaseFont, 8, iTextSharp.text.Font.NORMAL)
         Dim font5 As New iTextSharp.text.Font(xBaseFont, 7, iTextSharp.text.Font.NORMAL)
         If pdfDosya.IsOpen = False Then
             pdfDosya.Open()

@@ -960,7 +960,6 @@ Public Class Frm02CariKart0
         Loop
 
 
-        Dim Grid_Kolon_Sayisi As Integer = 6
         ' The 115-point top margin keeps the body clear of the header that AddHeaderToPDF places
         ' at the top of each final page. This local pdfDoc hides the class field that
         ' PDF_üst_baslik uses later.
@@ -968,10 +967,7 @@ Public Class Frm02CariKart0
         Dim writer = PdfWriter.GetInstance(pdfDoc, New FileStream(Kayıtİsim, FileMode.Create))
 
         Dim bfArial As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
-        Dim Font0 As New iTextSharp.text.Font(bfArial, 12, iTextSharp.text.Font.BOLD)
         Dim Font1 As New iTextSharp.text.Font(bfArial, 9, iTextSharp.text.Font.BOLD)
-        Dim font2 As New iTextSharp.text.Font(bfArial, 8, iTextSharp.text.Font.BOLD)
-        Dim font3 As New iTextSharp.text.Font(bfArial, 7, iTextSharp.text.Font.BOLD)
         Dim font4 As New iTextSharp.text.Font(bfArial, 7, iTextSharp.text.Font.NORMAL)
         '........................................................................................................
         If pdfDoc.IsOpen() = False Then pdfDoc.Open()
@@ -1281,7 +1277,6 @@ Public Class Frm02CariKart0
         '.....................................................       
         KurumBilgileriYükleme()
 
-        Dim xKlasör As String = System.Windows.Forms.Application.StartupPath
 
         ' Creating the Application object starts Excel through COM interop. It keeps running
         ' because the window is handed to the user instead of being closed.
@@ -1411,7 +1406,6 @@ Public Class Frm02CariKart0
         '------------------------------------------------------------
 
         EvrakAdi = ""
-        Dim xSR As Integer = 1
 
         With GridCariKartlar
             For j = 0 To .ColumnCount - 1

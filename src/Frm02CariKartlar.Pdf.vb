@@ -60,14 +60,8 @@ Partial Public Class Frm02CariKartlar
         ' render from the Tahoma file in the system fonts folder. CreateFont raises and the export
         ' ends at hata if that file is absent.
         Dim bf As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
-        Dim font8 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 12, iTextSharp.text.Font.BOLD)
         Dim font6 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 9, iTextSharp.text.Font.BOLD)
-        Dim font5 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 8, iTextSharp.text.Font.BOLD)
-        Dim font4 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 7, iTextSharp.text.Font.BOLD)
-        Dim font1 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 8, iTextSharp.text.Font.NORMAL)
         Dim font2 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 7, iTextSharp.text.Font.NORMAL)
-        Dim font7 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 7, iTextSharp.text.Font.ITALIC)
-        Dim font3 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 6, iTextSharp.text.Font.NORMAL)
 
         If doc.IsOpen() = False Then doc.Open()
 
@@ -625,15 +619,6 @@ hata:
         xAdet = 6
         Dim doc As iTextSharp.text.Document = New iTextSharp.text.Document(PageSize.A4, 20, 20, 98, 20)
         Dim writer As iTextSharp.text.pdf.PdfWriter = PdfWriter.GetInstance(doc, New FileStream(dosyaAdı.ToString(), FileMode.Create))
-        Dim bf As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
-        Dim font8 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 12, iTextSharp.text.Font.BOLD)
-        Dim font6 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 9, iTextSharp.text.Font.BOLD)
-        Dim font5 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 8, iTextSharp.text.Font.BOLD)
-        Dim font4 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 7, iTextSharp.text.Font.BOLD)
-        Dim font1 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 8, iTextSharp.text.Font.NORMAL)
-        Dim font2 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 7, iTextSharp.text.Font.NORMAL)
-        Dim font7 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 7, iTextSharp.text.Font.ITALIC)
-        Dim font3 As iTextSharp.text.Font = New iTextSharp.text.Font(bf, 6, iTextSharp.text.Font.NORMAL)
 
         If doc.IsOpen() = False Then doc.Open()
 
@@ -644,8 +629,6 @@ hata:
         Do
 
 
-            Dim altbilgi As String = ""
-            Dim pdfhucre As New PdfPCell(New Phrase(altbilgi, font6))
 
             Dim pdfTabloAna As New PdfPTable(1)
 

@@ -17,9 +17,6 @@ Partial Public Class Frm02CariKartlar
     ''' </summary>
     Sub AddHeaderToPDF(ByVal KayıtDosyaAdi As String, ByVal Xdurum As String)
         Dim DEMO As Boolean = False
-        Dim ToplamSayı As Integer = 0
-        Dim SayfaSayısı As Integer = 0
-        Dim AraSonuç As String = String.Empty
         Dim reader As iTextSharp.text.pdf.PdfReader = Nothing
         Dim n As Integer = 0
         Dim cb As iTextSharp.text.pdf.PdfContentByte = Nothing

@@ -444,15 +444,12 @@ Tekraraldi:
     ''' the result directly.
     ''' </summary>
     Sub AddHeaderToPDF(KayıtDosyaAdi As String)
-        Dim sayac As Integer = 0
         Dim SayfaSırası As Integer = 0
-        Dim EvrakAdı As String = String.Empty
         Dim pdfReader As PdfReader = Nothing
         Dim sayfadönde As Integer = 0
         Dim üst As PdfContentByte = Nothing
         Dim sayfa As PdfImportedPage = Nothing
         Dim rotate As Integer = 0
-        Dim yazıfont2 As Font = FontFactory.GetFont("Helvetica", 12, iTextSharp.text.Font.BOLD, BaseColor.BLUE)
 
         Dim dosyaismi = "ödeme_kartı-"
 
@@ -774,17 +771,13 @@ Tekrar:
             GoTo Tekrar
         End If
 
-        Dim sabityükseklik As Integer = 6
         ' The 95-point top margin leaves room for the header that AddHeaderToPDF draws on each
         ' page.
         pdfDoc = New Document(PageSize.A4.Rotate, 20, 20, 95, 20)
 
         pdfyazar = PdfWriter.GetInstance(pdfDoc, New System.IO.FileStream(pdfDosyaYeri, IO.FileMode.Create))
         Dim arialp As BaseFont = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
-        Dim font0 As Font = New Font(arialp, 12, iTextSharp.text.Font.BOLD)
         Dim font1 As Font = New Font(arialp, 9, iTextSharp.text.Font.BOLD)
-        Dim font2 As Font = New Font(arialp, 8, iTextSharp.text.Font.BOLD)
-        Dim font3 As Font = New Font(arialp, 7, iTextSharp.text.Font.BOLD)
         Dim font5 As Font = New Font(arialp, 8, iTextSharp.text.Font.NORMAL)
 
         If Not pdfDoc.IsOpen Then
@@ -894,10 +887,8 @@ Hata:
             Exit Sub
         End If
 
-        Dim dosyaismi As String = "ödeme_kartı-"
         Me.Cursor = Cursors.WaitCursor
         Call ModülCari.KurumBilgileriYükleme()
-        Dim KlasörAdi As String = Application.StartupPath
 
         Dim exApp As New Microsoft.Office.Interop.Excel.Application
         Dim oBooks As Microsoft.Office.Interop.Excel.Workbook

@@ -120,7 +120,6 @@ Public Class Frm04TeminatFirma
     ''' hyphen leaves both fields unchanged.
     ''' </summary>
     Sub FirmaKoduAyır(xFirma As String)
-        Dim Yazı As String = ""
         For l = 1 To xFirma.Length
             If Mid(xFirma, l, 1) = "-" Then
                 FirmaKodu = Mid(xFirma, 1, l - 1)
@@ -1078,7 +1077,6 @@ Hata:
         Dim x1satır As Integer = 1
         Dim x1Sutun As Integer = 1
         Dim x1Metin As String
-        Dim X1RowSayısı As Integer
         x1Metin = ""
         x1Metin = "T E M İ N A T     E X T R E"
         ' The summary rows keep the last three columns for labels and amounts. With 12 columns the

@@ -348,8 +348,6 @@ Public Class Frm04TeminatTakibi
 
         ' Any runtime error from here on jumps to H0, which reports it and restores the cursor.
         On Error GoTo H0
-        Dim xfrmAdı As String = "cari_kartlar_listesi-"
-        Dim KayıtDosyaAdi As String = ""
 
         Cursor = Cursors.WaitCursor
         KurumBilgileriYükleme()
@@ -651,7 +649,6 @@ H0:
             GoTo 5
         End If
 
-        Dim sayfano As Integer = 6
         ' The 98-point top margin keeps the body clear of the area where AddHeaderToPDF later
         ' draws the title and column headers. That method draws each imported page at the origin
         ' of a same-size A4 page.
@@ -661,14 +658,8 @@ H0:
 
         Dim arial As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
 
-        Dim pFont0 As Font = New iTextSharp.text.Font(arial, 12, iTextSharp.text.Font.BOLD)
         Dim Font01 As Font = New iTextSharp.text.Font(arial, 9, iTextSharp.text.Font.BOLD)
-        Dim pFont1 As Font = New iTextSharp.text.Font(arial, 8, iTextSharp.text.Font.BOLD)
-        Dim pFont2 As Font = New iTextSharp.text.Font(arial, 7, iTextSharp.text.Font.BOLD)
-        Dim pFont3 As Font = New iTextSharp.text.Font(arial, 8, iTextSharp.text.Font.NORMAL)
         Dim Font3_1 As Font = New iTextSharp.text.Font(arial, 7, iTextSharp.text.Font.NORMAL)
-        Dim Font3_2 As Font = New iTextSharp.text.Font(arial, 7, iTextSharp.text.Font.ITALIC)
-        Dim pFont4 As Font = New iTextSharp.text.Font(arial, 6, iTextSharp.text.Font.NORMAL)
 
         If pdfDoc.IsOpen() = False Then
             pdfDoc.Open()
@@ -928,28 +919,16 @@ H0:
             GoTo 10
         End Try
 
-        Dim sayfano As Integer = 6
         ' Same page setup as the table PDF, so the reserved top area again stays clear for the
         ' header drawn later.
         Dim pdfDoc As Document = New Document(iTextSharp.text.PageSize.A4, 20.0F, 20.0F, 98.0F, 20.0F)
         Dim pdfyazar As PdfWriter = PdfWriter.GetInstance(pdfDoc, New FileStream(KayıtTamAdı, FileMode.Create))
 
-        Dim arial As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\tahoma.ttf", BaseFont.IDENTITY_H, True)
-        Dim pFont0 As Font = New iTextSharp.text.Font(arial, 12, iTextSharp.text.Font.BOLD)
-        Dim Font01 As Font = New iTextSharp.text.Font(arial, 9, iTextSharp.text.Font.BOLD)
-        Dim pFont1 As Font = New iTextSharp.text.Font(arial, 8, iTextSharp.text.Font.BOLD)
-        Dim pFont2 As Font = New iTextSharp.text.Font(arial, 7, iTextSharp.text.Font.BOLD)
-        Dim pFont3 As Font = New iTextSharp.text.Font(arial, 8, iTextSharp.text.Font.NORMAL)
-        Dim Font3_1 As Font = New iTextSharp.text.Font(arial, 7, iTextSharp.text.Font.NORMAL)
-        Dim Font3_2 As Font = New iTextSharp.text.Font(arial, 7, iTextSharp.text.Font.ITALIC)
-        Dim pFont4 As Font = New iTextSharp.text.Font(arial, 6, iTextSharp.text.Font.NORMAL)
 
         If pdfDoc.IsOpen() = False Then
             pdfDoc.Open()
         End If
 
-        Dim tarih00 As String = ""
-        Dim pdfhucre As New PdfPCell(New Phrase(tarih00, Font01))
         Dim pdftb As PdfPTable = New PdfPTable(1)
         pdftb.TotalWidth = pdfDoc.PageSize.Width - pdfDoc.LeftMargin - pdfDoc.RightMargin
         pdftb.LockedWidth = True
@@ -994,14 +973,11 @@ H0:
     ''' When DemoBoolean is False it also stamps a background image on every page.
     ''' </summary>
     Sub AddHeaderToPDF(KayıtDosyaAdi As String, xRaporSecimi As String)
-        Dim Kontrol As Boolean = False
-        Dim x As Integer = 0
         Dim oreader As PdfReader = Nothing
         Dim pagescont As Integer = 0
         Dim pdfcb As PdfContentByte = Nothing
         Dim pdfimport As PdfImportedPage = Nothing
         Dim rotiston As Integer = 0
-        Dim Font01 As Font = FontFactory.GetFont("Helvetica", 12, Font.BOLD, BaseColor.BLUE)
 
         ' Final files are named teminat_listesi-N.pdf inside pdfKlasörAdi. N starts at the current
         ' Dsy and rises until a name is free.
