@@ -233,16 +233,16 @@ L0:
         Dim rotation As Integer = 0
 
 
-        Dim dvschDosyaAdi As String = "firma_listesi"
-        Dim dysKlasörAdı As String
+        Dim raporAdı As String = "firma_listesi"
+        Dim YeniDosyaAdi As String
 
         '--------------
         Do
             ' The name counter continues from the value YazdırPDF left in dsy. For example, if dsy
             ' arrives as 1 and firma_listesi1.pdf already exists, the file becomes
             ' firma_listesi2.pdf.
-            dysKlasörAdı = Application.StartupPath & "\" & pdfKlasörAdi & "\" & dvschDosyaAdi & dsy & ".pdf"
-            If System.IO.File.Exists(dysKlasörAdı) Then
+            YeniDosyaAdi = Application.StartupPath & "\" & pdfKlasörAdi & "\" & raporAdı & dsy & ".pdf"
+            If System.IO.File.Exists(YeniDosyaAdi) Then
                 dsy += 1
             Else
                 Exit Do
@@ -256,7 +256,7 @@ L0:
         ' Side margins are 20 here, matching the table-only document, so the header table built
         ' from these margins has the same width as the imported table and their columns line up.
         pdfDoc = New Document(PageSize.A4.Rotate, 20, 20, 20, 20)
-        pdfyazar = PdfWriter.GetInstance(pdfDoc, New System.IO.FileStream(dysKlasörAdı, IO.FileMode.OpenOrCreate))
+        pdfyazar = PdfWriter.GetInstance(pdfDoc, New System.IO.FileStream(YeniDosyaAdi, IO.FileMode.OpenOrCreate))
 
         ' Arial is loaded from the system fonts folder with Identity-H encoding and embedding,
         ' which lets Turkish letters such as İ, Ş and Ğ appear in the output.
@@ -328,9 +328,9 @@ L0:
             ' deleted; it is opened for stamping only when the logo is there.
             If Not System.IO.File.Exists(Logo) Then
                 MsgBox("Programı DEMO olarak çalıştırdığınız için raporlar bölümünü kullanamazsınız.", vbCritical, "UYARI")
-                If System.IO.File.Exists(dysKlasörAdı) Then System.IO.File.Delete(dysKlasörAdı)
+                If System.IO.File.Exists(YeniDosyaAdi) Then System.IO.File.Delete(YeniDosyaAdi)
             Else
-                pdfReader = New iTextSharp.text.pdf.PdfReader(dysKlasörAdı)
+                pdfReader = New iTextSharp.text.pdf.PdfReader(YeniDosyaAdi)
                 oRectangle = pdfReader.GetPageSizeWithRotation(1)
                 Dim damgaAkış As New System.IO.FileStream(demoKayıt, System.IO.FileMode.Create)
                 pdfStamper = New iTextSharp.text.pdf.PdfStamper(pdfReader, damgaAkış)
@@ -366,11 +366,11 @@ L0:
                 pdfReader.Close()
                 ' Only the stamped copy is kept and opened in the program the system associates
                 ' with PDF files.
-                If System.IO.File.Exists(dysKlasörAdı) Then System.IO.File.Delete(dysKlasörAdı)
+                If System.IO.File.Exists(YeniDosyaAdi) Then System.IO.File.Delete(YeniDosyaAdi)
                 System.Diagnostics.Process.Start(demoKayıt)
             End If
         Else
-            System.Diagnostics.Process.Start(dysKlasörAdı)
+            System.Diagnostics.Process.Start(YeniDosyaAdi)
         End If
     End Sub
 
@@ -518,8 +518,8 @@ L0:
         ' Builds "Sayfa current / total" from the writer's current page number and the page count
         ' of the source file, for example "Sayfa 2 / 3".
         Dim str As String = "Sayfa " & pdfyazar.PageNumber & " / " & xSayfaSayısı
-        Dim URnHalf, LLtQuadrant As Single
-        URnHalf = xBaseFont.GetWidthPoint(str, 8)
+        Dim metinGenişliği, metinX As Single
+        metinGenişliği = xBaseFont.GetWidthPoint(str, 8)
         Dim bf As BaseFont = BaseFont.CreateFont(BaseFont.HELVETICA, BaseFont.CP1252, BaseFont.NOT_EMBEDDED)
         cb = pdfyazar.DirectContent
 
@@ -528,19 +528,19 @@ L0:
 
         ' The counter begins 60 points in from the right edge of the page and sits 10 points above
         ' its bottom edge.
-        LLtQuadrant = pdfDoc.PageSize.GetRight(60)
+        metinX = pdfDoc.PageSize.GetRight(60)
 
         Dim yb As Single = pdfDoc.PageSize.GetBottom(10)
         cb.BeginText()
         cb.SetFontAndSize(bf, 8)
-        cb.SetTextMatrix(LLtQuadrant, yb)
+        cb.SetTextMatrix(metinX, yb)
         cb.ShowText(str)
         cb.EndText()
 
-        URnHalf = bf.GetWidthPoint(str, 8)
+        metinGenişliği = bf.GetWidthPoint(str, 8)
         ' The empty template nb is placed right after the counter text, at its measured width in
         ' 8-point Helvetica.
-        cb.AddTemplate(nb, LLtQuadrant + URnHalf, yb)
+        cb.AddTemplate(nb, metinX + metinGenişliği, yb)
     End Sub
 
 
@@ -553,7 +553,7 @@ L0:
         On Error GoTo L0
 
         Dim KayıtDosyaAdi As String
-        Dim dvschDosyaAdi As String = "firmalistesi" & xDurumu
+        Dim raporAdı As String = "firmalistesi" & xDurumu
         Me.Cursor = Cursors.WaitCursor
         pdfKlasörAdi = "Firmalar"
         ' KlasörOlustur receives the folder name, and the path below expects that folder to exist
@@ -566,7 +566,7 @@ L0:
             ' The status is part of the name, and the counter rises until a free name is found.
             ' For example, if firmalistesiALICI0.pdf exists and firmalistesiALICI1.pdf does not,
             ' dsy ends at 1 and AddHeaderToPDF continues from 1.
-            KayıtDosyaAdi = Application.StartupPath & "\" & pdfKlasörAdi & "\" & dvschDosyaAdi & dsy & ".pdf"
+            KayıtDosyaAdi = Application.StartupPath & "\" & pdfKlasörAdi & "\" & raporAdı & dsy & ".pdf"
             If System.IO.File.Exists(KayıtDosyaAdi) Then
                 dsy += 1
             Else

@@ -453,7 +453,7 @@ Public Class Frm02CariKart0
         Dim Cariborç As Double = 0
         Dim Carialacak As Double = 0
         Dim Bakiye As Double = 0
-        Dim Carısatır As Double = 0
+        Dim SatırBakiye As Double = 0
 
         With GridCariKartlar
             For i = 0 To .Rows.Count - 1
@@ -463,8 +463,8 @@ Public Class Frm02CariKart0
                 If .Rows(i).Cells(7).Value & "" = "" Then .Rows(i).Cells(7).Value = "0"
                 Cariborç = Cariborç + Convert.ToDouble(.Rows(i).Cells(6).Value)
                 Carialacak = Carialacak + Convert.ToDouble(.Rows(i).Cells(7).Value)
-                Carısatır = Cariborç - Carialacak
-                .Rows(i).Cells(8).Value = Carısatır.ToString("N")
+                SatırBakiye = Cariborç - Carialacak
+                .Rows(i).Cells(8).Value = SatırBakiye.ToString("N")
                 ' A card without a description shows the side of its running balance there.
                 If .Rows(i).Cells(9).Value & "" = "" Then
                     If Convert.ToDouble(.Rows(i).Cells(8).Value) >= 0 Then

@@ -191,7 +191,7 @@ Partial Public Class Frm02CariKartlar
         font1 = New iTextSharp.text.Font(Font, 14, iTextSharp.text.Font.BOLD)
         font2 = New iTextSharp.text.Font(Font, 9, iTextSharp.text.Font.BOLD)
         font3 = New iTextSharp.text.Font(Font, 7, iTextSharp.text.Font.BOLD)
-        Dim Boslukluk As Integer = 25
+        Dim SatirYuksekligi As Integer = 25
         Dim renk As New iTextSharp.text.BaseColor(System.Drawing.Color.LightBlue)
 
         ' A single-column, borderless table stacks the company line and the title line centred
@@ -206,14 +206,14 @@ Partial Public Class Frm02CariKartlar
         Dim Cell As iTextSharp.text.pdf.PdfPCell = New iTextSharp.text.pdf.PdfPCell(New iTextSharp.text.Phrase(Yazi, font2))
 
         Cell.VerticalAlignment = iTextSharp.text.Rectangle.ALIGN_MIDDLE : Cell.HorizontalAlignment = iTextSharp.text.Rectangle.ALIGN_CENTER : Cell.BorderWidth = 0
-        Cell.MinimumHeight = Boslukluk : table.AddCell(Cell)
+        Cell.MinimumHeight = SatirYuksekligi : table.AddCell(Cell)
 
         ' The column-title row always comes from GridSatıcılar's headers, whatever tab is active.
         If RaporGrafikSecimi = "TABLO" Then
 
             Cell = New iTextSharp.text.pdf.PdfPCell(New iTextSharp.text.Phrase("C A R İ    K A R T L A R    F İ R M A    L İ S T E S İ  -  " & xdurum, font1))
             Cell.VerticalAlignment = iTextSharp.text.Rectangle.ALIGN_MIDDLE : Cell.HorizontalAlignment = iTextSharp.text.Rectangle.ALIGN_CENTER : Cell.BorderWidth = 0
-            Cell.MinimumHeight = Boslukluk : table.AddCell(Cell)
+            Cell.MinimumHeight = SatirYuksekligi : table.AddCell(Cell)
 
             pdfDoc.Add(table)
 
@@ -234,7 +234,7 @@ Partial Public Class Frm02CariKartlar
                 For Stn = 0 To .ColumnCount - 1
                     Yazi = .Columns(Stn).HeaderText
                     Cell = New iTextSharp.text.pdf.PdfPCell(New iTextSharp.text.Phrase(Yazi, font3))
-                    Cell.VerticalAlignment = iTextSharp.text.Rectangle.ALIGN_MIDDLE : Cell.HorizontalAlignment = iTextSharp.text.Rectangle.ALIGN_CENTER : Cell.MinimumHeight = Boslukluk
+                    Cell.VerticalAlignment = iTextSharp.text.Rectangle.ALIGN_MIDDLE : Cell.HorizontalAlignment = iTextSharp.text.Rectangle.ALIGN_CENTER : Cell.MinimumHeight = SatirYuksekligi
                     Cell.BorderWidth = 0.3 : Cell.BackgroundColor = renk
                     tableA.AddCell(Cell)
 
@@ -247,7 +247,7 @@ Partial Public Class Frm02CariKartlar
         Else
             Cell = New iTextSharp.text.pdf.PdfPCell(New iTextSharp.text.Phrase("C A R İ    K A R T L A R    G R A F İ K  -  " + xdurum, font1))
             Cell.VerticalAlignment = iTextSharp.text.Rectangle.ALIGN_MIDDLE : Cell.HorizontalAlignment = iTextSharp.text.Rectangle.ALIGN_CENTER : Cell.BorderWidth = 0
-            Cell.MinimumHeight = Boslukluk : table.AddCell(Cell)
+            Cell.MinimumHeight = SatirYuksekligi : table.AddCell(Cell)
 
             pdfDoc.Add(table)
 

@@ -446,7 +446,7 @@ Tekraraldi:
     Sub AddHeaderToPDF(KayıtDosyaAdi As String)
         Dim SayfaSırası As Integer = 0
         Dim pdfReader As PdfReader = Nothing
-        Dim sayfadönde As Integer = 0
+        Dim sayfaSayısı As Integer = 0
         Dim üst As PdfContentByte = Nothing
         Dim sayfa As PdfImportedPage = Nothing
         Dim rotate As Integer = 0
@@ -469,7 +469,7 @@ Tekraraldi:
 
         ' The body file must already be closed, which YazdırPDF does before calling this method.
         pdfReader = New PdfReader(KayıtDosyaAdi)
-        sayfadönde = pdfReader.NumberOfPages
+        sayfaSayısı = pdfReader.NumberOfPages
         ' Margins are 20 points on every side, so the header starts near the top of the page. The
         ' body pages were laid out with a 95-point top margin, so when they are placed at the
         ' origin their table lands below the header.
@@ -492,11 +492,11 @@ Tekraraldi:
         ' The header is drawn first, then the body page is placed, then a new page is started, for
         ' every page of the body file. PDF_üst_baslik receives the total page count for its "Sayfa
         ' n / total" footer.
-        For i = 1 To sayfadönde  'üstbilgi ekleme
-            PDF_üst_baslik(sayfadönde)
+        For i = 1 To sayfaSayısı  'üstbilgi ekleme
+            PDF_üst_baslik(sayfaSayısı)
             ' SayfaSırası is i, which runs from 1 to NumberOfPages, the valid page range for
             ' GetImportedPage.
-            If sayfadönde >= i Then
+            If sayfaSayısı >= i Then
                 SayfaSırası = i
                 sayfa = pdfyazar.GetImportedPage(pdfReader, SayfaSırası)
                 rotate = pdfReader.GetPageRotation(SayfaSırası)

@@ -644,20 +644,20 @@ Public Class Frm04TeminatFirma
         ' all others. With 12 columns the sum is 46, so on the 802-point table SR gets about 35
         ' points and each 4-unit column about 70. PDF_üst_baslik repeats this rule so its header
         ' cells line up with these columns.
-        Dim vGenisidencel(Ksutunsayisi - 1) As Integer
+        Dim sütunGenişlikleri(Ksutunsayisi - 1) As Integer
         Dim j As Integer
         For j = 0 To Ksutunsayisi - 1
             If j = 0 Then
-                vGenisidencel(j) = 2
+                sütunGenişlikleri(j) = 2
             ElseIf j = Ksutunsayisi - 2 Then
-                vGenisidencel(j) = 5
+                sütunGenişlikleri(j) = 5
             ElseIf j = Ksutunsayisi - 1 Then
-                vGenisidencel(j) = 3
+                sütunGenişlikleri(j) = 3
             Else
-                vGenisidencel(j) = 4
+                sütunGenişlikleri(j) = 4
             End If
         Next
-        Ptablo.SetWidths(vGenisidencel)
+        Ptablo.SetWidths(sütunGenişlikleri)
         Dim i, k As Integer
         With GridTeminatlar
             For i = 0 To .Rows.Count - 1
@@ -866,7 +866,7 @@ Hata:
         ChartTeminat.SaveImage(oMStream, DataVisualization.Charting.ChartImageFormat.Jpeg)
         Dim grafik = Image.GetInstance(oMStream.GetBuffer())
         grafik.ScaleToFit(99, 99)
-        grafik.Border = 15
+        grafik.Border = iTextSharp.text.Rectangle.BOX
         grafik.BorderColor = BaseColor.BLACK
         Dim Ptablo = New pdf.PdfPTable(5)
         Ptablo.SpacingAfter = 2
@@ -875,14 +875,14 @@ Hata:
         Ptablo.LockedWidth = True
         ' Relative widths are 3:14:2:2:2, summing to 23. On the 802-point table that gives about
         ' 105 points for the first column, 488 for the second and 70 for each of the last three.
-        Dim pdounit(4) As Single
-        pdounit(0) = 3.0
-        pdounit(1) = 14.0
-        pdounit(2) = 2.0
-        pdounit(3) = 2.0
-        pdounit(4) = 2.0
+        Dim FirmaWidths(4) As Single
+        FirmaWidths(0) = 3.0
+        FirmaWidths(1) = 14.0
+        FirmaWidths(2) = 2.0
+        FirmaWidths(3) = 2.0
+        FirmaWidths(4) = 2.0
 
-        Ptablo.SetWidths(pdounit)
+        Ptablo.SetWidths(FirmaWidths)
         ' Row one holds the title spanning the first two columns, the debit label and amount, then
         ' the chart cell, which spans the following rows in the last column.
         Dim pc1 = New pdf.PdfPCell(New Phrase("T E M İ N A T     E X T R E", FontT))
@@ -975,20 +975,20 @@ Hata:
         Ptablo1.LockedWidth = True
         ' Uses the same width rule as the body table in YazdırPDF, so header cells sit above their
         ' data columns.
-        Dim vGenisidencel(Ksutunsayisi - 1) As Integer
+        Dim sütunGenişlikleri(Ksutunsayisi - 1) As Integer
         Dim j As Integer
         For j = 0 To Ksutunsayisi - 1
             If j = 0 Then
-                vGenisidencel(j) = 2
+                sütunGenişlikleri(j) = 2
             ElseIf j = Ksutunsayisi - 2 Then
-                vGenisidencel(j) = 5
+                sütunGenişlikleri(j) = 5
             ElseIf j = Ksutunsayisi - 1 Then
-                vGenisidencel(j) = 3
+                sütunGenişlikleri(j) = 3
             Else
-                vGenisidencel(j) = 4
+                sütunGenişlikleri(j) = 4
             End If
         Next
-        Ptablo1.SetWidths(vGenisidencel)
+        Ptablo1.SetWidths(sütunGenişlikleri)
         With GridTeminatlar
             For i = 0 To .ColumnCount - 1
                 ' Header text comes from the bound grid columns, which carry the DataTable column

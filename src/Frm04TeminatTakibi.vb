@@ -977,7 +977,7 @@ H0:
         Dim pagescont As Integer = 0
         Dim pdfcb As PdfContentByte = Nothing
         Dim pdfimport As PdfImportedPage = Nothing
-        Dim rotiston As Integer = 0
+        Dim rotation As Integer = 0
 
         ' Final files are named teminat_listesi-N.pdf inside pdfKlasörAdi. N starts at the current
         ' Dsy and rises until a name is free.
@@ -1023,12 +1023,12 @@ H0:
             If pagescont >= i Then
                 Dim spage As Integer = i
                 pdfimport = pdfyazar.GetImportedPage(oreader, spage)
-                rotiston = oreader.GetPageRotation(spage)
+                rotation = oreader.GetPageRotation(spage)
                 ' A page stored with a rotation of 90 is drawn through a quarter-turn matrix and
                 ' shifted up by its rotated height, so it appears upright.
-                If rotiston = 90 Then
+                If rotation = 90 Then
                     pdfcb.AddTemplate(pdfimport, 0, -1.0F, 1.0F, 0, 0, oreader.GetPageSizeWithRotation(spage).Height)
-                ElseIf rotiston = 270 Then
+                ElseIf rotation = 270 Then
                     pdfcb.AddTemplate(pdfimport, 0, 1.0F, -1.0F, 0, oreader.GetPageSizeWithRotation(spage).Width + 60, -30)
                 Else
                     ' Unrotated pages are placed at the origin, so the intermediate file's own
