@@ -23,7 +23,6 @@ Partial Public Class Frm02CariKartlar
         Dim page As iTextSharp.text.pdf.PdfImportedPage = Nothing
         Dim rotation As Integer = 0
 
-        Dim font As iTextSharp.text.Font = FontFactory.GetFont("Helvetica", 12, Font.BOLD, BaseColor.BLUE)
 
         Dim pdfDosyaAdı As String = "Cari_liste_"
         Dim PdfDosyaİsmi As String

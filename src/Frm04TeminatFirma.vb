@@ -721,7 +721,6 @@ Hata:
         Dim cb As pdf.PdfContentByte = Nothing
         Dim page As pdf.PdfImportedPage = Nothing
         Dim rotation As Integer = 0
-        Dim font = FontFactory.GetFont(FontFactory.HELVETICA, 12, 1, BaseColor.BLUE)
         Dim PdfDosya As String = "teminat" & "-"
         Dim pdfKayıt As String
 6:
@@ -743,11 +742,11 @@ Hata:
         ' creates a new file here.
         pdfyazar = pdf.PdfWriter.GetInstance(pdfDoc, New FileStream(pdfKayıt, FileMode.OpenOrCreate))
         arial = BaseFont.CreateFont(Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
-        font0 = New Font(arial, 18, Font.BOLD)
-        font1 = New Font(arial, 8, Font.BOLD)
-        font2 = New Font(arial, 7, Font.BOLD)
-        font3 = New Font(arial, 7, Font.NORMAL)
-        font4 = New Font(arial, 6, Font.NORMAL)
+        font0 = New Font(arial, 18, iTextSharp.text.Font.BOLD)
+        font1 = New Font(arial, 8, iTextSharp.text.Font.BOLD)
+        font2 = New Font(arial, 7, iTextSharp.text.Font.BOLD)
+        font3 = New Font(arial, 7, iTextSharp.text.Font.NORMAL)
+        font4 = New Font(arial, 6, iTextSharp.text.Font.NORMAL)
         With pdfDoc
             .AddCreationDate()
             .AddProducer()
