@@ -54,7 +54,7 @@ Partial Class Frm01FirmaKartı
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.BtnKapat = New System.Windows.Forms.Button()
         Me.BtnKaydet = New System.Windows.Forms.Button()
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox3.SuspendLayout()
@@ -427,7 +427,7 @@ Partial Class Frm01FirmaKartı
         '
         'GroupBox2
         '
-        Me.GroupBox2.Controls.Add(Me.Button2)
+        Me.GroupBox2.Controls.Add(Me.BtnKapat)
         Me.GroupBox2.Controls.Add(Me.BtnKaydet)
         Me.GroupBox2.Dock = System.Windows.Forms.DockStyle.Top
         Me.GroupBox2.Location = New System.Drawing.Point(2, 15)
@@ -438,18 +438,18 @@ Partial Class Frm01FirmaKartı
         Me.GroupBox2.TabIndex = 8
         Me.GroupBox2.TabStop = false
         '
-        'Button2
+        'BtnKapat
         '
-        Me.Button2.BackColor = System.Drawing.Color.White
-        Me.Button2.Dock = System.Windows.Forms.DockStyle.Left
-        Me.Button2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162,Byte))
-        Me.Button2.Location = New System.Drawing.Point(227, 15)
-        Me.Button2.Margin = New System.Windows.Forms.Padding(2)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(126, 33)
-        Me.Button2.TabIndex = 0
-        Me.Button2.Text = "KAPAT"
-        Me.Button2.UseVisualStyleBackColor = false
+        Me.BtnKapat.BackColor = System.Drawing.Color.White
+        Me.BtnKapat.Dock = System.Windows.Forms.DockStyle.Left
+        Me.BtnKapat.Font = New System.Drawing.Font("Microsoft Sans Serif", 8!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162,Byte))
+        Me.BtnKapat.Location = New System.Drawing.Point(227, 15)
+        Me.BtnKapat.Margin = New System.Windows.Forms.Padding(2)
+        Me.BtnKapat.Name = "BtnKapat"
+        Me.BtnKapat.Size = New System.Drawing.Size(126, 33)
+        Me.BtnKapat.TabIndex = 0
+        Me.BtnKapat.Text = "KAPAT"
+        Me.BtnKapat.UseVisualStyleBackColor = false
         '
         'BtnKaydet
         '
@@ -514,7 +514,7 @@ End Sub
     Friend WithEvents Label4 As Label
     Friend WithEvents Label1 As Label
     Friend WithEvents GroupBox2 As GroupBox
-    Friend WithEvents Button2 As Button
+    Friend WithEvents BtnKapat As Button
     Friend WithEvents BtnKaydet As Button
     Friend WithEvents Label14 As Label
     Friend WithEvents RBtnSatici As RadioButton

@@ -26,8 +26,8 @@ Partial Class Frm02ÖdemeKartınaGönder
         Me.DTödemeTarihi = New System.Windows.Forms.DateTimePicker()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.BtnCNL = New System.Windows.Forms.Button()
+        Me.BtnOK = New System.Windows.Forms.Button()
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
         Me.SuspendLayout()
@@ -64,8 +64,8 @@ Partial Class Frm02ÖdemeKartınaGönder
         '
         'GroupBox2
         '
-        Me.GroupBox2.Controls.Add(Me.Button2)
-        Me.GroupBox2.Controls.Add(Me.Button1)
+        Me.GroupBox2.Controls.Add(Me.BtnCNL)
+        Me.GroupBox2.Controls.Add(Me.BtnOK)
         Me.GroupBox2.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.GroupBox2.Location = New System.Drawing.Point(0, 130)
         Me.GroupBox2.Name = "GroupBox2"
@@ -73,27 +73,27 @@ Partial Class Frm02ÖdemeKartınaGönder
         Me.GroupBox2.TabIndex = 0
         Me.GroupBox2.TabStop = False
         '
-        'Button2
+        'BtnCNL
         '
-        Me.Button2.BackColor = System.Drawing.Color.White
-        Me.Button2.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Button2.Location = New System.Drawing.Point(151, 16)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(152, 41)
-        Me.Button2.TabIndex = 1
-        Me.Button2.Text = "İPTAL"
-        Me.Button2.UseVisualStyleBackColor = False
+        Me.BtnCNL.BackColor = System.Drawing.Color.White
+        Me.BtnCNL.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.BtnCNL.Location = New System.Drawing.Point(151, 16)
+        Me.BtnCNL.Name = "BtnCNL"
+        Me.BtnCNL.Size = New System.Drawing.Size(152, 41)
+        Me.BtnCNL.TabIndex = 1
+        Me.BtnCNL.Text = "İPTAL"
+        Me.BtnCNL.UseVisualStyleBackColor = False
         '
-        'Button1
+        'BtnOK
         '
-        Me.Button1.BackColor = System.Drawing.Color.White
-        Me.Button1.Dock = System.Windows.Forms.DockStyle.Left
-        Me.Button1.Location = New System.Drawing.Point(3, 16)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(148, 41)
-        Me.Button1.TabIndex = 0
-        Me.Button1.Text = "TAMAM"
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.BtnOK.BackColor = System.Drawing.Color.White
+        Me.BtnOK.Dock = System.Windows.Forms.DockStyle.Left
+        Me.BtnOK.Location = New System.Drawing.Point(3, 16)
+        Me.BtnOK.Name = "BtnOK"
+        Me.BtnOK.Size = New System.Drawing.Size(148, 41)
+        Me.BtnOK.TabIndex = 0
+        Me.BtnOK.Text = "TAMAM"
+        Me.BtnOK.UseVisualStyleBackColor = False
         '
         'Frm02ÖdemeKartınaGönder
         '
@@ -118,8 +118,8 @@ Partial Class Frm02ÖdemeKartınaGönder
     End Sub
     Friend WithEvents GroupBox1 As GroupBox
     Friend WithEvents GroupBox2 As GroupBox
-    Friend WithEvents Button1 As Button
+    Friend WithEvents BtnOK As Button
     Friend WithEvents DTödemeTarihi As DateTimePicker
     Friend WithEvents Label1 As Label
-    Friend WithEvents Button2 As Button
+    Friend WithEvents BtnCNL As Button
 End Class

@@ -1258,9 +1258,9 @@ H0:
     ''' selection colour equal to the normal header background.
     ''' </summary>
     Private Sub GridFirmalar_ColumnStateChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewColumnStateChangedEventArgs) Handles GridFirmalar.ColumnStateChanged
-        Dim DataGridView1 As DataGridView = sender
-        If DataGridView1.SelectionMode = DataGridViewSelectionMode.FullRowSelect Then
-            e.Column.HeaderCell.Style.SelectionBackColor = DataGridView1.ColumnHeadersDefaultCellStyle.BackColor
+        Dim grid As DataGridView = sender
+        If grid.SelectionMode = DataGridViewSelectionMode.FullRowSelect Then
+            e.Column.HeaderCell.Style.SelectionBackColor = grid.ColumnHeadersDefaultCellStyle.BackColor
         End If
     End Sub
 

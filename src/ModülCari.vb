@@ -150,8 +150,6 @@ Module ModülCari
         On Error GoTo Hata
 
 
-        Dim Hata As Boolean = False
-
         conn = New ADODB.Connection
 
         mdbYolu = Application.StartupPath + "\datacari.mdb"
@@ -470,14 +468,10 @@ Hata:
     ''' </summary>
     Public Sub KolonKontrolEt_Ekle(ByRef Baglantiadi As ADODB.Connection, ByRef TabloAdi As String, ByRef KolonAdi As String)
 
-        Dim kolon_adi As String
+        Dim EkleSorgusu As String
         Dim Sorgu As String
         Dim Sonuc As Boolean = False
 
-        kolon_adi = ""
-        Sorgu = ""
-
-        Sonuc = False
         Sorgu = "select * from " & TabloAdi
 
         rs2 = New ADODB.Recordset
@@ -494,8 +488,8 @@ Hata:
         rs2 = Nothing
 
         If Sonuc = False Then
-            kolon_adi = "alter table " & TabloAdi & " add " & KolonAdi & " Text"
-            Baglantiadi.Execute(kolon_adi)
+            EkleSorgusu = "alter table " & TabloAdi & " add " & KolonAdi & " Text"
+            Baglantiadi.Execute(EkleSorgusu)
         End If
 
     End Sub
@@ -534,7 +528,6 @@ Hata:
                 ' number.
                 para1 = cevir(Fix(para))
                 para2 = cevir(Math.Abs(para - Fix(para)) * 100)
-                para2 = Mid(para2, 1, 1) + Mid(para2, 2, (Len(para2) - 1))
                 ParaCevir = para1 + "  TL " + para2 + "  KR"
                 Exit Function
             End If
@@ -559,7 +552,6 @@ Hata:
             Else
                 para1 = cevir(Fix(para))
                 para2 = cevir(Math.Abs(para - Fix(para)) * 100)
-                para2 = Mid(para2, 1, 1) + Mid(para2, 2, (Len(para2) - 1))
                 YaziyaCevir = para1 + "Virgül" + para2
                 Exit Function
             End If

@@ -110,7 +110,7 @@ Public Module Yardımcı
     Public Sub ÖdemeTarihiGir(ByVal f As Form)
         Dim d As Frm02ÖdemeKartınaGönder = f
         d.DTödemeTarihi.Value = New Date(2026, 3, 15)
-        d.Button1.PerformClick()
+        d.BtnOK.PerformClick()
     End Sub
 
     ''' <summary>Watches a chart on screen: the function returned gives its first series' values as they were when it last asked to be redrawn.</summary>
