@@ -34,7 +34,7 @@ Partial Class Frm01FirmaKartı
         Me.TxtAdres = New System.Windows.Forms.TextBox()
         Me.TxtVergiDairesi = New System.Windows.Forms.TextBox()
         Me.TxtYetkili2 = New System.Windows.Forms.TextBox()
-        Me.TxtVerrgiNo = New System.Windows.Forms.TextBox()
+        Me.TxtVergiNo = New System.Windows.Forms.TextBox()
         Me.TxtibanNo = New System.Windows.Forms.TextBox()
         Me.TxtMail = New System.Windows.Forms.TextBox()
         Me.TxtYetkili1 = New System.Windows.Forms.TextBox()
@@ -88,7 +88,7 @@ Partial Class Frm01FirmaKartı
         Me.GroupBox3.Controls.Add(Me.TxtAdres)
         Me.GroupBox3.Controls.Add(Me.TxtVergiDairesi)
         Me.GroupBox3.Controls.Add(Me.TxtYetkili2)
-        Me.GroupBox3.Controls.Add(Me.TxtVerrgiNo)
+        Me.GroupBox3.Controls.Add(Me.TxtVergiNo)
         Me.GroupBox3.Controls.Add(Me.TxtibanNo)
         Me.GroupBox3.Controls.Add(Me.TxtMail)
         Me.GroupBox3.Controls.Add(Me.TxtYetkili1)
@@ -224,15 +224,15 @@ Partial Class Frm01FirmaKartı
         Me.TxtYetkili2.Size = New System.Drawing.Size(189, 21)
         Me.TxtYetkili2.TabIndex = 14
         '
-        'TxtVerrgiNo
+        'TxtVergiNo
         '
-        Me.TxtVerrgiNo.BackColor = System.Drawing.Color.White
-        Me.TxtVerrgiNo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162,Byte))
-        Me.TxtVerrgiNo.Location = New System.Drawing.Point(122, 385)
-        Me.TxtVerrgiNo.Margin = New System.Windows.Forms.Padding(2)
-        Me.TxtVerrgiNo.Name = "TxtVerrgiNo"
-        Me.TxtVerrgiNo.Size = New System.Drawing.Size(189, 21)
-        Me.TxtVerrgiNo.TabIndex = 11
+        Me.TxtVergiNo.BackColor = System.Drawing.Color.White
+        Me.TxtVergiNo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162,Byte))
+        Me.TxtVergiNo.Location = New System.Drawing.Point(122, 385)
+        Me.TxtVergiNo.Margin = New System.Windows.Forms.Padding(2)
+        Me.TxtVergiNo.Name = "TxtVergiNo"
+        Me.TxtVergiNo.Size = New System.Drawing.Size(189, 21)
+        Me.TxtVergiNo.TabIndex = 11
         '
         'TxtibanNo
         '
@@ -494,7 +494,7 @@ End Sub
     Friend WithEvents TxtAdres As TextBox
     Friend WithEvents TxtVergiDairesi As TextBox
     Friend WithEvents TxtYetkili2 As TextBox
-    Friend WithEvents TxtVerrgiNo As TextBox
+    Friend WithEvents TxtVergiNo As TextBox
     Friend WithEvents TxtibanNo As TextBox
     Friend WithEvents TxtMail As TextBox
     Friend WithEvents TxtYetkili1 As TextBox

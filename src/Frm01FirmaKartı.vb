@@ -99,7 +99,7 @@ Public Class Frm01FirmaKartı
                 TxtMail.Text = rs.Fields("email").Value & ""
                 TxtibanNo.Text = rs.Fields("ibanno").Value & ""
                 TxtVergiDairesi.Text = rs.Fields("vergidairesi").Value & ""
-                TxtVerrgiNo.Text = rs.Fields("vergino").Value & ""
+                TxtVergiNo.Text = rs.Fields("vergino").Value & ""
                 TxtYetkili1.Text = rs.Fields("yetkili1").Value & ""
                 TxtTelno1.Text = rs.Fields("tel1").Value & ""
                 TxtYetkili2.Text = rs.Fields("yetkili2").Value & ""
@@ -230,7 +230,7 @@ L1:
         Firmaemail = TxtMail.Text
         Firmaibanno = TxtibanNo.Text
         FirmaVDairesi = TxtVergiDairesi.Text
-        FirmaVNo = TxtVerrgiNo.Text
+        FirmaVNo = TxtVergiNo.Text
         FirmaYetkili1 = TxtYetkili1.Text
         FirmaTelNo1 = TxtTelno1.Text
         FirmaYetkili2 = TxtYetkili2.Text

@@ -386,7 +386,7 @@ L0:
         Dim font1 As New iTextSharp.text.Font(xBaseFont, 9, iTextSharp.text.Font.BOLD)
         Dim font2 As New iTextSharp.text.Font(xBaseFont, 7, iTextSharp.text.Font.BOLD)
 
-        Dim HücreYükseliği As Integer = 25
+        Dim HücreYüksekliği As Integer = 25
         Dim BaslıkArkaPlan As New BaseColor(Color.LightBlue)
         Dim Tablo As New PdfPTable(1)
         Tablo.SpacingAfter = 2
@@ -406,7 +406,7 @@ L0:
         hucre.VerticalAlignment = Element.ALIGN_MIDDLE
         hucre.HorizontalAlignment = Element.ALIGN_CENTER
         hucre.BorderWidth = 0
-        hucre.MinimumHeight = HücreYükseliği
+        hucre.MinimumHeight = HücreYüksekliği
         Tablo.AddCell(hucre)
 
         ' The status passed in (ALICI, SATICI or TÜMÜ) is added to the title, so each list names
@@ -415,7 +415,7 @@ L0:
         hucre.VerticalAlignment = Element.ALIGN_MIDDLE
         hucre.HorizontalAlignment = Element.ALIGN_CENTER
         hucre.BorderWidth = 0
-        hucre.MinimumHeight = HücreYükseliği
+        hucre.MinimumHeight = HücreYüksekliği
         Tablo.AddCell(hucre)
         pdfDoc.Add(Tablo) 'tabloyu sayfaya ekliyor
 
@@ -434,7 +434,7 @@ L0:
         hucre = New PdfPCell(New Phrase(Yazi, font2))
         hucre.VerticalAlignment = Element.ALIGN_MIDDLE
         hucre.HorizontalAlignment = Element.ALIGN_CENTER
-        hucre.MinimumHeight = HücreYükseliği
+        hucre.MinimumHeight = HücreYüksekliği
         hucre.BorderWidth = 0.3
         hucre.BackgroundColor = BaslıkArkaPlan
         Tablo2.AddCell(hucre)
@@ -443,7 +443,7 @@ L0:
         hucre = New PdfPCell(New Phrase(Yazi, font2))
         hucre.VerticalAlignment = Element.ALIGN_MIDDLE
         hucre.HorizontalAlignment = Element.ALIGN_CENTER
-        hucre.MinimumHeight = HücreYükseliği
+        hucre.MinimumHeight = HücreYüksekliği
         hucre.BorderWidth = 0.3
         hucre.BackgroundColor = BaslıkArkaPlan
         Tablo2.AddCell(hucre)
@@ -452,7 +452,7 @@ L0:
         hucre = New PdfPCell(New Phrase(Yazi, font2))
         hucre.VerticalAlignment = Element.ALIGN_MIDDLE
         hucre.HorizontalAlignment = Element.ALIGN_CENTER
-        hucre.MinimumHeight = HücreYükseliği
+        hucre.MinimumHeight = HücreYüksekliği
         hucre.BorderWidth = 0.3
         hucre.BackgroundColor = BaslıkArkaPlan
         Tablo2.AddCell(hucre)
@@ -461,7 +461,7 @@ L0:
         hucre = New PdfPCell(New Phrase(Yazi, font2))
         hucre.VerticalAlignment = Element.ALIGN_MIDDLE
         hucre.HorizontalAlignment = Element.ALIGN_CENTER
-        hucre.MinimumHeight = HücreYükseliği
+        hucre.MinimumHeight = HücreYüksekliği
         hucre.BorderWidth = 0.3
         hucre.BackgroundColor = BaslıkArkaPlan
         Tablo2.AddCell(hucre)
@@ -490,7 +490,7 @@ L0:
         hucre = New PdfPCell(New Phrase(Yazi, font2))
         hucre.VerticalAlignment = Element.ALIGN_MIDDLE
         hucre.HorizontalAlignment = Element.ALIGN_CENTER
-        hucre.MinimumHeight = HücreYükseliği
+        hucre.MinimumHeight = HücreYüksekliği
         hucre.BorderWidth = 0.3
         hucre.BackgroundColor = BaslıkArkaPlan
         Tablo2.AddCell(hucre)
