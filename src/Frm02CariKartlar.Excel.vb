@@ -1,16 +1,6 @@
 Imports Microsoft.Office.Interop
 
 Partial Public Class Frm02CariKartlar
-    Inherits Form
-    '''Cari Kartlar Formu
-
-    '-------------------------------------------------------------------------------------------
-    'CARİ KARTLAR Tanımlamaları ve Cari Kartlar tablsundan veri alabilmek için tanımlamalar yapılıyor
-
-    '-----Rapor tuşuna basınca Raporlama Şekilleri ekranından islemturu bilgisi gelir.
-
-    '---Bakiyesi sıfır olarnalar yazdırılmayacak ise işaretlenir
-
     ''' <summary>
     ''' Builds a new Excel workbook row by row: two merged title blocks, one header row, the data
     ''' rows allowed by RaporTabloSecimi and BakiyeSıfır, then a totals row. The workbook is shown

@@ -1,7 +1,6 @@
 Imports System.ComponentModel
 Imports ADODB
 Partial Public Class Frm02CariKartlar
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Sizes the form to 8/9 of the primary screen width and 4/5 of its height, offset by 1/18 and

@@ -2,7 +2,6 @@ Imports ADODB
 Imports System.Math
 
 Partial Public Class Frm02CariKartlar
-    Inherits System.Windows.Forms.Form
 
 #Region "ONAY DURUMUNU KAYDET"
     ''' <summary>

@@ -9,7 +9,6 @@ Imports System.Globalization.CultureInfo
 Imports System.Windows.Forms.DataVisualization.Charting
 
 Partial Public Class Frm02CariKartlar
-    Inherits System.Windows.Forms.Form
 
 
     ''' <summary>

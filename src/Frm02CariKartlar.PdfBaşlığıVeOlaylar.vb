@@ -7,7 +7,6 @@ Imports iTextSharp.text.pdf
 Imports iTextSharp.text.html
 Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class Frm02CariKartlar
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Rebuilds the PDF at KayıtDosyaAdi page by page into a new numbered A4 file. Each page gets

@@ -40,6 +40,8 @@ Partial Public Class Frm02CariKartlar
 
     Friend WithEvents Column6 As DataGridViewCheckBoxColumn
 
+    '-------------------------------------------------------------------------------------------
+    'CARİ KARTLAR Tanımlamaları ve Cari Kartlar tablsundan veri alabilmek için tanımlamalar yapılıyor
     ''' <summary>
     ''' Fields declared with Dim at class level are Private to the form and keep their values
     ''' between event handlers; the strings start as Nothing and the Boolean as False until code
@@ -47,10 +49,12 @@ Partial Public Class Frm02CariKartlar
     ''' </summary>
     Dim FirmaKodu As String
     Dim FirmaAdı As String
+    '-----Rapor tuşuna basınca Raporlama Şekilleri ekranından islemturu bilgisi gelir.
     Dim RaporTabloSecimi As String
     Dim RaporSecimi As String
     Dim RaporGrafikSecimi As String
     Dim Durum As String
+    '---Bakiyesi sıfır olarnalar yazdırılmayacak ise işaretlenir
     Dim BakiyeSıfır As Boolean '0=Tutar, Tutar-Ödeme=0 olmadığında 1=Tutar, Tutar-Ödeme=0 olduğunda dönen değer
     'PDF Rapor Oluşturma
     Dim Yazi As String
