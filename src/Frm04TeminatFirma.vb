@@ -373,10 +373,6 @@ Public Class Frm04TeminatFirma
         rs.Open(Sorgu, conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         rs = Nothing
     End Sub
-    Private Sub GridTeminatlar_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
-
-    End Sub
-
     ''' <summary>
     ''' Opens the selected guarantee in the edit dialog. The row is taken from CurrentCell, and the
     ''' firm fields are refreshed from the combo first.
@@ -400,7 +396,7 @@ Public Class Frm04TeminatFirma
         TeminatYükle(CBoxFirma.Text)
     End Sub
 
-    Private Sub GridTeminatlar_CellContentClick_1(sender As Object, e As DataGridViewCellEventArgs) Handles GridTeminatlar.CellContentClick
+    Private Sub GridTeminatlar_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridTeminatlar.CellContentClick
 
     End Sub
 
