@@ -1314,7 +1314,6 @@ Public Class Frm02CariKart0
             .PrintErrors = Microsoft.Office.Interop.Excel.XlPrintErrors.xlPrintErrorsDisplayed
         End With
         satir = 1
-        EvrakAdi = ""
         EvrakAdi = "C A R İ   E X T R E"
         With xlWorkSheet.Range(xlWorkSheet.Cells(satir, 1), xlWorkSheet.Cells(satir, Grid_Kolon_Sayisi - 3))
             .Merge()

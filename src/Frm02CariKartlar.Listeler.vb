@@ -325,7 +325,6 @@ Partial Public Class Frm02CariKartlar
         Dim xFirma As String, xNumara As Double
         For Sıra As Integer = 0 To GridAdi.Rows.Count - 1
             xFirma = GridAdi.Rows(Sıra).Cells(1).Value.ToString
-            xNumara = 0
             xNumara = CDbl(GridAdi.Rows(Sıra).Cells(GrdStnNo).Value.ToString)
             Grafik.Series(0).Points.AddXY(xFirma, xNumara.ToString("N"))
             Toplam += xNumara

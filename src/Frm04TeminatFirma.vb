@@ -1072,7 +1072,6 @@ Hata:
         Dim x1satır As Integer = 1
         Dim x1Sutun As Integer = 1
         Dim x1Metin As String
-        x1Metin = ""
         x1Metin = "T E M İ N A T     E X T R E"
         ' The summary rows keep the last three columns for labels and amounts. With 12 columns the
         ' title spans A to I, the label J to K and the amount L, and rows two and three use the

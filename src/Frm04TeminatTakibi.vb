@@ -397,7 +397,6 @@ Public Class Frm04TeminatTakibi
             End With
 
             ns = 1
-            Dizi = ""
 
             Dizi = KurumAdı
             With WS
