@@ -244,7 +244,7 @@ L1:
 
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles BtnKapat.Click
+    Private Sub BtnKapat_Click(sender As Object, e As EventArgs) Handles BtnKapat.Click
         Me.Close()
     End Sub
 

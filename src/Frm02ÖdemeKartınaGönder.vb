@@ -21,7 +21,7 @@ Public Class Frm02ÖdemeKartınaGönder
 
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles BtnCNL.Click
+    Private Sub BtnCNL_Click(sender As Object, e As EventArgs) Handles BtnCNL.Click
 
         ' Cancel tells the caller to ignore ÖdemeTarihi.
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
@@ -29,7 +29,7 @@ Public Class Frm02ÖdemeKartınaGönder
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles BtnOK.Click
+    Private Sub BtnOK_Click(sender As Object, e As EventArgs) Handles BtnOK.Click
 
         ÖdemeTarihi = DTödemeTarihi.Value.ToShortDateString
         Me.DialogResult = Windows.Forms.DialogResult.OK
